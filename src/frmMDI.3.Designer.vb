@@ -1,0 +1,4 @@
+Partial Class frmMDI
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+End Class
