@@ -1979,5 +1979,189 @@ Module mdlReport
 
     End Function
 
+    ''' <summary>
+    ''' Like getDataTable, with the document id passed as the parameter @id of the query.
+    ''' </summary>
+    Private Function getDataTableId(ByVal sNameTable As String, ByVal sSQL As String, ByVal id As Long) As DataTable
+
+        Dim adapter As New MySqlDataAdapter
+        Dim sqlComm As New MySqlCommand(sSQL, connDB)
+        Dim oTable As New DataTable(sNameTable)
+
+        sqlComm.Parameters.AddWithValue("@id", id)
+        adapter.SelectCommand = sqlComm
+        adapter.Fill(oTable)
+
+        adapter.Dispose()
+        sqlComm.Dispose()
+
+        Return oTable
+    End Function
+
+    ''' <summary>
+    ''' Shows a prepared report: designer (bolDesign), straight print (bolStampa), PDF written in
+    ''' m_Local_Dir_Temp (bolEsporta), the same PDF opened (bolPdf), otherwise a viewer tab.
+    ''' </summary>
+    Private Sub ReportMostra(ByRef oReport As XtraReport, ByVal sNomeForm As String, ByVal bolDesign As Boolean, ByVal bolStampa As Boolean, ByVal bolEsporta As Boolean, Optional ByVal bolPdf As Boolean = False)
+
+        Dim sFilePdf As String = m_Local_Dir_Temp & sNomeForm & ".pdf"
+
+        If bolDesign Then
+            oReport.ShowDesignerDialog()
+        ElseIf bolStampa Then
+            oReport.Print()
+        ElseIf bolEsporta Or bolPdf Then
+            oReport.ExportToPdf(sFilePdf)
+            If bolPdf Then Process.Start(sFilePdf)
+        Else
+            If frmMDI.getFormExist(sNomeForm) = True Then Exit Sub
+            Dim oFrm As New frmReportViewer
+            oFrm.mReport = oReport
+            frmMDI.openFormDocument(oFrm, sNomeForm, "")
+        End If
+
+    End Sub
+
+    Public Sub ReportClientiFattura(ByVal id_fat As Integer, Optional ByVal bolDesign As Boolean = False, Optional ByVal bolStampa As Boolean = False, Optional ByVal bolEsporta As Boolean = False, Optional ByVal bolPdf As Boolean = False)
+
+        Dim oReport As New XtraReport
+        Dim dataSet As New DataSet("dsReport")
+        Dim oTable As DataTable
+        Dim sSQL As String = String.Empty
+
+        frmMDI.Cursor = Cursors.WaitCursor
+
+        oReport.LoadLayout(m_Local_Dir_Report & "repClientiFattura.repx")
+
+        'Set Parametri Report
+        ReportSetParamater(oReport)
+
+        sSQL = "SELECT fatture.*, tipo_pagamento.Descrizione AS Pagamento, codice_iva.Aliquota, codice_iva.Descrizione AS Iva, diciture.descrizione AS Dicitura " & _
+               "FROM fatture " & _
+               "LEFT OUTER JOIN tipo_pagamento ON fatture.id_pag=tipo_pagamento.id_sys " & _
+               "LEFT OUTER JOIN codice_iva ON fatture.id_iva=codice_iva.id_sys " & _
+               "LEFT OUTER JOIN diciture ON fatture.id_dic=diciture.id_sys " & _
+               "WHERE fatture.id_sys=@id"
+        oTable = getDataTableId("Fatture", sSQL, id_fat)
+        dataSet.Tables.Add(oTable)
+
+        ' Each row carries its own VAT rate; the DDT reference is empty for free rows.
+        sSQL = "SELECT fatture_item.pn_codice, fatture_item.pn_descrizione, fatture_item.pn_qnt, fatture_item.prezzo, " & _
+               "fatture_item.pn_qnt * fatture_item.prezzo AS importo, codice_iva.aliquota, fatture_item.note, " & _
+               "IFNULL(CONCAT(bolle.numero, ' del ', DATE_FORMAT(bolle.data,'%d/%m/%Y')), '') AS ddt " & _
+               "FROM fatture_item " & _
+               "LEFT OUTER JOIN codice_iva ON fatture_item.id_iva=codice_iva.id_sys " & _
+               "LEFT OUTER JOIN bolle ON fatture_item.id_ddt=bolle.id_sys " & _
+               "WHERE fatture_item.id_fat=@id ORDER BY fatture_item.id_sys"
+        oTable = getDataTableId("Fatture_Item", sSQL, id_fat)
+        dataSet.Tables.Add(oTable)
+
+        sSQL = "SELECT Clienti.*, clienti.località AS localita FROM fatture, Clienti WHERE fatture.id_cli=Clienti.id_sys AND fatture.id_sys=@id"
+        oTable = getDataTableId("Clienti", sSQL, id_fat)
+        dataSet.Tables.Add(oTable)
+
+        oReport.DataSource = dataSet
+
+        ReportMostra(oReport, "Report Fattura " & dataSet.Tables("Fatture").Rows(0)("Anno").ToString & "-" & dataSet.Tables("Fatture").Rows(0)("Numero").ToString, bolDesign, bolStampa, bolEsporta, bolPdf)
+
+        frmMDI.Cursor = Cursors.Default
+
+    End Sub
+
+    ''' <summary>
+    ''' A stock document (materiali_documenti) of type C, S or A with its movements; the recipient
+    ''' is a supplier for a load and a customer for an unload.
+    ''' </summary>
+    Private Sub ReportDocumentoMagazzino(ByVal id_doc As Long, ByVal sTipo As String, ByVal sLayout As String, ByVal sNomeForm As String, ByVal bolDesign As Boolean, ByVal bolStampa As Boolean, ByVal bolEsporta As Boolean)
+
+        Dim oReport As New XtraReport
+        Dim dataSet As New DataSet("dsReport")
+        Dim sSQL As String = String.Empty
+        Dim sDestinatario As String = "''"
+
+        frmMDI.Cursor = Cursors.WaitCursor
+
+        oReport.LoadLayout(m_Local_Dir_Report & sLayout)
+
+        'Set Parametri Report
+        ReportSetParamater(oReport)
+
+        If sTipo = "C" Then sDestinatario = "(SELECT Ragione FROM fornitori WHERE fornitori.id_sys=materiali_documenti.id_des)"
+        If sTipo = "S" Then sDestinatario = "(SELECT Ragione FROM clienti WHERE clienti.id_sys=materiali_documenti.id_des)"
+
+        sSQL = "SELECT materiali_documenti.*, " & sDestinatario & " AS Destinatario, " & _
+               "materiali_documenti_causali.Descrizione AS Causale, materiali_depositi.Descrizione AS Deposito " & _
+               "FROM materiali_documenti " & _
+               "LEFT OUTER JOIN materiali_documenti_causali ON materiali_documenti.id_cau=materiali_documenti_causali.id_sys " & _
+               "LEFT OUTER JOIN materiali_depositi ON materiali_documenti.id_dep=materiali_depositi.id_sys " & _
+               "WHERE materiali_documenti.id_sys=@id"
+        dataSet.Tables.Add(getDataTableId("Documento", sSQL, id_doc))
+
+        sSQL = "SELECT materiali.Codice, materiali.Descrizione, unita_misura.Descrizione AS UM, materiali_documenti_item.quantita, " & _
+               "materiali_documenti_item.prezzo, materiali_documenti_item.Note " & _
+               "FROM materiali_documenti_item " & _
+               "INNER JOIN materiali ON materiali_documenti_item.id_mat=materiali.id_sys " & _
+               "LEFT OUTER JOIN unita_misura ON materiali.id_um=unita_misura.id_sys " & _
+               "WHERE materiali_documenti_item.Id_rif=@id AND materiali_documenti_item.tipo=@tipo ORDER BY materiali_documenti_item.id_sys"
+        Dim oItems As New DataTable("Documento_Item")
+        Dim sqlComm As New MySqlCommand(sSQL, connDB)
+        sqlComm.Parameters.AddWithValue("@id", id_doc)
+        sqlComm.Parameters.AddWithValue("@tipo", sTipo)
+        Dim adapter As New MySqlDataAdapter(sqlComm)
+        adapter.Fill(oItems)
+        dataSet.Tables.Add(oItems)
+
+        oReport.DataSource = dataSet
+
+        ReportMostra(oReport, sNomeForm, bolDesign, bolStampa, bolEsporta)
+
+        frmMDI.Cursor = Cursors.Default
+
+    End Sub
+
+    Public Sub ReportCaricoMagazzino(ByVal id_doc As Long, Optional ByVal bolDesign As Boolean = False, Optional ByVal bolStampa As Boolean = False, Optional ByVal bolEsporta As Boolean = False)
+        ReportDocumentoMagazzino(id_doc, "C", "repCaricoMagazzino.repx", "Report Carico Magazzino", bolDesign, bolStampa, bolEsporta)
+    End Sub
+
+    Public Sub ReportScaricoMagazzino(ByVal id_doc As Long, Optional ByVal bolDesign As Boolean = False, Optional ByVal bolStampa As Boolean = False, Optional ByVal bolEsporta As Boolean = False)
+        ReportDocumentoMagazzino(id_doc, "S", "repScaricoMagazzino.repx", "Report Scarico Magazzino", bolDesign, bolStampa, bolEsporta)
+    End Sub
+
+    Public Sub ReportAllineamentoMagazzino(ByVal id_doc As Long, Optional ByVal bolDesign As Boolean = False, Optional ByVal bolStampa As Boolean = False, Optional ByVal bolEsporta As Boolean = False)
+        ReportDocumentoMagazzino(id_doc, "A", "repAllineamentoMagazzino.repx", "Report Allineamento Magazzino", bolDesign, bolStampa, bolEsporta)
+    End Sub
+
+    ''' <summary>
+    ''' The paint test report (test_report) with the acceptance and part number it belongs to.
+    ''' </summary>
+    Public Sub ReportTestVernice(ByVal id_test As Long, Optional ByVal bolDesign As Boolean = False, Optional ByVal bolStampa As Boolean = False, Optional ByVal bolEsporta As Boolean = False)
+
+        Dim oReport As New XtraReport
+        Dim dataSet As New DataSet("dsReport")
+        Dim sSQL As String = String.Empty
+
+        frmMDI.Cursor = Cursors.WaitCursor
+
+        oReport.LoadLayout(m_Local_Dir_Report & "repTestVernice.repx")
+
+        'Set Parametri Report
+        ReportSetParamater(oReport)
+
+        sSQL = "SELECT test_report.*, CONCAT(accettazioni.Anno, '/', accettazioni.Numero) AS Accettazione, " & _
+               "partnumber.Codice AS Partnumber, partnumber.Descrizione AS DescrizionePN, clienti.Ragione AS Cliente " & _
+               "FROM test_report " & _
+               "LEFT OUTER JOIN accettazioni ON test_report.id_acc=accettazioni.id_sys " & _
+               "LEFT OUTER JOIN partnumber ON accettazioni.id_par=partnumber.id_sys " & _
+               "LEFT OUTER JOIN clienti ON accettazioni.id_cli=clienti.id_sys " & _
+               "WHERE test_report.id_sys=@id"
+        dataSet.Tables.Add(getDataTableId("Test_Report", sSQL, id_test))
+
+        oReport.DataSource = dataSet
+
+        ReportMostra(oReport, "Report Test Vernice", bolDesign, bolStampa, bolEsporta)
+
+        frmMDI.Cursor = Cursors.Default
+
+    End Sub
 
 End Module
