@@ -42,6 +42,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.EditingControlShowing, Sub(s, e) View?.OnEditingControlShowing(e)
             AddHandler Grid.CellValidating, Sub(s, e) View?.OnCellValidating(e)
             AddHandler Grid.CellClick, Sub(s, e) View?.OnCellClick(e)
+            AddHandler Grid.CellMouseDown, Sub(s, e) View?.OnCellMouseDown(e)
             AddHandler Grid.CurrentCellChanged, Sub(s, e) View?.OnCurrentCellChanged()
             AddHandler Grid.SelectionChanged, Sub(s, e) View?.OnSelectionChanged()
             AddHandler Grid.ColumnHeaderMouseClick, Sub(s, e) View?.OnColumnHeaderClick(e)
@@ -897,7 +898,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             _syncing = True
             Try
                 For Each col In Columns.List
-                    If col.DgvColumn IsNot Nothing AndAlso col.DgvColumn.DataGridView Is Dgv Then col.DgvColumn.Visible = _visibleOrder.Contains(col)
+                    If col.DgvColumn IsNot Nothing AndAlso col.DgvColumn.DataGridView Is Dgv AndAlso col.DgvColumn.Visible <> _visibleOrder.Contains(col) Then col.DgvColumn.Visible = Not col.DgvColumn.Visible
                 Next
             Finally
                 _syncing = False
@@ -910,10 +911,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return _visibleOrder.IndexOf(col)
         End Function
 
-        Friend Sub SetVisibleIndex(col As GridColumn, index As Integer)
+        Friend Sub SetVisibleIndex(col As GridColumn, index As Integer, Optional sync As Boolean = True)
             _visibleOrder.Remove(col)
             If index >= 0 Then _visibleOrder.Insert(Math.Min(index, _visibleOrder.Count), col)
-            SyncLayout()
+            If sync Then SyncLayout()
         End Sub
 
         Friend Sub SetColumnVisible(col As GridColumn, visible As Boolean)
@@ -1050,7 +1051,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim ac = col.AppearanceCell
             If ac.BackColor <> Color.Empty Then e.CellStyle.BackColor = ac.BackColor
             If ac.ForeColor <> Color.Empty Then e.CellStyle.ForeColor = ac.ForeColor
-            If ac.Options.UseFont Then e.CellStyle.Font = ac.Font
+            If ac.Options.UseFont OrElse Not ac.Font.Equals(Control.DefaultFont) Then e.CellStyle.Font = ac.Font
             Dim al As New RowCellAlignmentEventArgs(h, col, ac.TextOptions.HAlignment)
             RaiseEvent RowCellDefaultAlignment(Me, al)
             Select Case al.HorzAlignment
@@ -1139,6 +1140,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ElseIf Not Dgv.IsCurrentCellInEditMode Then
                 Dgv.BeginEdit(True)
             End If
+        End Sub
+
+        ''' <summary>A right click focuses the row under the mouse (before MouseClick opens a popup menu).</summary>
+        Friend Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
+            If e.Button <> MouseButtons.Right OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If Dgv.Columns(e.ColumnIndex).Visible AndAlso Not Dgv.IsCurrentCellInEditMode Then Dgv.CurrentCell = Dgv(e.ColumnIndex, e.RowIndex)
         End Sub
 
         Friend Sub OnCurrentCellChanged()
@@ -1477,7 +1484,7 @@ Namespace DevExpress.XtraGrid.Columns
         Friend Sub AddColumn(c As GridColumn, visible As Boolean)
             c.View = _view
             List.Add(c)
-            If visible Then _view.SetVisibleIndex(c, Integer.MaxValue)
+            If visible Then _view.SetVisibleIndex(c, Integer.MaxValue, False)
         End Sub
     End Class
 
