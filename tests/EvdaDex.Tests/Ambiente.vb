@@ -13,6 +13,8 @@ Public Module Ambiente
     Public Const Password As String = "admin"
 
     Public ReadOnly Messaggi As New List(Of String)
+    ''' <summary>Exceptions that reached the message loop (the program's unhandled ones).</summary>
+    Public ReadOnly Eccezioni As New List(Of Exception)
     Public Risposta As DialogResult = DialogResult.Yes
     Public Dialogo As Action(Of Form)
 
@@ -35,6 +37,11 @@ Public Module Ambiente
             Dim pronto As New ManualResetEvent(False)
             Dim t As New Thread(
                 Sub()
+                    AddHandler Application.ThreadException, Sub(o, ev)
+                                                                 SyncLock Eccezioni
+                                                                     Eccezioni.Add(ev.Exception)
+                                                                 End SyncLock
+                                                             End Sub
                     m_Host = New Control
                     m_Host.CreateControl()
                     Dim h = m_Host.Handle
@@ -72,6 +79,8 @@ Public Module Ambiente
         Avvia()
         Dim errore As Exception = Nothing
         Dim fatto As New ManualResetEvent(False)
+        ' without the caller's execution context, so the code runs with the culture Sub Main set
+        Dim flusso = ExecutionContext.SuppressFlow()
         m_Host.BeginInvoke(CType(Sub()
                                      Try
                                          a()
@@ -81,7 +90,12 @@ Public Module Ambiente
                                          fatto.Set()
                                      End Try
                                  End Sub, MethodInvoker))
-        If Not fatto.WaitOne(120000) Then Throw New TimeoutException("operazione bloccata: " & String.Join(" | ", Messaggi))
+        flusso.Undo()
+        If Not fatto.WaitOne(60000) Then Throw New TimeoutException("operazione bloccata: " & String.Join(" | ", Messaggi))
+        SyncLock Eccezioni
+            If errore Is Nothing AndAlso Eccezioni.Count > 0 Then errore = Eccezioni(0)
+            Eccezioni.Clear()
+        End SyncLock
         If errore IsNot Nothing Then Throw New TargetInvocationException(errore.Message, errore)
     End Sub
 
