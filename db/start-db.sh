@@ -6,6 +6,12 @@ ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 DATA="$ROOT/run/mariadb"
 SOCK="$DATA/mysqld.sock"
 PORT="${DB_PORT:-3306}"
+# A server already answering on this port with the program's database (e.g. started from another
+# checkout) is used as it is.
+if mariadb --no-defaults -h 127.0.0.1 -P "$PORT" -u evdadex -pevdadex -e "USE belralio" >/dev/null 2>&1; then
+  echo "MariaDB ready on 127.0.0.1:$PORT"
+  exit 0
+fi
 mkdir -p "$DATA"
 if [ ! -d "$DATA/db/mysql" ]; then
   mariadb-install-db --no-defaults --datadir="$DATA/db" --user="$(id -un)" --auth-root-authentication-method=socket >"$DATA/install.log" 2>&1

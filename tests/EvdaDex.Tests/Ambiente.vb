@@ -20,6 +20,7 @@ Public Module Ambiente
 
     Private m_Host As Control
     Private m_Avviato As Boolean
+    Private m_Thread As Thread
     Private ReadOnly m_Gestiti As New HashSet(Of Form)
     Private ReadOnly m_Lock As New Object
 
@@ -57,9 +58,25 @@ Public Module Ambiente
             t.SetApartmentState(ApartmentState.STA)
             t.IsBackground = True
             t.Start()
+            m_Thread = t
+            AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf Chiudi
             If Not pronto.WaitOne(120000) Then Throw New TimeoutException("frmMDI non mostrato: " & String.Join(" | ", Messaggi))
             m_Avviato = True
         End SyncLock
+    End Sub
+
+    ''' <summary>At the end of the run the program closes its main window as Teleaggiornamento does
+    ''' (m_ChiusuraForzata), so Sub Main returns and the process can end.</summary>
+    Private Sub Chiudi(sender As Object, e As EventArgs)
+        Try
+            Dialogo = Sub(f) f.Close()
+            m_Host.BeginInvoke(CType(Sub()
+                                         m_ChiusuraForzata = True
+                                         MDI.Close()
+                                     End Sub, MethodInvoker))
+            m_Thread.Join(10000)
+        Catch
+        End Try
     End Sub
 
     ''' <summary>The December greeting is closed; the login gets the ADMIN user.</summary>
