@@ -97,7 +97,7 @@ Public Class frmWebFileDownloader
 
         If _isNewer Then
 
-            If m_AutoDownload Or MsgBox("Attenzione, eseguire l'aggiornamento del programma alla versione " & _fvinfo.FileVersion & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.No Then
+            If m_AutoDownload OrElse MsgBox("Attenzione, eseguire l'aggiornamento del programma alla versione " & _fvinfo.FileVersion & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.No Then
                 '-----------------------------------------------------------------------------------------------------
                 '------- CONCLUDE UNO SCARICAMENTO ANDATO A BUON FINE NON FACCIO ALTRO CHE ESEGUIRE CON EXE !----------
                 Process.Start(My.Application.Info.DirectoryPath & "\NetLiveUpdate.exe", m_ApplicationName)

@@ -6,6 +6,10 @@ ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
 dotnet build src/EvdaDex.vbproj -nologo -v q
 bash db/start-db.sh
+# Teleaggiornamento fetches the new version from run/update/ (the place standing in for the share).
+mkdir -p run/update
+mariadb --no-defaults -h 127.0.0.1 -u evdadex -pevdadex belralio \
+  -e "UPDATE tab_opzioni SET update_software='$ROOT/run/update/EvdaDex.exe' WHERE IFNULL(update_software,'')=''"
 cd src/bin/Debug
 export MONO_IOMAP=all
 if [ -n "$DISPLAY" ]; then

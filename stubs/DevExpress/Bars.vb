@@ -471,6 +471,17 @@ Namespace DevExpress.XtraBars.Ribbon
     Public Class RibbonForm
         Inherits DevExpress.XtraEditors.XtraForm
         Public Property Ribbon As RibbonControl
+
+        ' Mono's Application.Exit also disposes a main window whose ShowDialog loop is still running,
+        ' and that loop then never returns: such a window is hidden here (ShowDialog returns) and its
+        ' caller disposes it afterwards.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso IsHandleCreated Then
+                Hide()
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Public Class RibbonPage
