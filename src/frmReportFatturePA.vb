@@ -719,10 +719,11 @@ Public Class frmReportFatturePA
             Else
                 If e.ColumnIndex = dgDati.Columns("Pdf").Index Then
                     If m_tipo_report = "FV" Then
-                        ' The last argument is True for invoices and False for notes.
+                        ' An invoice opens as a PDF; a note row (id_doc is a note_cd id) prints through the note
+                        ' report, NC or ND from note_cd.tipo (C/D) held in the nota_credito column.
                         ReportClientiFattura(CInt(Val(dgDati("id_doc", e.RowIndex).Value.ToString)), False, False, False, True)
                     Else
-                        ReportClientiFattura(CInt(Val(dgDati("id_doc", e.RowIndex).Value.ToString)), False, False, False, False)
+                        ReportClientiNotaCredito(CInt(Val(dgDati("id_doc", e.RowIndex).Value.ToString)), "N" & dgDati("nota_credito", e.RowIndex).Value.ToString.ToUpper)
                     End If
                 Else
                     SelezionaDocumento(e.RowIndex)

@@ -2028,6 +2028,7 @@ Module mdlReport
         Dim dataSet As New DataSet("dsReport")
         Dim oTable As DataTable
         Dim sSQL As String = String.Empty
+        Dim sNomeForm As String = "Report Fattura"
 
         frmMDI.Cursor = Cursors.WaitCursor
 
@@ -2044,14 +2045,18 @@ Module mdlReport
                "WHERE fatture.id_sys=@id"
         oTable = getDataTableId("Fatture", sSQL, id_fat)
         dataSet.Tables.Add(oTable)
+        ' Alt+F12 on an empty form passes id 0: no row, and the designer opens on the bare name.
+        If oTable.Rows.Count > 0 Then sNomeForm = "Report Fattura " & oTable.Rows(0)("Anno").ToString & "-" & oTable.Rows(0)("Numero").ToString
 
-        ' Each row carries its own VAT rate; the DDT reference is empty for free rows.
+        ' Each row carries its own VAT rate; id_ddt is the bolle_item line, and the DDT reference
+        ' is empty for free rows.
         sSQL = "SELECT fatture_item.pn_codice, fatture_item.pn_descrizione, fatture_item.pn_qnt, fatture_item.prezzo, " & _
                "fatture_item.pn_qnt * fatture_item.prezzo AS importo, codice_iva.aliquota, fatture_item.note, " & _
                "IFNULL(CONCAT(bolle.numero, ' del ', DATE_FORMAT(bolle.data,'%d/%m/%Y')), '') AS ddt " & _
                "FROM fatture_item " & _
                "LEFT OUTER JOIN codice_iva ON fatture_item.id_iva=codice_iva.id_sys " & _
-               "LEFT OUTER JOIN bolle ON fatture_item.id_ddt=bolle.id_sys " & _
+               "LEFT OUTER JOIN bolle_item ON fatture_item.id_ddt=bolle_item.id_sys " & _
+               "LEFT OUTER JOIN bolle ON bolle_item.id_bol=bolle.id_sys " & _
                "WHERE fatture_item.id_fat=@id ORDER BY fatture_item.id_sys"
         oTable = getDataTableId("Fatture_Item", sSQL, id_fat)
         dataSet.Tables.Add(oTable)
@@ -2062,7 +2067,7 @@ Module mdlReport
 
         oReport.DataSource = dataSet
 
-        ReportMostra(oReport, "Report Fattura " & dataSet.Tables("Fatture").Rows(0)("Anno").ToString & "-" & dataSet.Tables("Fatture").Rows(0)("Numero").ToString, bolDesign, bolStampa, bolEsporta, bolPdf)
+        ReportMostra(oReport, sNomeForm, bolDesign, bolStampa, bolEsporta, bolPdf)
 
         frmMDI.Cursor = Cursors.Default
 
@@ -2078,6 +2083,7 @@ Module mdlReport
         Dim dataSet As New DataSet("dsReport")
         Dim sSQL As String = String.Empty
         Dim sDestinatario As String = "''"
+        Dim sTabRif As String = "ALLMAG"
 
         frmMDI.Cursor = Cursors.WaitCursor
 
@@ -2088,6 +2094,9 @@ Module mdlReport
 
         If sTipo = "C" Then sDestinatario = "(SELECT Ragione FROM fornitori WHERE fornitori.id_sys=materiali_documenti.id_des)"
         If sTipo = "S" Then sDestinatario = "(SELECT Ragione FROM clienti WHERE clienti.id_sys=materiali_documenti.id_des)"
+        ' The movements are tagged as the forms save them (an alignment writes C and S rows).
+        If sTipo = "C" Then sTabRif = "CARMAG"
+        If sTipo = "S" Then sTabRif = "SCAMAG"
 
         sSQL = "SELECT materiali_documenti.*, " & sDestinatario & " AS Destinatario, " & _
                "materiali_documenti_causali.Descrizione AS Causale, materiali_depositi.Descrizione AS Deposito " & _
@@ -2102,11 +2111,11 @@ Module mdlReport
                "FROM materiali_documenti_item " & _
                "INNER JOIN materiali ON materiali_documenti_item.id_mat=materiali.id_sys " & _
                "LEFT OUTER JOIN unita_misura ON materiali.id_um=unita_misura.id_sys " & _
-               "WHERE materiali_documenti_item.Id_rif=@id AND materiali_documenti_item.tipo=@tipo ORDER BY materiali_documenti_item.id_sys"
+               "WHERE materiali_documenti_item.Id_rif=@id AND materiali_documenti_item.Tab_rif=@tab ORDER BY materiali_documenti_item.id_sys"
         Dim oItems As New DataTable("Documento_Item")
         Dim sqlComm As New MySqlCommand(sSQL, connDB)
         sqlComm.Parameters.AddWithValue("@id", id_doc)
-        sqlComm.Parameters.AddWithValue("@tipo", sTipo)
+        sqlComm.Parameters.AddWithValue("@tab", sTabRif)
         Dim adapter As New MySqlDataAdapter(sqlComm)
         adapter.Fill(oItems)
         dataSet.Tables.Add(oItems)
