@@ -61,9 +61,6 @@ Public Module Ambiente
             m_Thread = t
             AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf Chiudi
             If Not pronto.WaitOne(120000) Then Throw New TimeoutException("frmMDI non mostrato: " & String.Join(" | ", Messaggi))
-            ' Under the runner the program's folder is the runner's own: the layouts (src/report, copied
-            ' by the vbproj) are in the tests' output folder.
-            m_Local_Dir_Report = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Ambiente).Assembly.Location), "report") & IO.Path.DirectorySeparatorChar
             m_Avviato = True
         End SyncLock
     End Sub
