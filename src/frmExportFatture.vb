@@ -249,11 +249,11 @@ Public Class frmExportFatture
         Dim frmScelta As frmSceltaDati
         Dim oRow As DataRow = Nothing
         frmScelta = New frmSceltaDati
-        frmScelta.m_TipoRicerca = "CLP"
-        frmScelta.m_FilterColumnName = "Descrizione"
+        frmScelta.m_TipoRicerca = "CLI"
+        frmScelta.m_FilterColumnName = "Ragione"
         If frmScelta.ShowDialog() = Windows.Forms.DialogResult.OK Then
             oRow = frmScelta.m_DataRowSelect
-            txtClientePrincipale.Text = oRow("Descrizione").ToString
+            txtClientePrincipale.Text = oRow("Ragione").ToString
             txtClientePrincipale.Tag = oRow("Id_sys").ToString
         Else
             txtClientePrincipale.Text = String.Empty

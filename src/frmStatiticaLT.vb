@@ -94,14 +94,15 @@ Public Class frmStatiticaLT
         m_ds.Dispose()
         m_Conn.Dispose()
 
-        ' Aggiornamento RispettoLT
-        For nRow As Integer = 0 To devGridView.RowCount - 1
+        ' Aggiornamento RispettoLT, row by row of the bound table: after Aggiorna the grid is still
+        ' sorted on RispettoLT, so a row whose value is set would move among the handles left to visit.
+        For Each oRow As DataRow In m_ds.Tables("Table").Rows
             ' RispettoLT is the days from acceptance to the delivery note date minus the part's
             ' lead time, so a positive value means late. For example, accepted on 1 March,
             ' delivered on 11 March with LT 7 gives 10 - 7 = 3. An empty date or LT cell makes the
             ' conversion throw.
-            nDiffGiorni = DateDiff(DateInterval.Day, CDate(devGridView.GetRowCellValue(nRow, "DataAccettazione").ToString), CDate(devGridView.GetRowCellValue(nRow, "DDTData").ToString)) - CInt(devGridView.GetRowCellValue(nRow, "LT").ToString)
-            devGridView.SetRowCellValue(nRow, "RispettoLT", nDiffGiorni)
+            nDiffGiorni = DateDiff(DateInterval.Day, CDate(oRow("DataAccettazione").ToString), CDate(oRow("DDTData").ToString)) - CInt(oRow("LT").ToString)
+            oRow("RispettoLT") = nDiffGiorni
         Next
 
         GridFormat()

@@ -2,7 +2,8 @@
 ' columns, summaries, hit info and the grid event args. A GridControl hosts a docked DataGridView in
 ' virtual mode; its GridView holds the bound DataTable (through a DataView that does the sorting) and
 ' maps row handles, columns (FieldName <-> DataTable column), cell values, focus, selection and
-' events onto that DataGridView. Grouping, filtering and footers are not drawn.
+' events onto that DataGridView. Grouping and footers are not drawn; the filter editor sets a row
+' filter on the DataView (the auto-filter row is not drawn).
 Imports DevExpress.Data
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -337,6 +338,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private _hasValidated As Boolean
         Private _editStartText As String
         Private _sortSeq As Integer
+        Private _filtro As String = ""
 
         Public Property Name As String = ""
         Public ReadOnly Property Columns As GridColumnCollection
@@ -470,6 +472,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If _table IsNot Nothing Then
                 _dv = New DataView(_table)
                 _dv.Sort = SortString()
+                ApplicaFiltro()
                 AddHandler _dv.ListChanged, AddressOf OnListChanged
                 If Columns.Count = 0 Then
                     For Each dc As DataColumn In _table.Columns
@@ -924,6 +927,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Friend Sub ColumnsCleared()
+            _filtro = ""
             _visibleOrder.Clear()
             _focusedColumn = Nothing
             RebuildColumns()
@@ -993,9 +997,40 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
         Public Sub BestFitColumns()
         End Sub
+        ''' <summary>The filter editor: a small dialog whose text (DataView.RowFilter syntax, e.g.
+        ''' [Cliente] LIKE 'ROSSI*') filters the rows; the caption names the column it opens on.
+        ''' OK applies it and raises ColumnFilterChanged; an empty text removes it.</summary>
         Public Sub ShowFilterEditor(column As GridColumn)
+            Using f As New Form With {.Text = "Filtro" & If(column Is Nothing, "", ": " & column.FieldName), .Name = "FilterEditor", .FormBorderStyle = FormBorderStyle.FixedDialog, .MinimizeBox = False, .MaximizeBox = False, .StartPosition = FormStartPosition.CenterParent, .ClientSize = New Size(420, 70)}
+                Dim txt As New TextBox With {.Text = _filtro, .Location = New Point(8, 8), .Width = 404}
+                Dim ok As New Button With {.Text = "OK", .DialogResult = DialogResult.OK, .Location = New Point(256, 38)}
+                Dim annulla As New Button With {.Text = "Annulla", .DialogResult = DialogResult.Cancel, .Location = New Point(337, 38)}
+                f.Controls.AddRange({txt, ok, annulla})
+                f.AcceptButton = ok
+                f.CancelButton = annulla
+                If f.ShowDialog() <> DialogResult.OK Then Return
+                _filtro = txt.Text.Trim
+            End Using
+            ApplicaFiltro()
+            SyncRows()
+            RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
         End Sub
+
         Public Sub ClearColumnsFilter()
+            _filtro = ""
+            ApplicaFiltro()
+            SyncRows()
+        End Sub
+
+        ''' <summary>Sets the row filter on the view's DataView (dropped if it names columns the data lacks).</summary>
+        Private Sub ApplicaFiltro()
+            If _dv Is Nothing Then Return
+            Try
+                _dv.RowFilter = _filtro
+            Catch ex As Exception When TypeOf ex Is EvaluateException OrElse TypeOf ex Is SyntaxErrorException
+                _filtro = ""
+                _dv.RowFilter = ""
+            End Try
         End Sub
 
 #End Region

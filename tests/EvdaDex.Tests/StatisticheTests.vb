@@ -1,0 +1,313 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports DevExpress.XtraGrid.Views.Grid
+
+''' <summary>
+''' J39-J55: the Statistiche ribbon. Each statistic is opened from its button on documents of this
+''' class's own customer; the figures are checked by hand against those documents.
+''' The acceptance, process, DDT, invoice and offer forms are other issues' jobs, so the documents are
+''' inserted by SQL (Documenti) with the columns those forms write; they are dated March 2025 (hardness
+''' readings 2024: J50 reads up to 1 Jan 2025).
+''' </summary>
+Public Class StatisticheTests
+
+    Private Class Documenti
+        Public Cliente, Clp, Pn, Nor, NorVernice, Fornitore, Pag, Iva, A1, A2, L1, Lc As Long
+        Public NumA1, NumA2, NumFat As Integer
+        Public Ragione, CodPn, DescClp, CodNor, Scala, DescFor As String
+    End Class
+
+    Private Shared ReadOnly m_Doc As New Lazy(Of Documenti)(AddressOf Inserisci)
+
+    Private Shared Function Id(sql As String, ParamArray p() As Object) As Long
+        Return CLng(Ambiente.Valore(sql & "; SELECT LAST_INSERT_ID()", p))
+    End Function
+
+    ''' <summary>A1: 10 pieces of the PN (LT 3) received Mon 3/3/2025, due 5/3, in work (L), finished
+    ''' Fri 7/3, price 12.50, paint managed; 6 shipped on DDT B1 (10/3), invoiced (FAT 12/3, bolli 2).
+    ''' A2: 4 pieces received Tue 4/3, due 3/3, finished 4/3 (F), price 0; sent to the supplier for
+    ''' the external standard on DDT B2 (6/3). Credit note 10 + 2.20, debit note 5 + 1.10. Offer: 2 + 3
+    ''' pieces at 10. Check with 3 scrapped pieces on A1's process. Customer price of the PN: 9.75.</summary>
+    Private Shared Function Inserisci() As Documenti
+        Ambiente.Avvia()
+        Dim d As New Documenti
+        Dim r As New Random
+        d.Ragione = Ambiente.Unico("STAT CLIENTE ")
+        d.CodPn = Ambiente.Unico("PN")
+        d.DescClp = Ambiente.Unico("CLP ")
+        d.CodNor = Ambiente.Unico("NOR")
+        d.Scala = Ambiente.Unico("HR")
+        d.DescFor = Ambiente.Unico("FORNITORE ")
+        d.NumA1 = r.Next(100000, 999999) : d.NumA2 = d.NumA1 + 1 : d.NumFat = r.Next(100000, 999999)
+        d.Cliente = Id("INSERT INTO clienti (Ragione, Nazione) VALUES (@p0, 'Italia')", d.Ragione)
+        d.Clp = Id("INSERT INTO clienti_principali (Descrizione) VALUES (@p0)", d.DescClp)
+        Dim prg = Id("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG "))
+        Dim tpt = Id("INSERT INTO tipo_parti (Descrizione) VALUES (@p0)", Ambiente.Unico("TPT "))
+        d.Pn = Id("INSERT INTO partnumber (Codice, Descrizione, Lead_Time, Id_Tpa, Id_Pro, Id_Clp, Materiale) VALUES (@p0, 'Flangia', 3, @p1, @p2, @p3, 'AL')", d.CodPn, tpt, prg, d.Clp)
+        Dim grp = Id("INSERT INTO normative_gruppi (Descrizione, Sigla) VALUES (@p0, 'GS')", Ambiente.Unico("GRUPPO "))
+        d.Fornitore = Id("INSERT INTO fornitori (Ragione) VALUES (@p0)", d.DescFor)
+        d.Nor = Id("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla, Id_Ngr, Lavorazione_Esterna, Id_For) VALUES (@p0, 'Anodizzazione', 'A', 'AN', @p1, 1, @p2)", d.CodNor, grp, d.Fornitore)
+        ' group 24 is one of the paint groups J40 selects
+        d.NorVernice = Id("INSERT INTO normative (Codice, Descrizione, Id_Ngr) VALUES (@p0, 'Verniciatura', 24)", Ambiente.Unico("VER"))
+        Dim spe = Id("INSERT INTO causali_spedizioni (Descrizione) VALUES ('Reso lavorato')")
+        d.Pag = Id("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("RIBA "))
+        d.Iva = Id("INSERT INTO codice_iva (Codice, Descrizione, Aliquota) VALUES ('22', 'Iva 22%', 22)")
+        d.A1 = Id("INSERT INTO accettazioni (Anno, Numero, data_ricezione, id_cli, id_par, quantita, listino, data_consegna, iniziato, stato, qnt_lavorata, gestione_vernice, data_fine_lavorazione, numero_ddt, data_ddt) " &
+                  "VALUES (2025, @p0, '2025-03-03', @p1, @p2, 10, 12.5, '2025-03-05', 'S', 'L', 10, 1, '2025-03-07', 'C1', '2025-03-01')", d.NumA1, d.Cliente, d.Pn)
+        d.A2 = Id("INSERT INTO accettazioni (Anno, Numero, data_ricezione, id_cli, id_par, quantita, listino, data_consegna, iniziato, stato, qnt_lavorata, data_fine_lavorazione) " &
+                  "VALUES (2025, @p0, '2025-03-04', @p1, @p2, 4, 0, '2025-03-03', 'S', 'F', 4, '2025-03-04')", d.NumA2, d.Cliente, d.Pn)
+        d.L1 = Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-04', '10:00', 10, 1, 'C')", d.A1, d.Nor)
+        Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 2, @p1, '2025-03-05', '11:00', 10, 1, 'C')", d.A1, d.NorVernice)
+        Dim l3 = Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-05', '09:00', 4, 1, 'C')", d.A2, d.Nor)
+        d.Lc = Id("INSERT INTO lavorazione_controlli (id_lav, qnt_scarto, data) VALUES (@p0, 3, '2025-03-05')", d.L1)
+        Dim fat = Id("INSERT INTO fatture (Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta, bolli) VALUES (@p0, @p1, '2025-03-12', @p2, @p3, @p4, 75, 16.5, 2)", Today.Year, d.NumFat, d.Cliente, d.Pag, d.Iva)
+        Dim b1 = Id("INSERT INTO bolle (Anno, Numero, Data, Id_cli, Id_for, Id_spe) VALUES (2025, @p0, '2025-03-10', @p1, 0, @p2)", d.NumA1, d.Cliente, spe)
+        Dim bi1 = Id("INSERT INTO bolle_item (id_bol, id_acc, qnt_spedita, id_fat) VALUES (@p0, @p1, 6, @p2)", b1, d.A1, fat)
+        Id("INSERT INTO fatture_item (id_fat, id_ddt, prezzo) VALUES (@p0, @p1, 12.5)", fat, bi1)
+        Dim b2 = Id("INSERT INTO bolle (Anno, Numero, Data, Id_cli, Id_for, Id_spe) VALUES (2025, @p0, '2025-03-06', 0, @p1, @p2)", d.NumA2, d.Fornitore, spe)
+        Id("INSERT INTO bolle_item (id_bol, id_acc, id_lav, qnt_spedita) VALUES (@p0, @p1, @p2, 4)", b2, d.A2, l3)
+        Id("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) VALUES ('C', 2025, @p0, '2025-03-13', @p1, @p2, @p3, 10, 2.2)", d.NumFat, d.Cliente, d.Pag, d.Iva)
+        Id("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) VALUES ('D', 2025, @p0, '2025-03-14', @p1, @p2, @p3, 5, 1.1)", d.NumFat, d.Cliente, d.Pag, d.Iva)
+        Dim pc = Id("INSERT INTO partnumber_clienti (id_par, id_cli, listino) VALUES (@p0, @p1, 9.75)", d.Pn, d.Cliente)
+        Id("INSERT INTO partnumber_normative (id_pac, id_nor, posizione) VALUES (@p0, @p1, 1)", pc, d.Nor)
+        Dim off = Id("INSERT INTO offerte (Anno, Numero, Data, Id_cli, id_pag) VALUES (2025, @p0, '2025-03-02', @p1, @p2)", d.NumA1, d.Cliente, d.Pag)
+        Id("INSERT INTO offerte_partnumber (id_off, codice_par_new, Quantita, Prezzo) VALUES (@p0, @p1, 2, 10), (@p0, @p1, 3, 10)", off, d.CodPn)
+        Id("INSERT INTO registrazioni_durometro (Scala, Tolleranza, Lettura1, Lettura2, Lettura3, Media, Data, id_col) VALUES (@p0, '2', 60, 62, 64, 62, '2024-06-03', 1)", d.Scala)
+        Return d
+    End Function
+
+    ''' <summary>J39 J40 J43 J44 J47 J49 J50 J52 J53: the read-only grids show rows computed from the
+    ''' documents; Filtri, Aggiorna, Stampa (PDF) and Esporta (.xls) of each form.</summary>
+    <Fact>
+    Public Sub StatisticheDiSolaLettura_MostranoIDocumenti_FiltranoAggiornanoStampanoEsportano()
+        Dim d = m_Doc.Value
+        Dim acc1 = "2025/" & d.NumA1
+        Dim stampe As New List(Of Tuple(Of String, DevExpress.XtraBars.BarItem, DevExpress.XtraBars.BarItem))
+
+        ' J39 acceptances: the filter editor keeps the PN's two acceptances
+        Dim fa = Apri(Of frmStatiticaAccettazioni)(Function() Ambiente.MDI.btnStatAccettazioni)
+        Dim r = Riga(Vista(fa), "Accettazione", acc1)
+        Assert.Equal({"10", d.CodPn, d.DescClp, "L"}, {r("Quantita").ToString, r("Partnumber"), r("ClientePricipale"), r("Stato")})
+        Filtra(fa.btnViewFiltro, "[Partnumber] = '" & d.CodPn & "'")
+        Assert.Equal(2, Ambiente.Esegui(Function() Vista(fa).DataRowCount))
+        Assert.Equal(3, Xls(Sub() fa.btnEsporta.PerformClick()).Trim.Split(ChrW(10)).Length)
+        stampe.Add(Tuple.Create(acc1, CType(fa.btnStampa, DevExpress.XtraBars.BarItem), CType(Nothing, DevExpress.XtraBars.BarItem)))
+
+        ' J40 paint: A1 through its paint standard (group 24)
+        Dim fv = Apri(Of frmStatiticaVernici)(Function() Ambiente.MDI.btnStatVernice)
+        r = Riga(Vista(fv), "Accettazione", acc1)
+        Assert.Equal({"Verniciatura", "10"}, {r("Normativa"), r("Quantita").ToString})
+        stampe.Add(Tuple.Create(acc1, CType(fv.btnStampa, DevExpress.XtraBars.BarItem), CType(fv.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        ' J43 external work: A2's step sent to the supplier on B2 (6/3/2025)
+        Dim fe = Apri(Of frmStatiticaLavorazioniEsterne)(Function() Ambiente.MDI.btnStatLavorazioniEsterne)
+        r = Riga(Vista(fe), "Fornitore", d.DescFor)
+        Assert.Equal({"2025-" & d.NumA2, d.CodPn, "4", "Anodizzazione", "C"}, {r("Accettazione"), r("PN"), r("Quantita").ToString, r("Normativa"), r("Stato")})
+        Assert.Equal(#3/6/2025#, CDate(r("DataSpedizione")))
+        stampe.Add(Tuple.Create(d.DescFor, CType(fe.btnStampa, DevExpress.XtraBars.BarItem), CType(fe.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        ' J44 shipments: B1 only (B2 goes to a supplier); Importo 6 x 12.50; then the item detail
+        Dim fs = Apri(Of frmStatiticaSpedizioni)(Function() Ambiente.MDI.btnStatSpedizioni)
+        r = Riga(Vista(fs), "NumeroBolla", d.NumA1)
+        Assert.Equal({75D, 3D}, {CDec(r("Importo")), CDec(r("Mese"))})
+        Assert.Equal({acc1, "Si", "No"}, {r("Accettazione"), r("Fatturata"), r("ContoVisione")})
+        Assert.Empty(Righe(Vista(fs), "NumeroBolla", d.NumA2))
+        Ambiente.Esegui(Sub() fs.btnDettaglio.PerformClick())
+        r = Riga(Vista(fs), "NumeroDDT", d.NumA1)
+        Assert.Equal({6D, 12.5D, 75D}, {CDec(r("Quantita")), CDec(r("Prezzo")), CDec(r("Totale"))})
+        stampe.Add(Tuple.Create(d.CodPn, CType(fs.btnStampa, DevExpress.XtraBars.BarItem), CType(fs.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        ' J47 lead time: DDT date - acceptance date - LT 3: A1 10/3 - 3/3 = 7 -> 4; A2 6/3 - 4/3 = 2 -> -1
+        Dim fl = Apri(Of frmStatiticaLT)(Function() Ambiente.MDI.btnStatLT)
+        For i = 1 To 2
+            Assert.Equal(4, CInt(Riga(Vista(fl), "DDTNumero", d.NumA1)("RispettoLT")))
+            Assert.Equal(-1, CInt(Riga(Vista(fl), "DDTNumero", d.NumA2)("RispettoLT")))
+            Ambiente.Esegui(Sub() fl.btnAggiorna.PerformClick())
+        Next
+        stampe.Add(Tuple.Create(d.CodPn, CType(fl.btnStampa, DevExpress.XtraBars.BarItem), CType(fl.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        ' J49 late acceptances: A1 (started, in work) was due 5/3/2025: days from today; A2 is finished
+        Dim fr = Apri(Of frmStatiticaRitardiAccettazioni)(Function() Ambiente.MDI.btnStatRitardiAccettazioni)
+        Assert.Equal(DateDiff(DateInterval.Day, Today, #3/5/2025#), CLng(Riga(Vista(fr), "Accettazione", acc1)("GiorniRitardo")))
+        Assert.Empty(Righe(Vista(fr), "Accettazione", "2025/" & d.NumA2))
+        stampe.Add(Tuple.Create(acc1, CType(fr.btnStampa, DevExpress.XtraBars.BarItem), CType(fr.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        ' J50 hardness log: a second reading shows after Aggiorna
+        Dim fd = Apri(Of frmStatiticaTestDurometro)(Function() Ambiente.MDI.btnStatTestDurometro)
+        r = Riga(Vista(fd), "Scala", d.Scala)
+        Assert.Equal({62D, 60D}, {CDec(r("Media")), CDec(r("Lettura1"))})
+        Assert.Equal(Ambiente.Valore("SELECT nome FROM utenti WHERE id_sys=1"), r("Collaudatore"))
+        Id("INSERT INTO registrazioni_durometro (Scala, Media, Data, id_col) VALUES (@p0, 58, '2024-06-04', 1)", d.Scala)
+        Ambiente.Esegui(Sub() fd.btnAggiorna.PerformClick())
+        Assert.Equal(2, Righe(Vista(fd), "Scala", d.Scala).Count)
+        stampe.Add(Tuple.Create(d.Scala, CType(fd.btnStampa, DevExpress.XtraBars.BarItem), CType(fd.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        ' J52 offers: two lines of the same code and price make one row, 2 x 10 + 3 x 10
+        Dim fo = Apri(Of frmStatiticaOfferte)(Function() Ambiente.MDI.btnStatOfferte)
+        r = Riga(Vista(fo), "Cliente", d.Ragione)
+        Assert.Equal({50D, 10D}, {CDec(r("Totale")), CDec(r("Prezzo"))})
+        Assert.Equal(d.CodPn & "  Flangia", r("Partnumber"))
+        stampe.Add(Tuple.Create(d.Ragione, CType(fo.btnStampa, DevExpress.XtraBars.BarItem), CType(fo.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        ' J53 part numbers: PN x customer x standard
+        Dim fp = Apri(Of frmStatiticaPartnumber)(Function() Ambiente.MDI.btnStatPartnumber)
+        r = Riga(Vista(fp), "CodicePN", d.CodPn)
+        Assert.Equal({d.Ragione, d.CodNor, "No", "GS"}, {r("Cliente"), r("CodiceNormativa"), r("CertificatoConformita"), r("SiglaGruppo")})
+        stampe.Add(Tuple.Create(d.CodPn, CType(fp.btnStampa, DevExpress.XtraBars.BarItem), CType(fp.btnEsporta, DevExpress.XtraBars.BarItem)))
+
+        For Each s In stampe
+            Assert.Contains(s.Item1, Pdf(Sub() s.Item2.PerformClick()))
+            If s.Item3 IsNot Nothing Then Assert.Contains(s.Item1, Xls(Sub() s.Item3.PerformClick()))
+        Next
+    End Sub
+
+    ''' <summary>J41: processes with price and total; a click on a zero price asks for it and writes
+    ''' the acceptance's Listino; the Normativa filter keeps the acceptances that have that standard.</summary>
+    <Fact>
+    Public Sub Lavorazioni_PrezzoAZeroChiestoAlClic_FiltroPerNormativa()
+        Dim d = m_Doc.Value
+        Dim f = Apri(Of frmStatiticaLavorazioni)(Function() Ambiente.MDI.btnStatLavorazioni)
+        Dim r = Riga(Vista(f), "Accettazione", "2025/" & d.NumA1)
+        Assert.Equal({10D, 12.5D, 125D}, {CDec(r("Quantita")), CDec(r("Prezzo")), CDec(r("Totale"))})
+        Assert.Equal(d.CodNor & " - Anodizzazione", r("Normativa"))
+
+        ' the price cell of an acceptance is clicked; the InputBox gets 7,50
+        Dim clicPrezzo = Sub(acc As Long) Ambiente.EseguiConDialogo(
+            Sub()
+                Dim v = Vista(f)
+                v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(h) CLng(v.GetRowCellValue(h, "id_sys")) = acc)
+                v.FocusedColumn = v.Columns("Prezzo")
+                Clic(Griglia(f))
+            End Sub,
+            Sub(x)
+                Controlli(x).OfType(Of TextBox).First.Text = "7,50"
+                DirectCast(x.AcceptButton, Button).PerformClick()
+            End Sub)
+        clicPrezzo(d.A2)
+        Assert.Equal(7.5D, CDec(Ambiente.Valore("SELECT listino FROM accettazioni WHERE id_sys=@p0", d.A2)))
+        ' a price already set is not asked for
+        Ambiente.UltimiMessaggi()
+        clicPrezzo(d.A1)
+        Assert.Equal(12.5D, CDec(Ambiente.Valore("SELECT listino FROM accettazioni WHERE id_sys=@p0", d.A1)))
+
+        Ambiente.EseguiConDialogo(Sub() f.btnNormativa.PerformClick(), Scegli(d.Nor))
+        Dim ids = Ambiente.Esegui(Function() Enumerable.Range(0, Vista(f).DataRowCount).Select(Function(h) CLng(Vista(f).GetRowCellValue(h, "id_sys"))).ToList)
+        Assert.Equal({d.A1, d.A2}, ids.OrderBy(Function(x) x))
+        Assert.Contains("2025/" & d.NumA2, Pdf(Sub() f.btnStampa.PerformClick()))
+    End Sub
+
+    ''' <summary>J45: Fatturato (invoice, credit note negated, debit note), Programma, Clienti
+    ''' Principale and Controllo Prezzi (the customer's list price beside the invoiced one).</summary>
+    <Fact>
+    Public Sub Fatturazione_QuattroRiepiloghi()
+        Dim d = m_Doc.Value
+        Dim f = Apri(Of frmStatiticaFatturazione)(Function() Ambiente.MDI.btnStatFatturazione)
+        Dim tipi = Righe(Vista(f), "Cliente", d.Ragione).ToDictionary(Function(x) x("Tipo").ToString)
+        Assert.Equal({75D, 91.5D}, {CDec(tipi("FAT")("Imponibile")), CDec(tipi("FAT")("Totale"))})
+        Assert.Equal({-10D, -12.2D}, {CDec(tipi("NTC")("Imponibile")), CDec(tipi("NTC")("Totale"))})
+        Assert.Equal({5D, 6.1D}, {CDec(tipi("NTD")("Imponibile")), CDec(tipi("NTD")("Totale"))})
+
+        Ambiente.Esegui(Sub() f.cmbTipoRiepilogo.EditValue = "Programma")
+        Dim r = Riga(Vista(f), "Cliente", d.Ragione)
+        Assert.Equal({6D, 12.5D, 75D}, {CDec(r("Quantita")), CDec(r("Prezzo")), CDec(r("Importo"))})
+        Ambiente.Esegui(Sub() f.cmbTipoRiepilogo.EditValue = "Clienti Principale")
+        Assert.Equal(75D, CDec(Riga(Vista(f), "ClientePrincipale", d.DescClp)("Importo")))
+        Ambiente.Esegui(Sub() f.cmbTipoRiepilogo.EditValue = "Controllo Prezzi")
+        r = Riga(Vista(f), "Codice", d.CodPn)
+        Assert.Equal({12.5D, 9.75D}, {CDec(r("Prezzo")), CDec(r("Listino"))})
+        Assert.Contains(d.CodPn, Pdf(Sub() f.btnStampa.PerformClick()))
+        Assert.Contains(d.CodPn, Xls(Sub() f.btnEsporta.PerformClick()))
+    End Sub
+
+#Region "Helpers: the user's steps"
+
+    ''' <summary>Clicks a ribbon button of frmMDI and returns the tab it opened (by form name).</summary>
+    Private Shared Function Apri(Of T As Form)(pulsante As Func(Of DevExpress.XtraBars.BarItem)) As T
+        Ambiente.Esegui(Sub() pulsante().PerformClick())
+        Dim f = Ambiente.Esegui(Function() Enumerable.Range(0, Ambiente.MDI.TabbedView.Documents.Count).
+                                    Select(Function(i) Ambiente.MDI.TabbedView.Documents(i).Form).OfType(Of T).FirstOrDefault)
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    ''' <summary>The rows the grid shows whose column has this value.</summary>
+    Private Shared Function Righe(v As GridView, campo As String, valore As Object) As List(Of DataRow)
+        Return Ambiente.Esegui(Function() Enumerable.Range(0, v.DataRowCount).Select(Function(h) v.GetDataRow(h)).
+                                   Where(Function(r) r(campo).ToString = valore.ToString).ToList)
+    End Function
+
+    Private Shared Function Riga(v As GridView, campo As String, valore As Object) As DataRow
+        Dim rr = Righe(v, campo, valore)
+        Assert.True(rr.Count = 1, campo & "=" & valore.ToString & ": " & rr.Count & " righe")
+        Return rr(0)
+    End Function
+
+    ''' <summary>Runs a button whose last step opens a file with Process.Start (refused under Mono
+    ''' after the file is written); a modal form it opens is answered by dialogo.</summary>
+    Private Shared Sub EseguiApre(azione As Action, Optional dialogo As Action(Of Form) = Nothing)
+        Try
+            Ambiente.EseguiConDialogo(azione, dialogo)
+        Catch ex As TargetInvocationException When TypeOf ex.InnerException Is Win32Exception
+        End Try
+    End Sub
+
+    ''' <summary>Stampa: the text of the PDF the button writes in temp\.</summary>
+    Private Shared Function Pdf(azione As Action) As String
+        Dim prima = Now.AddSeconds(-1)
+        EseguiApre(azione)
+        Dim cartella = Ambiente.Esegui(Function() m_Local_Dir_Temp).Replace("\", "/")
+        Dim f = New IO.DirectoryInfo(cartella).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= prima).OrderByDescending(Function(x) x.LastWriteTime).First
+        Return IO.File.ReadAllText(f.FullName, Text.Encoding.GetEncoding(1252))
+    End Function
+
+    ''' <summary>Esporta: the file saved where the save dialog is told.</summary>
+    Private Shared Function Xls(azione As Action) As String
+        Dim percorso = IO.Path.Combine(IO.Path.GetTempPath, Ambiente.Unico("statistica") & ".xls")
+        EseguiApre(azione, Sub(d)
+                               Dim nome = Controlli(d).OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                               nome.Text = percorso
+                               DirectCast(d.AcceptButton, Button).PerformClick()
+                           End Sub)
+        Return IO.File.ReadAllText(percorso)
+    End Function
+
+    Private Shared Function Griglia(f As Form) As DevExpress.XtraGrid.GridControl
+        Return Controlli(f).OfType(Of DevExpress.XtraGrid.GridControl).First
+    End Function
+
+    Private Shared Function Vista(f As Form) As GridView
+        Return DirectCast(Griglia(f).MainView, GridView)
+    End Function
+
+    Private Shared Function Controlli(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Controlli(x)))
+    End Function
+
+    ''' <summary>Answers a frmSceltaDati lookup with the row whose first column is id.</summary>
+    Private Shared Function Scegli(idRiga As Long) As Action(Of Form)
+        Return Sub(d)
+                   Dim v = DirectCast(Controlli(d).OfType(Of DevExpress.XtraGrid.GridControl).First.MainView, GridView)
+                   For h = 0 To v.DataRowCount - 1
+                       If CLng(v.GetDataRow(h)(0)) = idRiga Then v.FocusedRowHandle = h
+                   Next
+                   DirectCast(d, frmSceltaDati).btnSeleziona.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Filtri: the filter editor the button opens gets this condition.</summary>
+    Private Shared Sub Filtra(pulsante As DevExpress.XtraBars.BarItem, condizione As String)
+        Ambiente.EseguiConDialogo(Sub() pulsante.PerformClick(),
+                                  Sub(d)
+                                      Controlli(d).OfType(Of TextBox).First.Text = condizione
+                                      DirectCast(d.AcceptButton, Button).PerformClick()
+                                  End Sub)
+    End Sub
+
+    ''' <summary>A click (or double click) on the grid, on the focused row and column.</summary>
+    Private Shared Sub Clic(griglia As Control, Optional evento As String = "OnClick")
+        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {EventArgs.Empty})
+    End Sub
+
+#End Region
+
+End Class
