@@ -288,8 +288,9 @@ Public Class frmStatisticaLavorazioni2021
         '   Se la data è 0.0.00 fa vedere la stringa vuota  
         If e.Column.FieldName = "data_avamzamento" Then
             ' A zero MySQL date arrives as this literal text, because the column is built by
-            ' CONCAT and is not a date.
-            If e.Value = "0000-00-00 00:00:00" Then
+            ' CONCAT and is not a date. An undated step (NULL) arrives as DBNull, compared by its
+            ' empty text.
+            If e.Value.ToString = "0000-00-00 00:00:00" Then
                 e.DisplayText = ""
             End If
         End If

@@ -186,7 +186,6 @@ Public Class StatisticheTests
         clicPrezzo(d.A2)
         Assert.Equal(7.5D, CDec(Ambiente.Valore("SELECT listino FROM accettazioni WHERE id_sys=@p0", d.A2)))
         ' a price already set is not asked for
-        Ambiente.UltimiMessaggi()
         clicPrezzo(d.A1)
         Assert.Equal(12.5D, CDec(Ambiente.Valore("SELECT listino FROM accettazioni WHERE id_sys=@p0", d.A1)))
 
@@ -217,6 +216,202 @@ Public Class StatisticheTests
         Assert.Equal({12.5D, 9.75D}, {CDec(r("Prezzo")), CDec(r("Listino"))})
         Assert.Contains(d.CodPn, Pdf(Sub() f.btnStampa.PerformClick()))
         Assert.Contains(d.CodPn, Xls(Sub() f.btnEsporta.PerformClick()))
+    End Sub
+
+    ''' <summary>J46: the period's quantities per customer (main customer filter), Ritardi/Anticipi,
+    ''' print of the ticked or of all rows (repStatDelta), "Stampa e convalida" (statistica_convalida).</summary>
+    <Fact>
+    Public Sub Delta_QuantitaDelPeriodo_StampaEConvalida()
+        Dim d = m_Doc.Value
+        Dim f = Apri(Of frmStatisticaDelta)(Function() Ambiente.MDI.btnStatDelta)
+        ' as typed: the start date, then the end date (leaving the start date sets the end a week later)
+        Ambiente.EseguiConDialogo(Sub() f.btnClientePrincipaleRicerca.PerformClick(), Scegli(d.Clp))
+        Ambiente.Esegui(Sub()
+                            f.txtDataDal.Text = "01/03/2025"
+                            f.ActiveControl = f.txtDataAl
+                            f.txtDataAl.Text = "31/03/2025"
+                            f.btnFiltra.PerformClick()
+                        End Sub)
+        ' in: 10 + 4; in work: A1 10; out: 6 (B1); to the supplier: 4 (B2); Regresso 0 + 6 + 10 - 14 = 2,
+        ' Residuo 2 + 14 - 6 = 10; late: A1 (due 5/3, in work) 10
+        Dim r = Riga(Vista(f), "Codice", d.Cliente)
+        Assert.Equal({2D, 14D, 10D, 6D, 10D, 4D, 10D}, {"Regresso", "Entrata", "Lavorazione", "Uscita", "Residuo", "ContoTerzi", "RitardoAnticipo"}.Select(Function(c) CDec(r(c))))
+        Assert.Equal(1, Ambiente.Esegui(Function() Vista(f).DataRowCount))
+        ' early: A2, finished (4/3) after its due date (3/3)
+        Ambiente.Esegui(Sub()
+                            f.cmbTipo.SelectedIndex = 1
+                            f.btnFiltra.PerformClick()
+                        End Sub)
+        Assert.Equal(4D, CDec(Riga(Vista(f), "Codice", d.Cliente)("RitardoAnticipo")))
+
+        Dim stampa = Function(azione As Action, dialogo As Action(Of Form)) As String
+                         Ambiente.EseguiConDialogo(azione, dialogo)
+                         Return Ambiente.Esegui(Function()
+                                                    Dim v = Ambiente.MDI.MdiChildren.OfType(Of frmReportViewer).FirstOrDefault
+                                                    If v Is Nothing Then Return ""
+                                                    v.Close()
+                                                    Return String.Join(vbLf, v.mReport.GetLines())
+                                                End Function)
+                     End Function
+        Ambiente.UltimiMessaggi()
+        Assert.Equal("", stampa(Sub() f.btnStampaSelect.PerformClick(), Nothing))
+        Assert.Contains("non ci sono dati da stampare", Ambiente.UltimiMessaggi())
+        Ambiente.Esegui(Sub()
+                            f.ActiveControl = Griglia(f)
+                            Vista(f).SetRowCellValue(0, "Check", True)
+                        End Sub)
+        Dim testo = stampa(Sub() f.btnStampaSelect.PerformClick(), Nothing)
+        Assert.Contains("Titolo = Statistiche Delta - Anticipi", testo)
+        Assert.Contains(d.Cliente & " | " & d.Ragione & " | 2 | 14 | 10 | 6 | 10 | 4 | 4", testo)
+
+        Dim ultimo = CLng(Ambiente.Valore("SELECT IFNULL(MAX(id_sys), 0) FROM statistica_convalida"))
+        testo = stampa(Sub() f.btnStampaConvalida.PerformClick(), Sub(x) DirectCast(x, frmStatisticaDeltaConvalida).btnConvalida.PerformClick())
+        Assert.Contains("covalidata con successo", Ambiente.UltimiMessaggi())
+        Assert.Contains(d.Ragione, testo)
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM statistica_convalida WHERE id_sys>@p0 AND Data_Dal='2025-03-01' AND Data_Al='2025-03-31' AND Operatore=@p1",
+                                              ultimo, Ambiente.Esegui(Function() m_Login_Name))))
+        Assert.Contains(d.Ragione, stampa(Sub() f.btnStampaAll.PerformClick(), Nothing))
+        Assert.Contains(d.Ragione, Xls(Sub() f.btnEsporta.PerformClick()))
+    End Sub
+
+    ''' <summary>J48 and J54, filtered by year or dates and customer. J48 (frmStatiticaRitardiBelralio)
+    ''' counts per week the lines by lateness: working days from acceptance to end minus LT, bands
+    ''' up to 0 / 1 / 2-3 / more. J54 lists the process steps of the period.</summary>
+    <Fact>
+    Public Sub RitardiPerSettimana_EDettaglioAvanzamento_PerAnnoDateECliente()
+        Dim d = m_Doc.Value
+        Dim f = Apri(Of frmStatiticaRitardiBelralio)(Function() Ambiente.MDI.btnStatRitardiMS)
+        Ambiente.Esegui(Sub() f.txtAnno.Text = "2025")
+        Ambiente.EseguiConDialogo(Sub() f.btnClienteRicerca.PerformClick(), Scegli(d.Cliente))
+        Dim settimane = Function(quantita As Integer, tipoReport As Integer, attive As Integer)
+                            Return Ambiente.Esegui(Function()
+                                                       f.cmbTipoRepilogo.SelectedIndex = quantita
+                                                       f.cmbTipoReport.SelectedIndex = tipoReport
+                                                       f.cmbTipoLavorazioni.SelectedIndex = attive
+                                                       f.btnFiltra.PerformClick()
+                                                       Dim v = Vista(f)
+                                                       Return Enumerable.Range(0, v.DataRowCount).Select(Function(h) v.GetDataRow(h)).
+                                                           Where(Function(x) CDec(x("Range1")) + CDec(x("Range2")) + CDec(x("Range3")) + CDec(x("Range4")) <> 0).
+                                                           ToDictionary(Function(x) CInt(x("Settimana")), Function(x) String.Join(" ", {x("Range1"), x("Range2"), x("Range3"), x("Range4")}))
+                                                   End Function)
+                        End Function
+        ' week 10 is Mon 3 - Sun 9 March 2025 (week 1: Wed 1 - Sun 5 January). Finished lines: A1
+        ' Mon 3 - Fri 7 is 5 days - LT 3 = 2; A2 Tue 4 - Tue 4 is 1 - 3 = -2
+        Assert.Equal(New Dictionary(Of Integer, String) From {{10, "1 0 1 0"}}, settimane(0, 0, 0))
+        Assert.Equal(New Dictionary(Of Integer, String) From {{10, "4 0 10 0"}}, settimane(1, 0, 0))
+        Assert.Equal("03/03/2025 - 09/03/2025", Riga(Vista(f), "Settimana", 10)("Date"))
+        ' lines in work (A1, still open today) over the weeks they were open: week 10 to Sunday 9 is
+        ' 5 - 3 = 2, week 11 to Sunday 16 is 10 - 3 = 7, and so on to the year's last week
+        Dim aperte = settimane(0, 1, 1)
+        Assert.Equal({"0 0 1 0", "0 0 0 1"}, {aperte(10), aperte(11)})
+        Assert.Equal(Enumerable.Range(10, aperte.Count), aperte.Keys)
+        Assert.Contains("03/03/2025 - 09/03/2025", Pdf(Sub() f.btnStampa.PerformClick()))
+
+        ' J54: A1's two steps and A2's one in March 2025, none in April
+        Dim f2 = Apri(Of frmStatisticaLavorazioni2021)(Function() Ambiente.MDI.btnLavorazioni2021)
+        Ambiente.Esegui(Sub()
+                            f2.txtDataDal.Text = "01/03/2025"
+                            f2.txtDataAl.Text = "31/03/2025"
+                        End Sub)
+        Ambiente.EseguiConDialogo(Sub() f2.btnClientePrincipaleRicerca.PerformClick(), Scegli(d.Cliente))
+        Assert.Equal(3, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
+        Dim r = Riga(Vista(f2), "data_avamzamento", "2025-03-04 10:00")
+        Assert.Equal({"2025/" & d.NumA1, d.CodPn, "10", d.CodNor & " - Anodizzazione (rev. A)"}, {r("NumAccettazione"), r("CodicePN"), r("qnt_lavorata"), r("Normativa")})
+        Assert.Contains(d.CodNor, Xls(Sub() f2.btnEsporta.PerformClick()))
+        Ambiente.Esegui(Sub()
+                            f2.txtDataDal.Text = "01/04/2025"
+                            f2.txtDataAl.Text = "30/04/2025"
+                            f2.btnAggiorna.PerformClick()
+                        End Sub)
+        Assert.Equal(0, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
+    End Sub
+
+    ''' <summary>J51: the scrap rows; a double click opens frmSegnalazioneAnomalia: Salva e Stampa writes
+    ''' the check's texts, its SEG-ANO number and prints; Riattiva gives the scrap back to the
+    ''' acceptance; Elimina scarto zeroes it (the row leaves the list).</summary>
+    <Fact>
+    Public Sub NonConformita_SalvaEStampa_Riattiva_EliminaScarto()
+        Dim d = m_Doc.Value
+        Dim f = Apri(Of frmStatiticaNonConformita)(Function() Ambiente.MDI.btnStatNonConformità)
+        Dim r = Riga(Vista(f), "id_sys", d.Lc)
+        Assert.Equal({"3", d.NumA1.ToString, "Anodizzazione", d.Ragione}, {r("QuantitaScarto").ToString, r("NumeroAccettazione").ToString, r("Normativa"), r("Cliente")})
+        Dim scheda = Sub(azione As Action(Of frmSegnalazioneAnomalia))
+                         Ambiente.EseguiConDialogo(Sub()
+                                                       Dim v = Vista(f)
+                                                       v.FocusedRowHandle = Enumerable.Range(0, v.DataRowCount).First(Function(h) CLng(v.GetRowCellValue(h, "id_sys")) = d.Lc)
+                                                       Clic(Griglia(f), "OnDoubleClick")
+                                                   End Sub, Sub(x) azione(DirectCast(x, frmSegnalazioneAnomalia)))
+                     End Sub
+        Ambiente.UltimiMessaggi()
+        scheda(Sub(s)
+                   s.txtDescrizione.Text = "Ossidazione non uniforme"
+                   s.txtCausale.Text = "Bagno esausto"
+                   s.btnOk.PerformClick()
+                   s.txtCorrezione.Text = "Rilavorazione"
+                   s.txtAzione.Text = "Cambio bagno"
+                   s.btnOk.PerformClick()
+               End Sub)
+        Assert.Contains("inserita la Correzione", Ambiente.UltimiMessaggi())
+        Assert.Equal("Ossidazione non uniforme|Bagno esausto|Rilavorazione|Cambio bagno",
+                     Ambiente.Valore("SELECT CONCAT_WS('|', note, causa, correzione, azione) FROM lavorazione_controlli WHERE id_sys=@p0", d.Lc))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM progressivi WHERE tipo='SEG-ANO' AND id_rif=@p0", d.Lc)))
+        Dim stampa = Ambiente.Esegui(Function()
+                                         Dim v = Ambiente.MDI.MdiChildren.OfType(Of frmReportViewer).First
+                                         v.Close()
+                                         Return String.Join(vbLf, v.mReport.GetLines())
+                                     End Function)
+        Assert.Contains("Ossidazione non uniforme", stampa)
+        Assert.Contains(d.CodPn, stampa)
+
+        scheda(Sub(s) s.btnRiattiva.PerformClick())
+        Assert.Equal(13L, CLng(Ambiente.Valore("SELECT qnt_lavorata FROM accettazioni WHERE id_sys=@p0", d.A1)))
+        scheda(Sub(s) s.btnElimina.PerformClick())
+        Assert.Equal(0L, CLng(Ambiente.Valore("SELECT qnt_scarto FROM lavorazione_controlli WHERE id_sys=@p0", d.Lc)))
+        Assert.Empty(Righe(Vista(f), "id_sys", d.Lc))
+    End Sub
+
+    ''' <summary>J55: invoices and notes of the period; Esporta Dati reads the code map
+    ''' (temp\GALLERIX_Export_Tabelle.xlsx, here given the customer's, payment's and VAT's codes as the
+    ''' accountant keeps it in Excel) and fills a dated copy of temp\GALLERIX_Export_Fatture.xlsx.</summary>
+    <Fact>
+    Public Sub ExportFatture_FiltraEdEsportaInUnaCopiaDatata()
+        Dim d = m_Doc.Value
+        Dim f = Apri(Of frmExportFatture)(Function() Ambiente.MDI.btnExportFatture)
+        Ambiente.Esegui(Sub()
+                            f.txtDataDal.Text = "01/03/2025"
+                            f.txtDataAl.Text = "31/03/2025"
+                        End Sub)
+        Ambiente.EseguiConDialogo(Sub() f.btnClientePrincipaleRicerca.PerformClick(), Scegli(d.Cliente))
+        Dim tipi = Ambiente.Esegui(Function() Enumerable.Range(0, Vista(f).DataRowCount).Select(Function(h) Vista(f).GetDataRow(h)).ToDictionary(Function(x) x("Tipo").ToString))
+        Assert.Equal({"FAT", "NTC", "NTD"}, tipi.Keys.OrderBy(Function(x) x))
+        Assert.Equal({91.5D, -12.2D, 6.1D}, {"FAT", "NTC", "NTD"}.Select(Function(t) CDec(tipi(t)("Totale"))))
+
+        Dim cartella = Ambiente.Esegui(Function() m_Local_Dir_Temp).Replace("\", "/")
+        Dim codice = (d.Cliente Mod 90000) + 10000
+        Dim xl = CreateObject("Excel.Application")
+        Dim mappa = xl.Workbooks.Open(cartella & "GALLERIX_Export_Tabelle.xlsx")
+        For Each voce In {({1, codice, d.Ragione, d.Cliente}), ({5, "RB", "Ricevuta bancaria", d.Pag}), ({7, "I22", "Iva 22%", d.Iva})}
+            mappa.Worksheets(voce(0)).Range("A2").Value = voce(1)
+            mappa.Worksheets(voce(0)).Range("B2").Value = voce(2)
+            mappa.Worksheets(voce(0)).Range("C2").Value = voce(3)
+        Next
+        mappa.Save()
+        xl.Quit()
+
+        Dim copia = cartella & "GALLERIX_Export_Fatture_" & Today.Day & "_" & Today.Month & "_" & Today.Year & ".xlsx"
+        EseguiApre(Sub() f.btnEsportaExcel.PerformClick())
+        xl = CreateObject("Excel.Application")
+        Dim foglio = xl.Workbooks.Open(copia).Worksheets("Data")
+        Dim esportate As New List(Of String)
+        For n = 7 To foglio.UsedRange.Rows.Count
+            esportate.Add(String.Join("|", {"A", "C", "D", "E", "H", "K", "S", "AG", "DE", "DG", "DH", "DI"}.Select(Function(c) CStr(foglio.Range(c & n).Value))))
+        Next
+        xl.Quit()
+        ' invoice 91.50 + bolli 2 on two lines (the stamp's own), credit note 12.20 (S), debit note 6.10
+        Assert.Equal({$"1|1|{codice}|{d.NumFat}|CA|93.5|A|RB|FA020010|H|91.5|I22",
+                      $"1|1|{codice}|{d.NumFat}|CA|93.5|A|RB|FC040010|H|2|EG",
+                      $"2|2|{codice}|{d.NumFat}C|CB|12.2|A|RB|FA020010|S|12.2|I22",
+                      $"3|1|{codice}|{d.NumFat}D|CC|6.1|A|RB|FA020010|H|6.1|I22"}, esportate)
     End Sub
 
 #Region "Helpers: the user's steps"
