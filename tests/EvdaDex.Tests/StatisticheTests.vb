@@ -418,9 +418,12 @@ Public Class StatisticheTests
 
     ''' <summary>Clicks a ribbon button of frmMDI and returns the tab it opened (by form name).</summary>
     Private Shared Function Apri(Of T As Form)(pulsante As Func(Of DevExpress.XtraBars.BarItem)) As T
+        Dim scheda = Function() Enumerable.Range(0, Ambiente.MDI.TabbedView.Documents.Count).
+                                    Select(Function(i) Ambiente.MDI.TabbedView.Documents(i).Form).OfType(Of T).FirstOrDefault
+        ' a tab left open (by another test) is closed first, so the form loads the documents anew
+        Ambiente.Esegui(Sub() scheda()?.Close())
         Ambiente.Esegui(Sub() pulsante().PerformClick())
-        Dim f = Ambiente.Esegui(Function() Enumerable.Range(0, Ambiente.MDI.TabbedView.Documents.Count).
-                                    Select(Function(i) Ambiente.MDI.TabbedView.Documents(i).Form).OfType(Of T).FirstOrDefault)
+        Dim f = Ambiente.Esegui(scheda)
         Assert.NotNull(f)
         Return f
     End Function
