@@ -3551,8 +3551,8 @@ Module mdlDatabase
 
         sqlData = Nothing
 
-        'Restituzione progressivo
-        Return Today.Year.ToString & "/" & (intProgressivo + 1).ToString
+        'Restituzione progressivo (the number just stored: getProgressivoByTipo already gave MAX + 1)
+        Return Today.Year.ToString & "/" & intProgressivo.ToString
 
     End Function
 

@@ -26,8 +26,9 @@ Public Class StatisticheTests
     ''' <summary>A1: 10 pieces of the PN (LT 3) received Mon 3/3/2025, due 5/3, in work (L), finished
     ''' Fri 7/3, price 12.50, paint managed; 6 shipped on DDT B1 (10/3), invoiced (FAT 12/3, bolli 2).
     ''' A2: 4 pieces received Tue 4/3, due 3/3, finished 4/3 (F), price 0; sent to the supplier for
-    ''' the external standard on DDT B2 (6/3). Credit note 10 + 2.20, debit note 5 + 1.10. Offer: 2 + 3
-    ''' pieces at 10. Check with 3 scrapped pieces on A1's process. Customer price of the PN: 9.75.</summary>
+    ''' the external standard on DDT B2 (6/3), its second step not done yet. Credit note 10 + 2.20,
+    ''' debit note 5 + 1.10. Offer: 2 + 3 pieces at 10. Check with 3 scrapped pieces on A1's process.
+    ''' Customer price of the PN: 9.75.</summary>
     Private Shared Function Inserisci() As Documenti
         Ambiente.Avvia()
         Dim d As New Documenti
@@ -59,6 +60,7 @@ Public Class StatisticheTests
         d.L1 = Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-04', '10:00', 10, 1, 'C')", d.A1, d.Nor)
         Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 2, @p1, '2025-03-05', '11:00', 10, 1, 'C')", d.A1, d.NorVernice)
         Dim l3 = Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-05', '09:00', 4, 1, 'C')", d.A2, d.Nor)
+        Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, stato) VALUES (@p0, 2, @p1, '')", d.A2, d.Nor)
         d.Lc = Id("INSERT INTO lavorazione_controlli (id_lav, qnt_scarto, data) VALUES (@p0, 3, '2025-03-05')", d.L1)
         Dim fat = Id("INSERT INTO fatture (Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta, bolli) VALUES (@p0, @p1, '2025-03-12', @p2, @p3, @p4, 75, 16.5, 2)", Today.Year, d.NumFat, d.Cliente, d.Pag, d.Iva)
         Dim b1 = Id("INSERT INTO bolle (Anno, Numero, Data, Id_cli, Id_for, Id_spe) VALUES (2025, @p0, '2025-03-10', @p1, 0, @p2)", d.NumA1, d.Cliente, spe)
@@ -307,14 +309,15 @@ Public Class StatisticheTests
         Assert.Equal(Enumerable.Range(10, aperte.Count), aperte.Keys)
         Assert.Contains("03/03/2025 - 09/03/2025", Pdf(Sub() f.btnStampa.PerformClick()))
 
-        ' J54: A1's two steps and A2's one in March 2025, none in April
+        ' J54: A1's two steps and A2's one in March 2025; A2's step not done yet (no date) shows in
+        ' any period from its acceptance's year on
         Dim f2 = Apri(Of frmStatisticaLavorazioni2021)(Function() Ambiente.MDI.btnLavorazioni2021)
         Ambiente.Esegui(Sub()
                             f2.txtDataDal.Text = "01/03/2025"
                             f2.txtDataAl.Text = "31/03/2025"
                         End Sub)
         Ambiente.EseguiConDialogo(Sub() f2.btnClientePrincipaleRicerca.PerformClick(), Scegli(d.Cliente))
-        Assert.Equal(3, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
+        Assert.Equal(4, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
         Dim r = Riga(Vista(f2), "data_avamzamento", "2025-03-04 10:00")
         Assert.Equal({"2025/" & d.NumA1, d.CodPn, "10", d.CodNor & " - Anodizzazione (rev. A)"}, {r("NumAccettazione"), r("CodicePN"), r("qnt_lavorata"), r("Normativa")})
         Assert.Contains(d.CodNor, Xls(Sub() f2.btnEsporta.PerformClick()))
@@ -323,7 +326,8 @@ Public Class StatisticheTests
                             f2.txtDataAl.Text = "30/04/2025"
                             f2.btnAggiorna.PerformClick()
                         End Sub)
-        Assert.Equal(0, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
+        Assert.Equal("2025/" & d.NumA2, Riga(Vista(f2), "data_avamzamento", DBNull.Value)("NumAccettazione"))
+        Assert.Equal(1, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
     End Sub
 
     ''' <summary>J51: the scrap rows; a double click opens frmSegnalazioneAnomalia: Salva e Stampa writes
@@ -343,6 +347,7 @@ Public Class StatisticheTests
                                                    End Sub, Sub(x) azione(DirectCast(x, frmSegnalazioneAnomalia)))
                      End Sub
         Ambiente.UltimiMessaggi()
+        Dim progressivo = ""
         scheda(Sub(s)
                    s.txtDescrizione.Text = "Ossidazione non uniforme"
                    s.txtCausale.Text = "Bagno esausto"
@@ -350,16 +355,19 @@ Public Class StatisticheTests
                    s.txtCorrezione.Text = "Rilavorazione"
                    s.txtAzione.Text = "Cambio bagno"
                    s.btnOk.PerformClick()
+                   progressivo = s.txtProgressivo.Text
                End Sub)
         Assert.Contains("inserita la Correzione", Ambiente.UltimiMessaggi())
         Assert.Equal("Ossidazione non uniforme|Bagno esausto|Rilavorazione|Cambio bagno",
                      Ambiente.Valore("SELECT CONCAT_WS('|', note, causa, correzione, azione) FROM lavorazione_controlli WHERE id_sys=@p0", d.Lc))
-        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM progressivi WHERE tipo='SEG-ANO' AND id_rif=@p0", d.Lc)))
+        ' the number shown is the one stored (and printed)
+        Assert.Equal(progressivo, Ambiente.Valore("SELECT CONCAT(anno, '/', numero) FROM progressivi WHERE tipo='SEG-ANO' AND id_rif=@p0", d.Lc))
         Dim stampa = Ambiente.Esegui(Function()
                                          Dim v = Ambiente.MDI.MdiChildren.OfType(Of frmReportViewer).First
                                          v.Close()
                                          Return String.Join(vbLf, v.mReport.GetLines())
                                      End Function)
+        Assert.Contains(progressivo & " | 05/03/2025 | " & d.Ragione, stampa)
         Assert.Contains("Ossidazione non uniforme", stampa)
         Assert.Contains(d.CodPn, stampa)
 
