@@ -6,10 +6,10 @@ ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
 dotnet build tests/EvdaDex.Tests/EvdaDex.Tests.vbproj -nologo -v q
 bash db/start-db.sh
-RUNNER="$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -name xunit.console.exe | head -1)"
 cd tests/EvdaDex.Tests/bin/Debug
-# the runner is the entry assembly: copied beside EvdaDex.exe, the program's own folder
-# (My.Application.Info.DirectoryPath: report\, temp\) is this one
-cp -u "$(dirname "$RUNNER")"/*.exe "$(dirname "$RUNNER")"/*.dll "$(dirname "$RUNNER")"/*.config .
+# The runner sits beside the program: the program's folders (temp, report, download...) are made
+# where the entry assembly is, as when EvdaDex.exe runs.
+R=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48
+cp $R/*.exe $R/*.dll $R/*.config .
 export MONO_IOMAP=all
 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe EvdaDex.Tests.dll -parallel none -noappdomain -noshadow "$@"

@@ -368,8 +368,7 @@ Public Class StatisticheTests
                                          Return String.Join(vbLf, v.mReport.GetLines())
                                      End Function)
         Assert.Contains(progressivo & " | 05/03/2025 | " & d.Ragione, stampa)
-        Assert.Contains("Ossidazione non uniforme", stampa)
-        Assert.Contains(d.CodPn, stampa)
+        Assert.Contains(d.CodPn & " | Flangia | Anodizzazione | 3 |  | Bagno esausto | Rilavorazione | Cambio bagno", stampa)
 
         scheda(Sub(s) s.btnRiattiva.PerformClick())
         Assert.Equal(13L, CLng(Ambiente.Valore("SELECT qnt_lavorata FROM accettazioni WHERE id_sys=@p0", d.A1)))
