@@ -45,7 +45,10 @@ Public Class StatisticheTests
         Dim prg = Id("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG "))
         Dim tpt = Id("INSERT INTO tipo_parti (Descrizione) VALUES (@p0)", Ambiente.Unico("TPT "))
         d.Pn = Id("INSERT INTO partnumber (Codice, Descrizione, Lead_Time, Id_Tpa, Id_Pro, Id_Clp, Materiale) VALUES (@p0, 'Flangia', 3, @p1, @p2, @p3, 'AL')", d.CodPn, tpt, prg, d.Clp)
-        Dim grp = Id("INSERT INTO normative_gruppi (Descrizione, Sigla) VALUES (@p0, 'GS')", Ambiente.Unico("GRUPPO "))
+        Dim grp As Long
+        Do ' not one of the paint groups J40 selects
+            grp = Id("INSERT INTO normative_gruppi (Descrizione, Sigla) VALUES (@p0, 'GS')", Ambiente.Unico("GRUPPO "))
+        Loop While {24, 25, 30, 98, 128}.Contains(grp)
         d.Fornitore = Id("INSERT INTO fornitori (Ragione) VALUES (@p0)", d.DescFor)
         d.Nor = Id("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla, Id_Ngr, Lavorazione_Esterna, Id_For) VALUES (@p0, 'Anodizzazione', 'A', 'AN', @p1, 1, @p2)", d.CodNor, grp, d.Fornitore)
         ' group 24 is one of the paint groups J40 selects
