@@ -53,6 +53,7 @@ Public Class frmTabCollaudatori
         sqlDb.sqlSetField("User", txtUser.Text, clsSqlDB.sqlTipoDati.Testo)
         sqlDb.sqlSetField("Password", txtPassword.Text, clsSqlDB.sqlTipoDati.Testo)
         sqlDb.sqlSetField("Badge", txtBadge.Text, clsSqlDB.sqlTipoDati.Testo)
+        sqlDb.sqlSetField("Timbro", txtTimbro.Text, clsSqlDB.sqlTipoDati.Testo)
         sqlDb.sqlSetField("Profilo", "C", clsSqlDB.sqlTipoDati.Testo)
         sqlDb.sqlSetField("Flag", "A", clsSqlDB.sqlTipoDati.Testo)
         If txtId_sys.Text = String.Empty Then

@@ -220,6 +220,7 @@ Public Class frmTabDati
             Case "CCA_MAG" : If recordDeactivate(connDB, "materiali_documenti_causali", "id_sys", txtId_sys.Text, True) Then btnNuovo_ItemClick(Nothing, Nothing)
             Case "CSC_MAG" : If recordDeactivate(connDB, "materiali_documenti_causali", "id_sys", txtId_sys.Text, True) Then btnNuovo_ItemClick(Nothing, Nothing)
             Case "DEP_MAG" : If recordDeactivate(connDB, "materiali_depositi", "id_sys", txtId_sys.Text, True) Then btnNuovo_ItemClick(Nothing, Nothing)
+            Case "RLA" : If recordDeactivate(connDB, "reparti_lavorazione", "id_sys", txtId_sys.Text, True) Then btnNuovo_ItemClick(Nothing, Nothing)
         End Select
 
     End Sub

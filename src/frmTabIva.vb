@@ -103,6 +103,10 @@ Public Class frmTabIva
         End With
     End Sub
 
+    Private Sub btnStampa_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnStampa.ItemClick
+        Call ReportTabIva()
+    End Sub
+
     Private Sub btnElimina_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnElimina.ItemClick
         If recordDeactivate(connDB, "codice_iva", "id_sys", Me.txtId_sys.Text, True) Then
             ' Clearing the id here means a later save inserts a new record.
