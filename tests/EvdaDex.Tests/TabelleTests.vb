@@ -73,6 +73,16 @@ Public Class TabelleTests
         GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>The lines of the open report tab of that name, which is then closed (Nothing when none is open).</summary>
+    Private Shared Function Report(nome As String) As String
+        Dim r = DirectCast(Ambiente.Scheda(nome), frmReportViewer)
+        If r Is Nothing Then Return Nothing
+        Return Ambiente.Esegui(Function()
+                                   r.Close()
+                                   Return String.Join(vbLf, r.mReport.GetLines)
+                               End Function)
+    End Function
+
     ''' <summary>In frmSceltaDati: picks the row whose column holds the value (Seleziona).</summary>
     Private Shared Sub Scegli(f As Form, colonna As String, valore As Object)
         If Fuoco(f, colonna, valore) Then DirectCast(f, frmSceltaDati).btnSeleziona.PerformClick() Else f.Close()
@@ -172,20 +182,13 @@ Public Class TabelleTests
         Assert.Equal("22.00", Ambiente.Valore("SELECT Aliquota FROM codice_iva WHERE Descrizione=@p0", descr).ToString.Replace(",", "."))
         Assert.NotEqual("", Ambiente.Valore("SELECT Codice FROM codice_iva WHERE Descrizione=@p0", descr))
 
-        ' Stampa of the list and of the editor: the Iva report tab with the new code
-        Dim report = Function()
-                         Dim r = Ambiente.Scheda("Report Iva")
-                         Ambiente.Esegui(Sub() r.Close())
-                         Return Ambiente.Esegui(Function() String.Join(vbLf, DirectCast(r, frmReportViewer).mReport.GetLines))
-                     End Function
-        If Ambiente.Scheda("Report Iva") IsNot Nothing Then report()
-        Ambiente.Esegui(Sub() sg.btnStampa.PerformClick())
-        Assert.Contains(descr, report())
+        ' Stampa of the editor: the Iva report tab with the new code
+        Report("Report Iva")
         Editor(sg, Sub(f)
                        DirectCast(f, frmTabIva).btnStampa.PerformClick()
                        f.Close()
                    End Sub, "Descrizione", descr)
-        Assert.Contains(descr, report())
+        Assert.Contains(descr, Report("Report Iva"))
 
         Editor(sg, Sub(f)
                        DirectCast(f, frmTabIva).btnElimina.PerformClick()
@@ -271,12 +274,28 @@ Public Class TabelleTests
     End Sub
 
     <Fact>
-    Public Sub ListaRicerca_EsportaXlsEStampaPdf()
+    Public Sub ListaRicerca_StampaEdEsporta()
+        ' the lists with a report of their own: Comuni, Iva, Categorie Partnumber
+        Dim valore = Ambiente.Unico("R")
+        For Each r In {("btnTabComuni", "Report Comuni", "Tabella Comuni", "INSERT INTO tab_comuni (Comune) VALUES (@p0)"),
+                       ("btnTabIva", "Report Iva", "Tabella Iva", "INSERT INTO codice_iva (Descrizione) VALUES (@p0)"),
+                       ("btnTabCatPartnumber", "Report Categoria Partnumber", "Tabella Categorie Partnumber", "INSERT INTO categorie_partnumber (Descrizione) VALUES (@p0)")}
+            Ambiente.Valore(r.Item4, valore)
+            Report(r.Item2)
+            Dim lista = DirectCast(Apri(r.Item1), frmAnaRicercaDati)
+            Ambiente.Esegui(Sub() lista.btnStampa.PerformClick())
+            Dim righe = Report(r.Item2)
+            Assert.StartsWith(r.Item3, righe)
+            Assert.Contains(valore, righe)
+        Next
+
+        ' the others: the grid as PDF in temp\ and as .xls where the user saves it; Tutti reloads without LIMIT
         Dim descr = Ambiente.Unico("PRG")
         Ambiente.Valore("INSERT INTO programmi (Descrizione) VALUES (@p0)", descr)
         Dim sg = DirectCast(Apri("btnTabProgrammi"), frmAnaRicercaDati)
         Ambiente.Esegui(Sub() sg.btnTutti.PerformClick())
         Assert.True(InLista(sg, "Descrizione", descr))
+        Assert.StartsWith("N° Record: ", Ambiente.Esegui(Function() sg.lblRecordCount.Text))
         Ambiente.Esegui(Sub() sg.btnTutti.PerformClick())
 
         Dim xls = Path.Combine(Path.GetTempPath, descr & ".xls")
@@ -417,9 +436,14 @@ Public Class TabelleTests
             Dim idNor = Ambiente.Valore("INSERT INTO normative (Codice, Sigla) VALUES (@p0, @p1); SELECT LAST_INSERT_ID()", cod, cod & n.Item1)
             Ambiente.Valore("INSERT INTO lavorazioni (id_acc, id_nor, stato, posizione) VALUES (@p0, @p1, @p2, @p3)", idAcc, idNor, n.Item2, n.Item3)
         Next
-        Ambiente.Esegui(Sub() Clic("btnSincSigleNormative"))
-        Assert.Equal(cod & "A-" & cod & "B-|" & cod & "B-", Ambiente.Valore("SELECT CONCAT(sigle_nor_acc, '|', sigle_nor_acc_residue) FROM accettazioni WHERE id_sys=@p0", idAcc))
-        Assert.Contains("successo", Ambiente.UltimiMessaggi())
+        Try
+            Ambiente.Esegui(Sub() Clic("btnSincSigleNormative"))
+            Assert.Equal(cod & "A-" & cod & "B-|" & cod & "B-", Ambiente.Valore("SELECT CONCAT(sigle_nor_acc, '|', sigle_nor_acc_residue) FROM accettazioni WHERE id_sys=@p0", idAcc))
+            Assert.Contains("successo", Ambiente.UltimiMessaggi())
+        Finally
+            ' the bare acceptance goes again: other lists read every acceptance and its steps
+            Ambiente.Valore("DELETE FROM lavorazioni WHERE id_acc=@p0; DELETE FROM accettazioni WHERE id_sys=@p0", idAcc)
+        End Try
     End Sub
 
     <Fact>
