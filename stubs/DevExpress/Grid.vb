@@ -156,6 +156,12 @@ Namespace DevExpress.XtraGrid
             End If
             Return MyBase.ProcessDialogKey(keyData)
         End Function
+
+        ''' <summary>Mono's own KeyDown handling also moves down on Enter: there it stays.</summary>
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyCode = Keys.Enter AndAlso Not IsCurrentCellInEditMode Then Return True
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
     End Class
 
     Public Class GridSummaryItem
