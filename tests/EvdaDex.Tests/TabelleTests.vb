@@ -131,17 +131,22 @@ Public Class TabelleTests
                        c.btnSalva.PerformClick()
                    End Sub)
         Assert.Contains("Nome", messaggio)
+        Dim aggiunta = ""
         Assert.Equal("C|M1|B1|/timbri/" & nome & ".png", Ambiente.Valore("SELECT CONCAT(Profilo,'|',Matricola,'|',Badge,'|',Timbro) FROM utenti WHERE Nome=@p0", nome))
 
         Editor(sg, Sub(f)
                        Dim c = DirectCast(f, frmTabCollaudatori)
                        Ambiente.Dialogo = Sub(s) Scegli(s, "Codice", nome)
                        c.btnAddNormativa.PerformClick()
+                       aggiunta = Convert.ToString(Vista(c).GetRowCellValue(0, "id_nor"))
+                       Vista(c).SelectRow(0)
+                       c.btnDeleteNormativa.PerformClick()
                        c.btnElimina.PerformClick()
                        c.Close()
                    End Sub, "Nome", nome)
         Dim idUsr = Ambiente.Valore("SELECT id_sys FROM utenti WHERE Nome=@p0", nome)
-        Assert.Equal(idNor.ToString, Ambiente.Valore("SELECT id_nor FROM autorizzazioni_collaudatori WHERE id_usr=@p0", idUsr).ToString)
+        Assert.Equal(idNor.ToString, aggiunta)
+        Assert.Null(Ambiente.Valore("SELECT id_nor FROM autorizzazioni_collaudatori WHERE id_usr=@p0", idUsr))
         Assert.Equal("D", Ambiente.Valore("SELECT Flag FROM utenti WHERE id_sys=@p0", idUsr))
         Assert.False(InLista(sg, "Nome", nome))
     End Sub
