@@ -280,21 +280,7 @@ Public Class TabelleTests
 
     <Fact>
     Public Sub ListaRicerca_StampaEdEsporta()
-        ' the lists with a report of their own: Comuni, Iva, Categorie Partnumber
-        Dim valore = Ambiente.Unico("R")
-        For Each r In {("btnTabComuni", "Report Comuni", "Tabella Comuni", "INSERT INTO tab_comuni (Comune) VALUES (@p0)"),
-                       ("btnTabIva", "Report Iva", "Tabella Iva", "INSERT INTO codice_iva (Descrizione) VALUES (@p0)"),
-                       ("btnTabCatPartnumber", "Report Categoria Partnumber", "Tabella Categorie Partnumber", "INSERT INTO categorie_partnumber (Descrizione) VALUES (@p0)")}
-            Ambiente.Valore(r.Item4, valore)
-            Report(r.Item2)
-            Dim lista = DirectCast(Apri(r.Item1), frmAnaRicercaDati)
-            Ambiente.Esegui(Sub() lista.btnStampa.PerformClick())
-            Dim righe = Report(r.Item2)
-            Assert.StartsWith(r.Item3, righe)
-            Assert.Contains(valore, righe)
-        Next
-
-        ' the others: the grid as PDF in temp\ and as .xls where the user saves it; Tutti reloads without LIMIT
+        ' the lists without a report of their own (those are in ReportTests): the grid as PDF in temp\ and as .xls where the user saves it; Tutti reloads without LIMIT
         Dim descr = Ambiente.Unico("PRG")
         Ambiente.Valore("INSERT INTO programmi (Descrizione) VALUES (@p0)", descr)
         Dim sg = DirectCast(Apri("btnTabProgrammi"), frmAnaRicercaDati)
