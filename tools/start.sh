@@ -15,5 +15,6 @@ export MONO_IOMAP=all
 if [ -n "$DISPLAY" ]; then
   exec mono EvdaDex.exe
 else
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" mono EvdaDex.exe
+  # a window manager (openbox, when installed) gives the forms their Activated events
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" sh -c '(command -v openbox >/dev/null && openbox &) ; mono EvdaDex.exe'
 fi
