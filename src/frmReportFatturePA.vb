@@ -44,11 +44,11 @@ Public Class frmReportFatturePA
     Private m_gestione_fatture_acquisti As Boolean = True
     Private m_gestione_fatture_conservazione As Boolean = True
 
-    Private m_ws_fattura_licenza As String = "https://www.invoice-gateway.example/api/getLicense"
-    Private m_ws_fattura_invio As String = "https://www.invoice-gateway.example/api/SendInvoice"
-    Private m_ws_fattura_ricezione As String = "https://www.invoice-gateway.example/api/getRecevingInvoice"
-    Private m_ws_fattura_stati As String = "https://www.invoice-gateway.example/api/getStato"
-    Private m_ws_fattura_notifiche As String = "https://www.invoice-gateway.example/api/getInvoiceNotification"
+    Private m_ws_fattura_licenza As String = My.Settings.SdiWebService & "/api/getLicense"
+    Private m_ws_fattura_invio As String = My.Settings.SdiWebService & "/api/SendInvoice"
+    Private m_ws_fattura_ricezione As String = My.Settings.SdiWebService & "/api/getRecevingInvoice"
+    Private m_ws_fattura_stati As String = My.Settings.SdiWebService & "/api/getStato"
+    Private m_ws_fattura_notifiche As String = My.Settings.SdiWebService & "/api/getInvoiceNotification"
 
     ''' <summary>
     ''' Sent as a Bearer token on every request by SendComunication.
@@ -81,7 +81,7 @@ Public Class frmReportFatturePA
             cmbStato.Enabled = False
         End If
 
-        If m_gestione_fatture_vendite = False Then
+        If m_gestione_fatture_acquisti = False Then
             btnFattureAcquisto.Enabled = False
         End If
 
@@ -379,7 +379,7 @@ Public Class frmReportFatturePA
 
         On Error Resume Next
 
-        Dim sSite As String = "https://www.invoice-gateway.example/dashlogin.aspx"
+        Dim sSite As String = My.Settings.SdiWebService & "/dashlogin.aspx"
 
         System.Diagnostics.Process.Start(sSite)
 
@@ -423,7 +423,7 @@ Public Class frmReportFatturePA
     End Sub
 
     Private Sub btnSincronizza_Click(sender As Object, e As EventArgs) Handles btnSincronizza.Click
-
+        sdiSicnronizzaFattureVendite()
     End Sub
 
     Private Function sdiSicnronizzaFattureVendite()

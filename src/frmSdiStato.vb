@@ -41,10 +41,10 @@ Public Class frmSdiStato
         ' message is shown.
         On Error Resume Next
 
-        Call getRecord("Documenti", "id_sys", m_FatturaID, "sdi_stato", tmpSdiStato)
+        Call getRecord(If(m_tipo = "FV", "fatture", "note_cd"), "id_sys", m_FatturaID, "sdi_stato", tmpSdiStato)
         Select Case tmpSdiStato
             '' --> FI da inviare, FC consegnata al sdi, FA consegnata al cliente, FS rifiutata
-            Case " FI"
+            Case "FI"
                 PicStatoFattura.BackgroundImage = My.Resources.sdi_da_inviare_large
                 lblText.Text = "Fattura da inviare al sistema SDI!"
             Case "FC"

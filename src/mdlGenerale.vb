@@ -78,6 +78,7 @@ Module mdlGenerale
         oTableAzienda.Columns.Add("Provincia")
         oTableAzienda.Columns.Add("CodiceDestinatario")
         oTableAzienda.Columns.Add("Pec")
+        oTableAzienda.Columns.Add("Email")
         ' Values follow the column order added above.
         oTableAzienda.Rows.Add("ESEMPIO S.R.L.", "00000000000", "00000000000", "VIA ESEMPIO ", "00000", "ESEMPIO", "XX", "0000000", "amministrazione@azienda.example")
 

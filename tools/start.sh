@@ -5,11 +5,19 @@ set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
 dotnet build src/EvdaDex.vbproj -nologo -v q
+dotnet build stubs/InvoiceGateway/InvoiceGateway.vbproj -nologo -v q
 bash db/start-db.sh
+# the e-invoice service stand-in on 127.0.0.1:8755; the program's SdiWebService setting points at it
+if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
+  mono stubs/InvoiceGateway/bin/Debug/InvoiceGateway.exe 8755 "$ROOT/run/invoice-gateway" >/dev/null 2>&1 &
+  GATEWAY=$!
+  trap 'kill $GATEWAY' EXIT
+fi
 cd src/bin/Debug
+sed -i 's#https://www.invoice-gateway.example#http://127.0.0.1:8755#' EvdaDex.exe.config
 export MONO_IOMAP=all
 if [ -n "$DISPLAY" ]; then
-  exec mono EvdaDex.exe
+  mono EvdaDex.exe
 else
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" mono EvdaDex.exe
+  xvfb-run -a -s "-screen 0 1280x1024x24" mono EvdaDex.exe
 fi

@@ -5,7 +5,15 @@ set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
 dotnet build tests/EvdaDex.Tests/EvdaDex.Tests.vbproj -nologo -v q
+dotnet build stubs/InvoiceGateway/InvoiceGateway.vbproj -nologo -v q
 bash db/start-db.sh
+# the e-invoice service stand-in on 127.0.0.1:8755 (the tests point SdiWebService at it)
+if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
+  mono stubs/InvoiceGateway/bin/Debug/InvoiceGateway.exe 8755 "$ROOT/run/invoice-gateway" >/dev/null 2>&1 &
+  GATEWAY=$!
+  trap 'kill $GATEWAY' EXIT
+  sleep 1
+fi
 RUNNER="$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -name xunit.console.exe | head -1)"
 cd tests/EvdaDex.Tests/bin/Debug
 export MONO_IOMAP=all
