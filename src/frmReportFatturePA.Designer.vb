@@ -426,7 +426,7 @@ Partial Class frmReportFatturePA
         Me.cmbAnno.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbAnno.Font = New System.Drawing.Font("Verdana", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbAnno.FormattingEnabled = True
-        Me.cmbAnno.Items.AddRange(New Object() {"2025", "2024", "2023", "2022", "2021", "2020", "2019"})
+        Me.cmbAnno.Items.AddRange(New Object() {"2026", "2025", "2024", "2023", "2022", "2021", "2020", "2019"})
         Me.cmbAnno.Location = New System.Drawing.Point(568, 54)
         Me.cmbAnno.Name = "cmbAnno"
         Me.cmbAnno.Size = New System.Drawing.Size(95, 31)

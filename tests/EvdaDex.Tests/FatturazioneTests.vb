@@ -36,9 +36,10 @@ Public Class FatturazioneTests
     End Function
 
     ''' <summary>Answers a frmSceltaDati dialog: the rows whose column equals the value (all rows when
-    ''' value is Nothing) are selected and Seleziona is clicked.</summary>
-    Private Function Scegli(colonna As String, valore As Object) As Action(Of Form)
+    ''' value is Nothing) are selected and Seleziona is clicked; poi answers the next dialog.</summary>
+    Private Function Scegli(colonna As String, valore As Object, Optional poi As Action(Of Form) = Nothing) As Action(Of Form)
         Return Sub(f)
+                   Ambiente.Dialogo = poi
                    Dim g = Griglia(f)
                    For h = 0 To g.RowCount - 1
                        If valore Is Nothing OrElse g.GetRowCellValue(h, colonna).ToString = valore.ToString Then
@@ -94,6 +95,97 @@ Public Class FatturazioneTests
             Assert.Contains("FLANGIA", Ambiente.Esegui(Function() r.txtDocumento.Text))
             Ambiente.Esegui(Sub() r.Close())
         Next
+    End Sub
+
+    <Fact>
+    Public Sub J12_DDTDaFatturare_ElencaLeRigheSpediteNonFatturate()
+        Dim idCli = NuovoCliente()
+        Spedisci(idCli)
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnDDTdaFatturare.PerformClick())
+        Dim g = Griglia(Ambiente.Scheda("DDT da Fatturare"))
+        Dim righe = Ambiente.Esegui(Function() Enumerable.Range(0, g.RowCount).Where(Function(h) CLng(g.GetRowCellValue(h, "Codice")) = idCli).Select(Function(h) g.GetRowCellValue(h, "Quantita").ToString).ToList)
+        Assert.Equal({"6", "10"}, righe)
+    End Sub
+
+    ''' <summary>The FatturaPA file that CreaFattura wrote for a document number (suffix C, D or SP).</summary>
+    Private Function FileXml(numero As Object, Optional suffisso As String = "") As XDocument
+        Dim sCartella = Ambiente.Esegui(Function() m_Local_Dir_Fatture_Pa).Replace("\", "/")
+        Return XDocument.Load(Path.Combine(sCartella, "IT00000000000_" & CInt(numero).ToString("0000") & suffisso & ".xml"))
+    End Function
+
+    Private Function Voce(x As XDocument, nome As String) As String
+        Return String.Join("|", x.Descendants(nome).Select(Function(e) e.Value))
+    End Function
+
+    <Fact>
+    Public Sub J13_FatturaDaDDTERigaLibera_ScriveRigheEFatturaPA()
+        Dim idCli = NuovoCliente()
+        Spedisci(idCli)
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnFattureVendita.PerformClick())
+        Dim lista = DirectCast(Ambiente.Scheda("Fatture di Vendita"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() lista.btnNuovo.PerformClick())
+        Dim f = DirectCast(Ambiente.Scheda("Fattura di Vendita"), frmClientiFatture)
+        ' the customer, then (AddDDTClienti) all its DDT lines
+        Ambiente.EseguiConDialogo(Sub() f.btnClienteRicerca.PerformClick(), Scegli("id_sys", idCli, Scegli("id_sys", Nothing)))
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            f.barAggiungiRiga.PerformClick()
+                            Dim g = Griglia(f)
+                            g.SetRowCellValue(2, "CodicePN", "TRASP")
+                            g.SetRowCellValue(2, "DescrizionePN", "TRASFERTA")
+                            g.SetRowCellValue(2, "Quantità", 1)
+                            g.SetRowCellValue(2, "Prezzo", 50)
+                            Ambiente.Risposta = DialogResult.No
+                            f.btnSalva.PerformClick()
+                            Ambiente.Risposta = DialogResult.Yes
+                        End Sub)
+        Assert.Contains("salvata con successo", Ambiente.UltimiMessaggi())
+        Dim idFat = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        Assert.Equal("250.000|55.000", Ambiente.Valore("SELECT CONCAT(imponibile, '|', imposta) FROM fatture WHERE id_sys=@p0", idFat))
+        Assert.Equal(3L, Ambiente.Valore("SELECT COUNT(*) FROM fatture_item WHERE id_fat=@p0", idFat))
+        Assert.Equal(2L, Ambiente.Valore("SELECT COUNT(*) FROM bolle_item JOIN bolle ON bolle.id_sys=id_bol WHERE id_cli=@p0 AND id_fat=@p1", idCli, idFat))
+
+        Dim x = FileXml(Ambiente.Valore("SELECT Numero FROM fatture WHERE id_sys=@p0", idFat))
+        Assert.Equal("FatturaElettronica", x.Root.Name.LocalName)
+        Assert.Equal("TD24", Voce(x, "TipoDocumento"))
+        Assert.Equal(Ambiente.Valore("SELECT Ragione FROM clienti WHERE id_sys=@p0", idCli), x.Descendants("CessionarioCommittente").Descendants("Denominazione").Single.Value)
+        Assert.Equal("6.00|10.00|1.00", Voce(x, "Quantita"))
+        Assert.Equal("75.00|125.00|50.00", Voce(x, "PrezzoTotale"))
+        Assert.Equal("250.00|55.00", Voce(x, "ImponibileImporto") & "|" & Voce(x, "Imposta"))
+        Assert.Equal("305.00", Voce(x, "ImportoTotaleDocumento"))
+    End Sub
+
+    <Fact>
+    Public Sub J14_NotaCreditoConRigaDescrittiva_ScriveRigheEFatturaPA()
+        Dim idCli = NuovoCliente()
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnNoteCredito.PerformClick())
+        Dim lista = DirectCast(Ambiente.Scheda("Note Credito"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() lista.btnNuovo.PerformClick())
+        Dim f = DirectCast(Ambiente.Scheda("Nota Credito"), frmClientiNoteCredito)
+        Ambiente.EseguiConDialogo(Sub() f.btnClienteRicerca.PerformClick(), Scegli("id_sys", idCli))
+        Ambiente.EseguiConDialogo(Sub() f.barRigaDescrittiva.PerformClick(),
+                                  Sub(d)
+                                      Dim r = DirectCast(d, frmClientiNoteCreditoAddRow)
+                                      r.txtNote.Text = "RESO MERCE"
+                                      r.btnAggiungiRiga.PerformClick()
+                                  End Sub)
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            Griglia(f).SetRowCellValue(0, "Prezzo", 100)
+                            Ambiente.Risposta = DialogResult.No
+                            f.btnSalva.PerformClick()
+                            Ambiente.Risposta = DialogResult.Yes
+                        End Sub)
+        Assert.Contains("Nota Credito", Ambiente.UltimiMessaggi())
+        Dim idNota = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        Assert.Equal("C|100.000|22.000", Ambiente.Valore("SELECT CONCAT(Tipo, '|', imponibile, '|', imposta) FROM note_cd WHERE id_sys=@p0", idNota))
+        Assert.Equal("RESO MERCE", Ambiente.Valore("SELECT GROUP_CONCAT(descrizione) FROM note_cd_item WHERE id_not=@p0", idNota))
+
+        Dim numero = Ambiente.Valore("SELECT Numero FROM note_cd WHERE id_sys=@p0", idNota)
+        Dim x = FileXml(numero, "C")
+        Assert.Equal("TD04|" & numero & "/C", Voce(x, "TipoDocumento") & "|" & Voce(x, "Numero"))
+        Assert.Contains("RESO MERCE", Voce(x, "Descrizione"))
+        Assert.Equal("100.00|22.00|122.00", Voce(x, "ImponibileImporto") & "|" & Voce(x, "Imposta") & "|" & Voce(x, "ImportoTotaleDocumento"))
     End Sub
 
 End Class
