@@ -453,7 +453,7 @@ Public Class frmReportFatturePA
                 dgDati.Rows(i).Selected = True
                 dgDati.Refresh()
 
-                If dgDati("id_doc", i).Value.ToString <> String.Empty And dgDati("codice", i).Value.ToString <> "***DATI MANCANTI***" Then
+                If dgDati("id_doc", i).Value.ToString <> String.Empty And dgDati("Codice", i).Value.ToString <> "***DATI MANCANTI***" Then
 
                     Dim sFatturaXML As String = String.Empty
 
@@ -527,7 +527,7 @@ Public Class frmReportFatturePA
 
         If MsgBox("Vuoi sincronizzare la fatture selezionata con il sistema SDI?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-            If dgDati("id_doc", nRow).Value.ToString <> String.Empty And dgDati("codice", nRow).Value.ToString <> "***DATI MANCANTI***" Then
+            If dgDati("id_doc", nRow).Value.ToString <> String.Empty And dgDati("Codice", nRow).Value.ToString <> "***DATI MANCANTI***" Then
 
                 Dim sFatturaXML As String = String.Empty
 

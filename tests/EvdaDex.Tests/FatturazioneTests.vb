@@ -188,4 +188,144 @@ Public Class FatturazioneTests
         Assert.Equal("100.00|22.00|122.00", Voce(x, "ImponibileImporto") & "|" & Voce(x, "Imposta") & "|" & Voce(x, "ImportoTotaleDocumento"))
     End Sub
 
+    ''' <summary>An invoice and a credit note of 100 + 22% for the customer, dated today, not yet sent.</summary>
+    Private Function NuoviDocumenti(idCli As Long) As Long()
+        Dim sDati = "YEAR(NOW()), 800000 + FLOOR(RAND() * 99999), CURDATE(), id_sys, Id_Pag, Id_Iva, 100, 22 FROM clienti WHERE id_sys=@p0"
+        Dim idFat = CLng(Ambiente.Valore("INSERT INTO fatture (Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) SELECT " & sDati & "; SELECT LAST_INSERT_ID()", idCli))
+        Ambiente.Valore("INSERT INTO fatture_item (id_fat, prezzo, id_iva, pn_codice, pn_descrizione, pn_qnt) SELECT @p0, 100, id_iva, 'SRV', 'SERVIZIO', 1 FROM fatture WHERE id_sys=@p0", idFat)
+        Dim idNota = CLng(Ambiente.Valore("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) SELECT 'C', " & sDati & "; SELECT LAST_INSERT_ID()", idCli))
+        Ambiente.Valore("INSERT INTO note_cd_item (id_not, quantita, prezzo, descrizione) VALUES (@p0, 1, 100, 'ABBUONO')", idNota)
+        Return {idFat, idNota}
+    End Function
+
+    ''' <summary>Opens Fatturazione Elettronica from the ribbon (a modal window, left open) and waits for
+    ''' its start-up (licence, states, list).</summary>
+    Private Function ApriFatturaElettronica() As frmReportFatturePA
+        Dim w As frmReportFatturePA = Nothing
+        Ambiente.Esegui(Sub() EvdaDex.My.MySettings.Default.SdiWebService = Gateway)
+        Ambiente.Dialogo = Sub(f) w = DirectCast(f, frmReportFatturePA)
+        Ambiente.Esegui(Sub() Ambiente.MDI.BeginInvoke(New MethodInvoker(AddressOf Ambiente.MDI.btnFatturaElettronica.PerformClick)))
+        Dim limite = Now.AddSeconds(30)
+        Do Until (w IsNot Nothing AndAlso Ambiente.Esegui(Function() w.lblLicenza.Text) <> "") OrElse Now > limite
+            Threading.Thread.Sleep(100)
+        Loop
+        Return w
+    End Function
+
+    ''' <summary>Calls a routine of the program's form that no enabled control reaches (what the licence gates).</summary>
+    Private Function Invoca(o As Object, nome As String, ParamArray args() As Object) As Object
+        Return o.GetType.GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, args)
+    End Function
+
+    ''' <summary>A double-click on a cell of the list (column -1 is the row header): the CellDoubleClick
+    ''' handler as .NET raises it (Mono's DataGridView raises CellDoubleClick for data cells only).</summary>
+    Private Sub DoppioClic(w As frmReportFatturePA, colonna As Integer, riga As Integer)
+        Invoca(w, "dgDati_CellDoubleClick", w.dgDati, New DataGridViewCellEventArgs(colonna, riga))
+    End Sub
+
+    Private Function Riga(w As frmReportFatturePA, id As Long) As Integer
+        Return Ambiente.Esegui(Function() Enumerable.Range(0, w.dgDati.Rows.Count).Where(Function(i) w.dgDati("id_doc", i).Value.ToString = id.ToString).DefaultIfEmpty(-1).First)
+    End Function
+
+    ''' <summary>Double-clicks the Stato cell of the document and returns what frmSdiStato shows.</summary>
+    Private Function StatoSdi(w As frmReportFatturePA, id As Long) As String
+        Dim r = Riga(w, id)
+        Dim s = ""
+        Ambiente.EseguiConDialogo(Sub() DoppioClic(w, w.dgDati.Columns("Stato").Index, r),
+                                  Sub(d)
+                                      s = DirectCast(d, frmSdiStato).lblText.Text & vbLf & DirectCast(d, frmSdiStato).txtLog.Text
+                                      d.Close()
+                                  End Sub)
+        Return s
+    End Function
+
+    ''' <summary>The state filter, as the user picks it once Fatture Vendita has enabled it.</summary>
+    Private Sub Filtro(w As frmReportFatturePA, indice As Integer)
+        Ambiente.Esegui(Sub()
+                            w.cmbStato.Focus()
+                            w.cmbStato.SelectedIndex = indice
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J16_FatturaElettronica_LicenzaRifiutataInvioDallIntestazioneEStato()
+        Dim idFat = NuoviDocumenti(NuovoCliente())(0)
+        Dim w = ApriFatturaElettronica()
+        Try
+            Assert.Equal("LICENZA NON ATTIVA", Ambiente.Esegui(Function() w.lblLicenza.Text))
+            Assert.False(Ambiente.Esegui(Function() w.btnSincronizza.Enabled OrElse w.btnFattureAcquisto.Enabled OrElse w.cmbStato.Enabled))
+            Ambiente.UltimiMessaggi()
+            Dim r = Riga(w, idFat)
+            Assert.True(r >= 0, "fattura non elencata")
+            Ambiente.Esegui(Sub() DoppioClic(w, -1, r))
+            Assert.Contains("completata con successo", Ambiente.UltimiMessaggi())
+            Dim sUuid = CStr(Ambiente.Valore("SELECT sdi_uuid FROM fatture WHERE id_sys=@p0 AND sdi_stato='FC'", idFat))
+            Assert.NotNull(sUuid)
+
+            Ambiente.Esegui(Sub() w.btnFattureVendita.PerformClick())
+            Filtro(w, 5)
+            r = Riga(w, idFat)
+            Assert.Equal("CONSEGNATA", Ambiente.Esegui(Function() w.dgDati("Stato", r).Value))
+            Assert.Equal("Fattura consegnata al sistema SDI!" & vbLf & sUuid & vbCrLf, StatoSdi(w, idFat))
+        Finally
+            Ambiente.Esegui(Sub() w.Close())
+        End Try
+    End Sub
+
+    ''' <summary>What the licence gates, begun behind it: the notes list and Sincronizza (bulk send) on the
+    ''' open window; the states (getStato) and the notification shown by frmSdiStato.</summary>
+    <Fact>
+    Public Sub J16_DietroLaLicenza_NoteSincronizzaStatiENotifica()
+        Dim doc = NuoviDocumenti(NuovoCliente())
+        Dim w = ApriFatturaElettronica()
+        Try
+            Ambiente.Esegui(Sub()
+                                w.btnFattureVendita.PerformClick()
+                                Invoca(w, "btnFattureAcquisto_Click", Nothing, EventArgs.Empty)
+                            End Sub)
+            Assert.True(Riga(w, doc(1)) >= 0, "nota non elencata")
+            Ambiente.Esegui(Sub() Invoca(w, "btnSincronizza_Click", Nothing, EventArgs.Empty))
+            Assert.Equal("FC", Ambiente.Valore("SELECT sdi_stato FROM note_cd WHERE id_sys=@p0 AND sdi_uuid IS NOT NULL", doc(1)))
+            Filtro(w, 5)
+            Assert.StartsWith("Fattura consegnata al sistema SDI!", StatoSdi(w, doc(1)))
+            Ambiente.Esegui(Sub() w.btnFattureVendita.PerformClick())
+            Dim r = Riga(w, doc(0))
+            Ambiente.Esegui(Sub() DoppioClic(w, -1, r))
+        Finally
+            Ambiente.Esegui(Sub() w.Close())
+        End Try
+
+        ' the SDI delivers the invoice (RC); a window whose start-up (licence) has not run asks the
+        ' states and the notification
+        Dim sUuid = CStr(Ambiente.Valore("SELECT sdi_uuid FROM fatture WHERE id_sys=@p0", doc(0)))
+        Using c As New WebClient
+            c.UploadString(Gateway & "/admin/setStato", "{""uuid"":""" & sUuid & """,""Stato"":""RC""}")
+        End Using
+        Dim sNotifica = Ambiente.Esegui(Function()
+                                            Using b As New frmReportFatturePA
+                                                Invoca(b, "sdiGetStati")
+                                                Return CStr(Invoca(b, "sdiGetNotifiche", sUuid))
+                                            End Using
+                                        End Function)
+        Assert.Equal("FA", Ambiente.Valore("SELECT sdi_stato FROM fatture WHERE id_sys=@p0", doc(0)))
+
+        Dim s = ""
+        Ambiente.EseguiConDialogo(Sub()
+                                      ' as the Stato cell's double-click fills it
+                                      Dim st = EvdaDex.My.MyProject.Forms.frmSdiStato
+                                      st.m_SdiUUID = sUuid
+                                      st.m_SdiNotifica = sNotifica
+                                      st.m_FatturaID = doc(0)
+                                      st.m_tipo = "FV"
+                                      st.ShowDialog()
+                                      st.Dispose()
+                                  End Sub,
+                                  Sub(d)
+                                      s = DirectCast(d, frmSdiStato).lblText.Text & vbLf & DirectCast(d, frmSdiStato).txtLog.Text
+                                      d.Close()
+                                  End Sub)
+        Assert.StartsWith("Fattura consegnata al sistema cliente!" & vbLf & sUuid & vbCrLf & "<IdentificativoSdI>", s)
+        Assert.EndsWith("</MessageId>", s)
+    End Sub
+
 End Class
