@@ -146,7 +146,10 @@ Public Class FatturazioneTests
         Assert.Equal(2L, Ambiente.Valore("SELECT COUNT(*) FROM bolle_item JOIN bolle ON bolle.id_sys=id_bol WHERE id_cli=@p0 AND id_fat=@p1", idCli, idFat))
 
         Dim x = FileXml(Ambiente.Valore("SELECT Numero FROM fatture WHERE id_sys=@p0", idFat))
-        Assert.Equal("FatturaElettronica", x.Root.Name.LocalName)
+        ' the FatturaPA 1.2 shape: root, version, header and body parts in the schema's order
+        Assert.Equal("{http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2}FatturaElettronica FPR12", x.Root.Name.ToString & " " & x.Root.@versione)
+        Assert.Equal("DatiTrasmissione CedentePrestatore CessionarioCommittente SoggettoEmittente DatiGenerali DatiBeniServizi DatiPagamento",
+                     String.Join(" ", x.Root.Elements.Elements.Select(Function(e) e.Name.LocalName)))
         Assert.Equal("TD24", Voce(x, "TipoDocumento"))
         Assert.Equal(Ambiente.Valore("SELECT Ragione FROM clienti WHERE id_sys=@p0", idCli), x.Descendants("CessionarioCommittente").Descendants("Denominazione").Single.Value)
         Assert.Equal("6.00|10.00|1.00", Voce(x, "Quantita"))
@@ -326,6 +329,45 @@ Public Class FatturazioneTests
                                   End Sub)
         Assert.StartsWith("Fattura consegnata al sistema cliente!" & vbLf & sUuid & vbCrLf & "<IdentificativoSdI>", s)
         Assert.EndsWith("</MessageId>", s)
+    End Sub
+
+    <Fact>
+    Public Sub FatturaPA_SplitPaymentValutaRiepilogoIvaETipiDocumento()
+        Dim idCli = NuovoCliente(tipoFattura:=1)
+        Dim idFat = NuoviDocumenti(idCli)(0)
+        Dim idDeb = NuoviDocumenti(idCli)(1)
+        Ambiente.Valore("UPDATE note_cd SET Tipo='D' WHERE id_sys=@p0", idDeb)
+        ' rows at 22%, 0% ART15 and 0% ART8; invoiced in USD at 1.1
+        Ambiente.Valore("UPDATE fatture SET imponibile=180, valuta='USD', tasso_cambio=1.1 WHERE id_sys=@p0", idFat)
+        For Each art In {"ART15", "ART8"}
+            Dim idIva = Ambiente.Valore("INSERT INTO codice_iva (Codice, Descrizione, Aliquota) VALUES (@p0, 'ESENTE', 0); SELECT LAST_INSERT_ID()", art)
+            Ambiente.Valore("INSERT INTO fatture_item (id_fat, prezzo, id_iva, pn_codice, pn_descrizione, pn_qnt) VALUES (@p0, @p1, @p2, @p3, 'ESENTE', 1)", idFat, If(art = "ART15", 50, 30), idIva, art)
+        Next
+        Dim xml = Ambiente.Esegui(Function() {New clsFatturaPA().CreaFattura(idFat), New clsFatturaPA().CreaFattura(idDeb, bolNotaCredito:=True)})
+
+        Dim x = FileXml(Ambiente.Valore("SELECT Numero FROM fatture WHERE id_sys=@p0", idFat), "SP")
+        Assert.Equal("TD24", Voce(x, "TipoDocumento"))
+        Assert.EndsWith("/SP", Voce(x, "Numero"))
+        Assert.Contains("split payment", Voce(x, "Causale"))
+        Assert.Equal("USD|USD|USD", Voce(x, "CodiceTipo"))
+        Assert.Equal("110.00|55.00|33.00", Voce(x, "CodiceValore"))
+        Dim riepilogo = x.Descendants("DatiRiepilogo").Select(Function(e) e.Element("AliquotaIVA").Value & " " & e.Element("Natura")?.Value & " " & e.Element("ImponibileImporto").Value & " " & e.Element("Imposta").Value & " " & e.Element("EsigibilitaIVA").Value)
+        Assert.Equal({"22.00  100.00 22.00 S", "0.00 N1 50.00 0.00 S", "0.00 N3.5 30.00 0.00 S"}, riepilogo)
+
+        Dim d = XDocument.Parse(xml(1))
+        Assert.Equal("TD05", Voce(d, "TipoDocumento"))
+        Assert.EndsWith("/D", Voce(d, "Numero"))
+
+        ' a customer without a complete address gets no XML
+        Ambiente.Valore("UPDATE clienti SET Cap='' WHERE id_sys=@p0", idCli)
+        Assert.Equal("", Ambiente.Esegui(Function() New clsFatturaPA().CreaFattura(idFat)))
+    End Sub
+
+    <Fact>
+    Public Sub CodiceFiscale_CarattereECifraDiControllo()
+        Ambiente.Avvia()
+        Dim esiti = Ambiente.Esegui(Function() {"RSSMRA85T10A562S", "RSSMRA85T10A562T", "01234567897", "01234567890", "RSSMRA85T10A562", ""}.Select(Function(c) CheckCodiceFiscale(c)).ToArray)
+        Assert.Equal({True, False, True, False, False, True}, esiti)
     End Sub
 
 End Class
