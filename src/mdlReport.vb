@@ -2051,7 +2051,7 @@ Module mdlReport
                "IFNULL(CONCAT(bolle.numero, ' del ', DATE_FORMAT(bolle.data,'%d/%m/%Y')), '') AS ddt " & _
                "FROM fatture_item " & _
                "LEFT OUTER JOIN codice_iva ON fatture_item.id_iva=codice_iva.id_sys " & _
-               "LEFT OUTER JOIN bolle ON fatture_item.id_ddt=bolle.id_sys " & _
+               "LEFT OUTER JOIN bolle_item ON fatture_item.id_ddt=bolle_item.id_sys LEFT OUTER JOIN bolle ON bolle_item.id_bol=bolle.id_sys " & _
                "WHERE fatture_item.id_fat=@id ORDER BY fatture_item.id_sys"
         oTable = getDataTableId("Fatture_Item", sSQL, id_fat)
         dataSet.Tables.Add(oTable)

@@ -67,15 +67,12 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("https://www.invoice-gateway.example")> _
-        Public Property SdiWebService() As String
+        Public ReadOnly Property SdiWebService() As String
             Get
                 Return CType(Me("SdiWebService"), String)
             End Get
-            Set(value As String)
-                Me("SdiWebService") = value
-            End Set
         End Property
     End Class
 End Namespace

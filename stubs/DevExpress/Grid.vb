@@ -1132,6 +1132,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
             If Not OptionsBehavior.Editable OrElse Not col.OptionsColumn.AllowEdit Then Return
             If IsCheckColumn(col) Then
+                ' the clicked cell is focused before its editor is asked for
+                _focusedColumn = col
+                ChangeFocus(h)
                 Dim c As New CancelEventArgs
                 RaiseEvent ShowingEditor(Me, c)
                 If c.Cancel Then Return

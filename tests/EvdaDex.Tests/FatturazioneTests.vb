@@ -193,10 +193,10 @@ Public Class FatturazioneTests
 
     ''' <summary>An invoice and a credit note of 100 + 22% for the customer, dated today, not yet sent.</summary>
     Private Function NuoviDocumenti(idCli As Long) As Long()
-        Dim sDati = "YEAR(NOW()), 800000 + FLOOR(RAND() * 99999), CURDATE(), id_sys, Id_Pag, Id_Iva, 100, 22 FROM clienti WHERE id_sys=@p0"
-        Dim idFat = CLng(Ambiente.Valore("INSERT INTO fatture (Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) SELECT " & sDati & "; SELECT LAST_INSERT_ID()", idCli))
+        Dim sDati = "CURDATE(), id_sys, Id_Pag, Id_Iva, 100, 22 FROM clienti WHERE id_sys=@p0"
+        Dim idFat = CLng(Ambiente.Valore("INSERT INTO fatture (Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) SELECT YEAR(NOW()), (SELECT IFNULL(MAX(Numero), 0) + 1 FROM fatture WHERE Anno=YEAR(NOW())), " & sDati & "; SELECT LAST_INSERT_ID()", idCli))
         Ambiente.Valore("INSERT INTO fatture_item (id_fat, prezzo, id_iva, pn_codice, pn_descrizione, pn_qnt) SELECT @p0, 100, id_iva, 'SRV', 'SERVIZIO', 1 FROM fatture WHERE id_sys=@p0", idFat)
-        Dim idNota = CLng(Ambiente.Valore("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) SELECT 'C', " & sDati & "; SELECT LAST_INSERT_ID()", idCli))
+        Dim idNota = CLng(Ambiente.Valore("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) SELECT 'C', YEAR(NOW()), (SELECT IFNULL(MAX(Numero), 0) + 1 FROM note_cd WHERE Anno=YEAR(NOW()) AND Tipo='C'), " & sDati & "; SELECT LAST_INSERT_ID()", idCli))
         Ambiente.Valore("INSERT INTO note_cd_item (id_not, quantita, prezzo, descrizione) VALUES (@p0, 1, 100, 'ABBUONO')", idNota)
         Return {idFat, idNota}
     End Function
@@ -205,7 +205,8 @@ Public Class FatturazioneTests
     ''' its start-up (licence, states, list).</summary>
     Private Function ApriFatturaElettronica() As frmReportFatturePA
         Dim w As frmReportFatturePA = Nothing
-        Ambiente.Esegui(Sub() EvdaDex.My.MySettings.Default.SdiWebService = Gateway)
+        ' the setting is read from the program's .config, which xunit's runner does not load
+        Ambiente.Esegui(Sub() EvdaDex.My.MySettings.Default.Item("SdiWebService") = Gateway)
         Ambiente.Dialogo = Sub(f) w = DirectCast(f, frmReportFatturePA)
         Ambiente.Esegui(Sub() Ambiente.MDI.BeginInvoke(New MethodInvoker(AddressOf Ambiente.MDI.btnFatturaElettronica.PerformClick)))
         Dim limite = Now.AddSeconds(30)
