@@ -102,7 +102,10 @@ Public Class FatturazioneTests
         Dim idCli = NuovoCliente()
         Spedisci(idCli)
         Ambiente.Esegui(Sub() Ambiente.MDI.btnDDTdaFatturare.PerformClick())
-        Dim g = Griglia(Ambiente.Scheda("DDT da Fatturare"))
+        ' the tab may be open already (the ribbon walk): Aggiorna reloads it
+        Dim lista = DirectCast(Ambiente.Scheda("DDT da Fatturare"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() lista.btnAggiorna.PerformClick())
+        Dim g = Griglia(lista)
         Dim righe = Ambiente.Esegui(Function() Enumerable.Range(0, g.RowCount).Where(Function(h) CLng(g.GetRowCellValue(h, "Codice")) = idCli).Select(Function(h) g.GetRowCellValue(h, "Quantita").ToString).ToList)
         Assert.Equal({"6", "10"}, righe)
     End Sub
