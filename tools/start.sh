@@ -5,16 +5,24 @@ set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
 dotnet build src/EvdaDex.vbproj -nologo -v q
+dotnet build stubs/InvoiceGateway/InvoiceGateway.vbproj -nologo -v q
 bash db/start-db.sh
 # Teleaggiornamento fetches the new version from run/update/ (the place standing in for the share).
 mkdir -p run/update
 mariadb --no-defaults -h 127.0.0.1 -u evdadex -pevdadex belralio \
   -e "UPDATE tab_opzioni SET update_software='$ROOT/run/update/EvdaDex.exe' WHERE IFNULL(update_software,'')=''"
+# the e-invoice service stand-in on 127.0.0.1:8755; the program's SdiWebService setting points at it
+if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
+  mono stubs/InvoiceGateway/bin/Debug/InvoiceGateway.exe 8755 "$ROOT/run/invoice-gateway" >/dev/null 2>&1 &
+  GATEWAY=$!
+  trap 'kill $GATEWAY' EXIT
+fi
 cd src/bin/Debug
+sed -i 's#https://www.invoice-gateway.example#http://127.0.0.1:8755#' EvdaDex.exe.config
 export MONO_IOMAP=all
 if [ -n "$DISPLAY" ]; then
-  exec mono EvdaDex.exe
+  mono EvdaDex.exe
 else
   # a window manager (openbox, when installed) gives the forms their Activated events
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" sh -c '(command -v openbox >/dev/null && openbox &) ; mono EvdaDex.exe'
+  xvfb-run -a -s "-screen 0 1280x1024x24" sh -c '(command -v openbox >/dev/null && openbox &) ; mono EvdaDex.exe'
 fi

@@ -5,7 +5,15 @@ set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
 dotnet build tests/EvdaDex.Tests/EvdaDex.Tests.vbproj -nologo -v q
+dotnet build stubs/InvoiceGateway/InvoiceGateway.vbproj -nologo -v q
 bash db/start-db.sh
+# the e-invoice service stand-in on 127.0.0.1:8755 (the tests point SdiWebService at it)
+if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
+  mono stubs/InvoiceGateway/bin/Debug/InvoiceGateway.exe 8755 "$ROOT/run/invoice-gateway" >/dev/null 2>&1 &
+  GATEWAY=$!
+  trap 'kill $GATEWAY' EXIT
+  sleep 1
+fi
 cd tests/EvdaDex.Tests/bin/Debug
 # The runner sits beside the program: the program's folders (temp, report, download...) are made
 # where the entry assembly is, as when EvdaDex.exe runs.

@@ -66,6 +66,14 @@ Namespace My
                 Me("SQLPassword") = value
             End Set
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.invoice-gateway.example")> _
+        Public ReadOnly Property SdiWebService() As String
+            Get
+                Return CType(Me("SdiWebService"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
