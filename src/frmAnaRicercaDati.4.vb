@@ -94,27 +94,28 @@ Partial Public Class frmAnaRicercaDati
                 ' KitScaduto counts kits where any one of the base, catalyst or component expiry
                 ' dates is before today. KitNonScaduti is KitTot minus KitScaduto. SottoScorta is
                 ' 'SI' when that difference is below PuntoRiordino. For example, 12 kits with 4
-                ' expired leave 8; with PuntoRiordino 10 it shows 'SI'.
+                ' expired leave 8; with PuntoRiordino 10 it shows 'SI'. A sum with no rows counts 0,
+                ' so 5 kits none expired with PuntoRiordino 10 also show 'SI'.
                 sql = "SELECT Id_sys, Prodotto, Specifica, Descrizione, color, id_base, id_catalyst, id_thinner1, id_thinner2, LTMesi AS LtGgCal, PuntoRiordino, " &
-                    " (SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza " &
+                    " (SELECT IFNULL(SUM(magazzino_provenienza.Kit),0) FROM magazzino_provenienza " &
                     "WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND magazzino_provenienza.flag='A') AS KitTot, " &
-                    " (SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza " &
+                    " (SELECT IFNULL(SUM(magazzino_provenienza.Kit),0) FROM magazzino_provenienza " &
                     "WHERE Magtipo.id_sys = magazzino_provenienza.id_mag " &
                     "AND (magazzino_provenienza.scadenza_base_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " &
                     " magazzino_provenienza.scadenza_cat_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " &
                     " magazzino_provenienza.scadenza_comp_new < '" & Today.ToString("yyyy-MM-dd") & "') " &
                     "AND magazzino_provenienza.flag='A') AS KitScaduto, " &
-                    " ((SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND magazzino_provenienza.flag='A') - " &
-                    "(SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza " &
+                    " ((SELECT IFNULL(SUM(magazzino_provenienza.Kit),0) FROM magazzino_provenienza WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND magazzino_provenienza.flag='A') - " &
+                    "(SELECT IFNULL(SUM(magazzino_provenienza.Kit),0) FROM magazzino_provenienza " &
                     "WHERE Magtipo.id_sys = magazzino_provenienza.id_mag " &
                     "AND (magazzino_provenienza.scadenza_base_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " &
                     " magazzino_provenienza.scadenza_cat_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " &
                     " magazzino_provenienza.scadenza_comp_new < '" & Today.ToString("yyyy-MM-dd") & "') " &
                     "AND magazzino_provenienza.flag='A')) AS KitNonScaduti, " &
                     " CASE " &
-                    " WHEN ((SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza " &
+                    " WHEN ((SELECT IFNULL(SUM(magazzino_provenienza.Kit),0) FROM magazzino_provenienza " &
                     "WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND magazzino_provenienza.flag='A') - " &
-                    "(SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza " &
+                    "(SELECT IFNULL(SUM(magazzino_provenienza.Kit),0) FROM magazzino_provenienza " &
                     "WHERE Magtipo.id_sys = magazzino_provenienza.id_mag " &
                     "AND (magazzino_provenienza.scadenza_base_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " &
                     " magazzino_provenienza.scadenza_cat_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " &

@@ -502,7 +502,16 @@ Public Class frmFornitoriRicezioni
     End Function
 
     Private Sub btnElimina_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnElimina.ItemClick
+        ' As frmFornitoriSpedizioni: permission "D00", then the receipt is deactivated after one
+        ' confirmation.
+        If GetAutorizzazioneUtente("D00") = False Then
+            Exit Sub
+        End If
 
+        'Disattivo il record
+        If RsDisattivaRecord("ricezione_ct", "id_sys", Val(txtId_sys.Text)) Then
+            Call PulisciForm()
+        End If
     End Sub
 
     Private Sub btnFornitoreRicerca_Click(sender As System.Object, e As System.EventArgs) Handles btnFornitoreRicerca.Click

@@ -102,6 +102,7 @@ Partial Class frmMDI
         Me.btnMovimentiMagazzino = New DevExpress.XtraBars.BarButtonItem()
         Me.btnInventarioMagazzino = New DevExpress.XtraBars.BarButtonItem()
         Me.btnStrumenti = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnReportVernici = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItem9 = New DevExpress.XtraBars.BarButtonItem()
         Me.btnPartnumber = New DevExpress.XtraBars.BarButtonItem()
         Me.rcMDI = New DevExpress.XtraBars.Ribbon.RibbonControl()
@@ -860,6 +861,7 @@ Partial Class frmMDI
         Me.ribbonPageGroupMagazzino.ItemLinks.Add(Me.btnMovimentiMagazzino)
         Me.ribbonPageGroupMagazzino.ItemLinks.Add(Me.btnInventarioMagazzino)
         Me.ribbonPageGroupMagazzino.ItemLinks.Add(Me.btnStrumenti)
+        Me.ribbonPageGroupMagazzino.ItemLinks.Add(Me.btnReportVernici)
         Me.ribbonPageGroupMagazzino.Name = "ribbonPageGroupMagazzino"
         Me.ribbonPageGroupMagazzino.Text = "Magazzino"
         '
@@ -919,6 +921,13 @@ Partial Class frmMDI
         Me.btnStrumenti.Name = "btnStrumenti"
         Me.btnStrumenti.RibbonStyle = DevExpress.XtraBars.Ribbon.RibbonItemStyles.Large
         '
+        'btnReportVernici
+        '
+        Me.btnReportVernici.Caption = "Vernici Sottoscorta"
+        Me.btnReportVernici.Id = 54
+        Me.btnReportVernici.Name = "btnReportVernici"
+        Me.btnReportVernici.RibbonStyle = DevExpress.XtraBars.Ribbon.RibbonItemStyles.Large
+        '
         'BarButtonItem9
         '
         Me.BarButtonItem9.Caption = "Fornitori"
@@ -939,9 +948,9 @@ Partial Class frmMDI
         '
         Me.rcMDI.ApplicationIcon = CType(resources.GetObject("rcMDI.ApplicationIcon"), System.Drawing.Bitmap)
         Me.rcMDI.ExpandCollapseItem.Id = 0
-        Me.rcMDI.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.rcMDI.ExpandCollapseItem, Me.btnTabComuni, Me.BarButtonItem9, Me.btnClienteRicerca, Me.btnOfferte, Me.btnOrdini, Me.btnSpedizioni, Me.btnFattureVendita, Me.btnNoteCredito, Me.btnScadenziario, Me.btnLavorazioni, Me.btnFornitoriAnagrafica, Me.btnTabIva, Me.btnTabPagamenti, Me.btnTabSpedizioni, Me.btnTabOfferta, Me.btnTabClientiPrincipali, Me.btnTabDicitureOfferte, Me.btnTabDicitureFatture, Me.btnTabProgrammi, Me.btnTabTipoReso, Me.btnTabTipoParti, Me.btnTabUnitaMisura, Me.btnTabCausaliRitLav, Me.btnTabVettori, Me.btnTabCatPartnumber, Me.btnPartnumber, Me.btnGestionePartNumber, Me.btnCategoriePartNumber, Me.btnNormative, Me.btnGruppiNormative, Me.btnSpedizioniCCO, Me.btnAccettazione, Me.btnGestioneStampe, Me.btnStatAccettazioni, Me.btnStatVernice, Me.btnStatLavorazioni, Me.btnStatLavorazioniGroup, Me.btnStatFatturazione, Me.btnStatDelta, Me.btnStatLT, Me.btnStatRitardiMS, Me.btnStatRitardiAccettazioni, Me.btnNoteDebito, Me.btnSpedizioniCT, Me.btnRicezioniCT, Me.btnDDTdaFatturare, Me.btnTeleaggiornamento, Me.btnInfo, Me.btnServer, Me.btnTabUtenti, Me.btnTabellaVernici, Me.btnStatTestDurometro, Me.btnStatNonConformità, Me.btnLavorazioniDivise, Me.btnStatLavorazioniEsterne, Me.btnAutorizzazioniUtenti, Me.btnTabCollaudatori, Me.btnArticoli, Me.btnCaricoMagazzino, Me.btnScaricoMagazzino, Me.btnAllineamentoMagazzino, Me.btnMovimentiMagazzino, Me.btnInventarioMagazzino, Me.btnStrumenti, Me.btnTabCatMateriali, Me.btnTabCausaliCarMag, Me.btnTabDepositiMag, Me.btnTabCausaliScaMag, Me.btnStatOfferte, Me.btnTestReport, Me.btnStatPartnumber, Me.btnOrdineFornitore, Me.btnStatSpedizioni, Me.btnTabRepartiLavorazione, Me.btnFatturaElettronica, Me.btnOptionInvioReport, Me.btnSincSigleNormative, Me.btnLavorazioni2021, Me.btnTipoDoc, Me.btnDuplicaListini, Me.btnExportFatture})
+        Me.rcMDI.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.rcMDI.ExpandCollapseItem, Me.btnTabComuni, Me.BarButtonItem9, Me.btnClienteRicerca, Me.btnOfferte, Me.btnOrdini, Me.btnSpedizioni, Me.btnFattureVendita, Me.btnNoteCredito, Me.btnScadenziario, Me.btnLavorazioni, Me.btnFornitoriAnagrafica, Me.btnTabIva, Me.btnTabPagamenti, Me.btnTabSpedizioni, Me.btnTabOfferta, Me.btnTabClientiPrincipali, Me.btnTabDicitureOfferte, Me.btnTabDicitureFatture, Me.btnTabProgrammi, Me.btnTabTipoReso, Me.btnTabTipoParti, Me.btnTabUnitaMisura, Me.btnTabCausaliRitLav, Me.btnTabVettori, Me.btnTabCatPartnumber, Me.btnPartnumber, Me.btnGestionePartNumber, Me.btnCategoriePartNumber, Me.btnNormative, Me.btnGruppiNormative, Me.btnSpedizioniCCO, Me.btnAccettazione, Me.btnGestioneStampe, Me.btnStatAccettazioni, Me.btnStatVernice, Me.btnStatLavorazioni, Me.btnStatLavorazioniGroup, Me.btnStatFatturazione, Me.btnStatDelta, Me.btnStatLT, Me.btnStatRitardiMS, Me.btnStatRitardiAccettazioni, Me.btnNoteDebito, Me.btnSpedizioniCT, Me.btnRicezioniCT, Me.btnDDTdaFatturare, Me.btnTeleaggiornamento, Me.btnInfo, Me.btnServer, Me.btnTabUtenti, Me.btnTabellaVernici, Me.btnStatTestDurometro, Me.btnStatNonConformità, Me.btnLavorazioniDivise, Me.btnStatLavorazioniEsterne, Me.btnAutorizzazioniUtenti, Me.btnTabCollaudatori, Me.btnArticoli, Me.btnCaricoMagazzino, Me.btnScaricoMagazzino, Me.btnAllineamentoMagazzino, Me.btnMovimentiMagazzino, Me.btnInventarioMagazzino, Me.btnStrumenti, Me.btnTabCatMateriali, Me.btnTabCausaliCarMag, Me.btnTabDepositiMag, Me.btnTabCausaliScaMag, Me.btnStatOfferte, Me.btnTestReport, Me.btnStatPartnumber, Me.btnOrdineFornitore, Me.btnStatSpedizioni, Me.btnTabRepartiLavorazione, Me.btnFatturaElettronica, Me.btnOptionInvioReport, Me.btnSincSigleNormative, Me.btnLavorazioni2021, Me.btnTipoDoc, Me.btnDuplicaListini, Me.btnExportFatture, Me.btnReportVernici})
         Me.rcMDI.Location = New System.Drawing.Point(0, 0)
-        Me.rcMDI.MaxItemId = 54
+        Me.rcMDI.MaxItemId = 55
         Me.rcMDI.Name = "rcMDI"
         Me.rcMDI.Pages.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPage() {Me.ribTabelle, Me.ribClienti, Me.ribFornitori, Me.ribMagazzino, Me.ribStatistiche, Me.ribOpzioni, Me.ribDocumentale})
         Me.rcMDI.ShowToolbarCustomizeItem = False

@@ -405,7 +405,7 @@ Partial Public Class frmMDI
         End If
     End Sub
 
-    Private Sub btnReportVernici_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnReportVernici_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReportVernici.ItemClick
         Dim NomeForm As String = "Report Vernici Sottoscorta"
 
         If GetAutorizzazioneUtente("M42") = True Then

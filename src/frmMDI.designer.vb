@@ -101,6 +101,7 @@ Partial Class frmMDI
     Friend WithEvents ribbonPageGroupMagazzino As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents btnInventarioMagazzino As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnStrumenti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnReportVernici As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnTabCatMateriali As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnTabCausaliCarMag As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnTabDepositiMag As DevExpress.XtraBars.BarButtonItem

@@ -62,6 +62,48 @@ Partial Public Class frmMDI
     End Sub
 
     Private Sub getInvioReportVerniciSottoscorta()
+        ' The options of tab_opzioni_invio_report (the row EmailSend reads) decide whether a send is
+        ' due: tipologia_invio "G" once a day, "S" once a week, counted from data_invio; any other
+        ' value sends nothing. The send date is stamped only when the mail has gone.
+        Try
+            Dim dtblOpzioniInvio As DataTable = getDataTable("", "SELECT * FROM tab_opzioni_invio_report WHERE id_sys=1")
+            If dtblOpzioniInvio.Rows.Count = 0 Then Exit Sub
+
+            Dim nGiorni As Integer = 0
+            Select Case dtblOpzioniInvio.Rows(0).Item("tipologia_invio").ToString
+                Case "G"
+                    nGiorni = 1
+                Case "S"
+                    nGiorni = 7
+                Case Else
+                    Exit Sub
+            End Select
+            If Not IsDBNull(dtblOpzioniInvio.Rows(0).Item("data_invio")) Then
+                If DateDiff(DateInterval.Day, CDate(dtblOpzioniInvio.Rows(0).Item("data_invio")), Today) < nGiorni Then Exit Sub
+            End If
+
+            'Vernici sottoscorta e accettazioni attive come le calcola l'elenco Magazzino Vernici
+            Dim oRicerca As New frmAnaRicercaDati
+            oRicerca.m_TipoRicerca = "MAG"
+            oRicerca.m_LoadAll = True
+            oRicerca.CompilaGrid()
+            Dim oGridRicerca As DevExpress.XtraGrid.GridControl = oRicerca.Controls.Find("devGrid", True)(0)
+            CreateFileToSendEmail(oGridRicerca.DataSource, oRicerca.oTableAccettazioniAttive)
+            oRicerca.Dispose()
+
+            If EmailSend() = True Then
+                Dim sqlDb As New clsSqlDB
+                sqlDb.MySqlConnection = connDB
+                sqlDb.sqlTable = "tab_opzioni_invio_report"
+                sqlDb.sqlSetField("data_invio", Today, clsSqlDB.sqlTipoDati.DataOra)
+                sqlDb.sqlSetField("status", "OK", clsSqlDB.sqlTipoDati.Testo)
+                sqlDb.sqlSetWhere("id_sys", 1, clsSqlDB.sqlTipoDati.Numerico)
+                sqlDb.sqlUpdate()
+            End If
+        Catch ex As Exception
+            ' Like EmailSend's own failures: shown, and the start goes on.
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
     End Sub
 
     Public Sub CreateFileToSendEmail(ByVal oTableVernici As DataTable, ByVal oTableAccettazioniAttive As DataTable)

@@ -864,7 +864,7 @@ err_init:
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("PrezzoA"), nPrezzoA)
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("PrezzoV"), nPrezzoV)
 
-                nDispo = getDisponibilitaMaterialeDeposito(objDataReader("id_mat"), cmbDepositi.EditValue)
+                nDispo = getDisponibilitaMaterialeDeposito(objDataReader("Id_sys"), cmbDepositi.EditValue)
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("Disponibilità"), nDispo)
 
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("Quantità"), "1")

@@ -73,6 +73,7 @@ Public Class frmTabGruppiNormative
                 dbSql.sqlSetField("Note", txtNoteRevisione.Text, clsSqlDB.sqlTipoDati.Testo)
                 dbSql.sqlSetField("data", Today.ToString, clsSqlDB.sqlTipoDati.DataOra)
                 dbSql.sqlSetField("Id_usr", m_Login_Id, clsSqlDB.sqlTipoDati.Numerico)
+                dbSql.sqlInsert()
                 dbSql = Nothing
             End If
         End If
@@ -128,8 +129,8 @@ Public Class frmTabGruppiNormative
     End Sub
 
     ''' <summary>
-    ''' Returns True only when the stored group with this Id_sys already has exactly the revision
-    ''' typed in txtRevisione. Returns False for an unsaved group.
+    ''' Returns True when the stored group with this Id_sys has a revision other than the one
+    ''' typed in txtRevisione, i.e. the revision was changed. Returns False for an unsaved group.
     ''' </summary>
     Private Function ControllaRevisione() As Boolean
         Dim Trovato As Boolean
@@ -158,7 +159,7 @@ Public Class frmTabGruppiNormative
 
         cmd.Dispose()
 
-        ControllaRevisione = Trovato
+        ControllaRevisione = Not Trovato
     End Function
 
     Public Sub Compila()

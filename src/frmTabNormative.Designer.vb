@@ -64,6 +64,8 @@ Partial Class frmTabNormative
         Me.barControlliPortaSopra = New DevExpress.XtraBars.BarButtonItem()
         Me.barControlliPortaSotto = New DevExpress.XtraBars.BarButtonItem()
         Me.barCollaudatoriDelete = New DevExpress.XtraBars.BarButtonItem()
+        Me.barControlliAggiungi = New DevExpress.XtraBars.BarButtonItem()
+        Me.barControlliElimina = New DevExpress.XtraBars.BarButtonItem()
         Me.bmToolbar = New DevExpress.XtraBars.BarManager(Me.components)
         Me.barForm = New DevExpress.XtraBars.Bar()
         Me.btnNuovo = New DevExpress.XtraBars.BarButtonItem()
@@ -521,7 +523,7 @@ Partial Class frmTabNormative
         '
         'popMenuControlli
         '
-        Me.popMenuControlli.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.barCollaudatoriAdd), New DevExpress.XtraBars.LinkPersistInfo(Me.barControlliPortaSopra), New DevExpress.XtraBars.LinkPersistInfo(Me.barControlliPortaSotto), New DevExpress.XtraBars.LinkPersistInfo(Me.barCollaudatoriDelete)})
+        Me.popMenuControlli.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.barControlliAggiungi), New DevExpress.XtraBars.LinkPersistInfo(Me.barControlliPortaSopra), New DevExpress.XtraBars.LinkPersistInfo(Me.barControlliPortaSotto), New DevExpress.XtraBars.LinkPersistInfo(Me.barControlliElimina)})
         Me.popMenuControlli.Manager = Me.bmToolbar
         Me.popMenuControlli.Name = "popMenuControlli"
         '
@@ -557,6 +559,18 @@ Partial Class frmTabNormative
         Me.barCollaudatoriDelete.LargeGlyph = CType(resources.GetObject("barCollaudatoriDelete.LargeGlyph"), System.Drawing.Image)
         Me.barCollaudatoriDelete.Name = "barCollaudatoriDelete"
         '
+        'barControlliAggiungi
+        '
+        Me.barControlliAggiungi.Caption = "Aggiungi"
+        Me.barControlliAggiungi.Id = 14
+        Me.barControlliAggiungi.Name = "barControlliAggiungi"
+        '
+        'barControlliElimina
+        '
+        Me.barControlliElimina.Caption = "Elimina"
+        Me.barControlliElimina.Id = 15
+        Me.barControlliElimina.Name = "barControlliElimina"
+        '
         'bmToolbar
         '
         Me.bmToolbar.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.barForm})
@@ -565,8 +579,8 @@ Partial Class frmTabNormative
         Me.bmToolbar.DockControls.Add(Me.barDockControlLeft)
         Me.bmToolbar.DockControls.Add(Me.barDockControlRight)
         Me.bmToolbar.Form = Me
-        Me.bmToolbar.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnNuovo, Me.btnSalva, Me.btnElimina, Me.btnStampa, Me.BarButtonItem1, Me.barCollaudatoriAdd, Me.barAttestatiAggiungi, Me.barControlliPortaSopra, Me.barControlliPortaSotto, Me.barCollaudatoriDelete, Me.barAttestatiElimina, Me.BarButtonItem2, Me.BarButtonItem3})
-        Me.bmToolbar.MaxItemId = 14
+        Me.bmToolbar.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnNuovo, Me.btnSalva, Me.btnElimina, Me.btnStampa, Me.BarButtonItem1, Me.barCollaudatoriAdd, Me.barAttestatiAggiungi, Me.barControlliPortaSopra, Me.barControlliPortaSotto, Me.barCollaudatoriDelete, Me.barAttestatiElimina, Me.BarButtonItem2, Me.BarButtonItem3, Me.barControlliAggiungi, Me.barControlliElimina})
+        Me.bmToolbar.MaxItemId = 16
         '
         'barForm
         '
@@ -880,5 +894,7 @@ Partial Class frmTabNormative
     Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents popMenuCollaudatori As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents barControlliAggiungi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barControlliElimina As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents chekPrevistoConsumoMateriale As CheckBox
 End Class

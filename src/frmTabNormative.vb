@@ -640,7 +640,7 @@ Public Class frmTabNormative
         End If
     End Sub
 
-    Private Sub barControlliAggiungi_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barControlliAggiungi_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barControlliAggiungi.ItemClick
         Dim cmd As clsSqlDB = New clsSqlDB
         Dim row As DataRow = Nothing
         Dim n As Integer
@@ -736,7 +736,7 @@ Public Class frmTabNormative
         devGridListaControlliView.GetSelectedRows()(0) = n + 1
     End Sub
 
-    Private Sub barControlliElimina_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barControlliElimina_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barControlliElimina.ItemClick
         Dim idTable As Long = 0
         Dim codice As String = String.Empty
 

@@ -3390,7 +3390,8 @@ Module mdlDatabase
 
         'Recupero il valore
         readSQL = cmdSQL.ExecuteReader
-        If readSQL.Read = True Then
+        ' No movement in the depot gives a NULL sum, which stays 0.
+        If readSQL.Read = True AndAlso Not IsDBNull(readSQL("QNT")) Then
             strReturn = readSQL("QNT").ToString
         End If
 

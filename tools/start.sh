@@ -1,11 +1,13 @@
 #!/bin/bash
 # Builds the program, starts the private MariaDB (schema and seed on first run) and the program
-# under Mono. On a machine with no display it runs on a virtual one (xvfb-run).
+# under Mono, with the local SMTP sink (tools/smtp.sh). On a machine with no display it runs on a
+# virtual one (xvfb-run).
 set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
 dotnet build src/EvdaDex.vbproj -nologo -v q
 bash db/start-db.sh
+bash tools/smtp.sh
 cd src/bin/Debug
 export MONO_IOMAP=all
 if [ -n "$DISPLAY" ]; then
