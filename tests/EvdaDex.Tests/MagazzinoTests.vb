@@ -40,8 +40,12 @@ Public Class MagazzinoTests
         Return Ultima(Of frmAnaRicercaDati)(Function(x) x.m_TipoRicerca = tipo)
     End Function
 
-    ''' <summary>A new record form from the Nuovo button of the list of that ribbon button.</summary>
+    ''' <summary>A new record form from the Nuovo button of the list of that ribbon button. Open
+    ''' forms of that type are closed first: they share the list's tab name.</summary>
     Private Shared Function Nuovo(Of T As Form)(pulsante As Func(Of frmMDI, DevExpress.XtraBars.BarItem), tipo As String) As T
+        For Each f In Ambiente.Esegui(Function() Ambiente.MDI.TabbedView.Documents.Select(Function(d) d.Form).OfType(Of T).ToList)
+            Ambiente.Esegui(Sub() f.Close())
+        Next
         Premi(Elenco(pulsante, tipo).btnNuovo)
         Return Ultima(Of T)()
     End Function
@@ -167,5 +171,152 @@ Public Class MagazzinoTests
                         End Sub)
         Assert.Equal(2L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM ordini_fornitori WHERE Id_for=@p0", idFor)))
     End Sub
+
+
+    ''' <summary>Causale and depot of the stock documents (J38 tables), typed in with SQL.</summary>
+    Private Shared Function Deposito() As String
+        Dim d = Ambiente.Unico("DEP")
+        Inserisci("INSERT INTO materiali_depositi (Descrizione) VALUES (@p0)", d)
+        Return d
+    End Function
+
+    Private Shared Function Causale(tipo As String) As String
+        Dim c = Ambiente.Unico("CAU")
+        Inserisci("INSERT INTO materiali_documenti_causali (Descrizione, Tipo) VALUES (@p0, @p1)", c, tipo)
+        Return c
+    End Function
+
+    ''' <summary>Fills a load (C) or unload (S) document and saves it: causale, recipient, depot, the
+    ''' materials picked in one go, then their quantities typed in the grid.</summary>
+    Private Shared Sub Documento(f As frmMagazzinoCaricoScarico, causale As String, destinatario As String, deposito As String, quantita As Dictionary(Of String, Integer))
+        Ambiente.EseguiConDialogo(Sub() f.btnCausaleRicerca.PerformClick(), Scegli("Descrizione", causale))
+        Ambiente.EseguiConDialogo(Sub() f.btnDestinatarioRicerca.PerformClick(), Scegli("Ragione", destinatario))
+        Ambiente.Esegui(Sub() f.cmbDepositi.Text = deposito)
+        Ambiente.EseguiConDialogo(Sub() f.barAggiungiRiga.PerformClick(), Scegli("Codice", quantita.Keys.ToArray))
+        Ambiente.Esegui(Sub()
+                            Dim v = Vista(f, "devGridMateriali")
+                            For h = 0 To v.DataRowCount - 1
+                                v.SetRowCellValue(h, "Quantità", quantita(v.GetRowCellValue(h, "Codice").ToString))
+                            Next
+                            f.btnSalva.PerformClick()
+                        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J27_CaricoEScarico_CambianoLaQuantitaEScrivonoIMovimenti()
+        Ambiente.Avvia()
+        Dim ragione = Ambiente.Unico("FOR")
+        Fornitore(ragione)
+        Dim cliente = Ambiente.Unico("CLI")
+        Inserisci("INSERT INTO clienti (Ragione) VALUES (@p0)", cliente)
+        Dim dep = Deposito()
+        Dim m1 = Ambiente.Unico("MAT"), m2 = Ambiente.Unico("MAT")
+        Dim id1 = Materiale(m1), id2 = Materiale(m2)
+
+        Dim c = Nuovo(Of frmMagazzinoCaricoScarico)(Function(m) m.btnCaricoMagazzino, "CMM")
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub() c.btnSalva.PerformClick())
+        Assert.Contains("Causale", Ambiente.UltimiMessaggi())
+        Documento(c, Causale("C"), ragione, dep, New Dictionary(Of String, Integer) From {{m1, 5}, {m2, 3}})
+        Dim idCarico = CLng(Ambiente.Esegui(Function() c.txtId_sys.Text))
+        Assert.Equal(5D, CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", id1)))
+        Assert.Equal(3D, CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", id2)))
+        Assert.Equal(2L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM materiali_documenti_item WHERE Id_rif=@p0 AND Tab_rif='CARMAG'", idCarico)))
+        Stampa(Sub() c.btnStampa.PerformClick(), "repCaricoMagazzino.repx")
+
+        Dim s = Nuovo(Of frmMagazzinoCaricoScarico)(Function(m) m.btnScaricoMagazzino, "SMM")
+        Documento(s, Causale("S"), cliente, dep, New Dictionary(Of String, Integer) From {{m1, 2}})
+        Assert.Equal(3D, CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", id1)))
+        Assert.Equal(-2D, CDec(Ambiente.Valore("SELECT quantita FROM materiali_documenti_item WHERE id_mat=@p0 AND Tab_rif='SCAMAG'", id1)))
+        Stampa(Sub() s.btnStampa.PerformClick(), "repScaricoMagazzino.repx")
+    End Sub
+
+    <Fact>
+    Public Sub J28_Allineamento_PortaLaQuantitaAlContato()
+        Ambiente.Avvia()
+        Dim dep = Deposito()
+        Dim codice = Ambiente.Unico("MAT")
+        Dim idMat = Materiale(codice)
+        Dim a = Nuovo(Of frmMagazzinoAllineamento)(Function(m) m.btnAllineamentoMagazzino, "AMM")
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            a.cmbDepositi.Text = dep
+                            a.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("non ci sono Materali", Ambiente.UltimiMessaggi())
+        For Each contati In {7, 4}
+            Ambiente.EseguiConDialogo(Sub() a.barAggiungiRiga.PerformClick(), Scegli("Codice", codice))
+            Ambiente.Esegui(Sub()
+                                Vista(a, "devGridMateriali").SetRowCellValue(0, "Quantità", contati)
+                                a.btnSalva.PerformClick()
+                            End Sub)
+            Assert.Equal(CDec(contati), CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", idMat)))
+            Stampa(Sub() a.btnStampa.PerformClick(), "repAllineamentoMagazzino.repx")
+            Ambiente.Esegui(Sub()
+                                a.btnNuovo.PerformClick()
+                                a.cmbDepositi.Text = dep
+                            End Sub)
+        Next
+    End Sub
+
+
+    <Fact>
+    Public Sub J29_J30_MovimentiEInventario_MostranoIlMaterialeMosso()
+        Ambiente.Avvia()
+        Dim dep = Deposito()
+        Dim idCat = Inserisci("INSERT INTO materiali_categorie (Descrizione) VALUES (@p0)", Ambiente.Unico("CMA"))
+        Dim codice = Ambiente.Unico("MAT")
+        Dim idMat = Inserisci("INSERT INTO materiali (Codice, Descrizione, id_categoria, quantita) VALUES (@p0, @p0, @p1, 6)", codice, idCat)
+        Inserisci("INSERT INTO materiali_documenti_item (Tab_rif, tipo, id_mat, id_dep, data, quantita, id_usr) " &
+                  "SELECT 'CARMAG', 'C', @p0, id_sys, CURDATE(), 6, 1 FROM materiali_depositi WHERE Descrizione=@p1", idMat, dep)
+
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnMovimentiMagazzino.PerformClick())
+        Dim mov = Ultima(Of frmMagazzinoMovimenti)()
+        Premi(mov.btnAggiorna)
+        Dim r = Righe(mov, "devGrid", "Codice", codice)
+        Assert.Equal("CARMAG " & dep & " 6", r.Single()("TipoM").ToString & " " & r(0)("Deposito").ToString & " " & CInt(r(0)("Quantita")))
+
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnInventarioMagazzino.PerformClick())
+        Dim inv = Ultima(Of frmMagazzinoInventario)()
+        Premi(inv.btnAggiorna)
+        Assert.Equal(6D, CDec(Righe(inv, "devGrid", "Codice", codice).Single()("Quantita")))
+    End Sub
+
+
+    <Fact>
+    Public Sub J31_Strumenti_SalvaEImportaUnCsvDiTreStrumenti()
+        Ambiente.Avvia()
+        Dim matricola = Ambiente.Unico("STR")
+        Dim f = Nuovo(Of frmStrumenti)(Function(m) m.btnStrumenti, "STR")
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            f.txtMatricola.Text = matricola
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("Ordine Raccoglitore", Ambiente.UltimiMessaggi())
+        Ambiente.Esegui(Sub()
+                            f.txtOrdineRaccoglitore.Text = "A1" : f.txtStrumento.Text = "Calibro" : f.txtGrandezza.Text = "mm"
+                            f.txtFrequenzaTaratura.Text = "12" : f.txtTaratoDa.Text = "Lab" : f.txtReparto.Text = "Collaudo"
+                            f.cmbUso.SelectedIndex = 0 : f.txtDataScadenza.Text = Today.AddYears(1).ToString("d")
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Equal("Calibro", Ambiente.Valore("SELECT strumento FROM strumenti WHERE matricola=@p0", matricola))
+
+        Dim csv = Path.Combine(Path.GetTempPath(), matricola & ".csv")
+        File.WriteAllLines(csv, {"Ordine;Matricola;Strumento;Grandezza;Frequenza;TaratoDa;Reparto;InUso;;Soggetto;Scadenza;;;TaratoCon;Note"}.Concat(
+                           Enumerable.Range(1, 3).Select(Function(i) $"B{i};{matricola}-{i};Micrometro;mm;6;Lab;Collaudo;X;;X;31/12/2030;;;M{i};importato")))
+        Ambiente.EseguiConDialogo(Sub() f.btnImporta.PerformClick(),
+                                  Sub(d)
+                                      Dim controlli = Tutti(d)
+                                      controlli.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = csv
+                                      controlli.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                                  End Sub)
+        Assert.Equal(3L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM strumenti WHERE matricola LIKE @p0 AND in_uso=1 AND data_scadenza='2030-12-31'", matricola & "-%")))
+    End Sub
+
+    ''' <summary>All controls inside a control.</summary>
+    Private Shared Function Tutti(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Tutti(x)))
+    End Function
 
 End Class
