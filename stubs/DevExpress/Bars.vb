@@ -777,11 +777,11 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
             AddHandler form.TextChanged, Sub() If doc.TabButton IsNot Nothing Then doc.TabButton.Text = form.Text
             AddHandler form.FormClosed, Sub() RemoveDocument(doc)
             AddHandler form.Disposed, Sub() RemoveDocument(doc)
-            If Parent IsNot Nothing Then
-                form.MdiParent = Parent
-                form.WindowState = FormWindowState.Maximized
-            End If
+            If Parent IsNot Nothing Then form.MdiParent = Parent
             form.Show()
+            ' Maximized after Show: before it, Mono activates the child ahead of its Load (the
+            ' forms that load their record in Activated would then be cleared by Load).
+            If Parent IsNot Nothing Then form.WindowState = FormWindowState.Maximized
             MarkActive(form)
             Return doc
         End Function

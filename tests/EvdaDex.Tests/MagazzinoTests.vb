@@ -319,4 +319,77 @@ Public Class MagazzinoTests
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Tutti(x)))
     End Function
 
+
+    <Fact>
+    Public Sub J26_Materiale_CategoriaListiniClientiFornitoriEDuplica()
+        Ambiente.Avvia()
+        Dim codice = Ambiente.Unico("MAT")
+        Dim categoria = Ambiente.Unico("CMA")
+        Dim idCat = Inserisci("INSERT INTO materiali_categorie (Descrizione) VALUES (@p0)", categoria)
+        Dim cliente = Ambiente.Unico("CLI")
+        Dim idCli = Inserisci("INSERT INTO clienti (Ragione) VALUES (@p0)", cliente)
+        Dim ragione = Ambiente.Unico("FOR")
+        Dim idFor = Fornitore(ragione)
+        Dim f = Nuovo(Of frmMagazzinoAnagrafica)(Function(m) m.btnArticoli, "MAT")
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            f.txtCodice.Text = codice
+                            f.txtDescrizione.Text = "Sabbia"
+                            f.txtPrezzoAcquisto.Text = "2,50"
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("Categoria", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() f.btnRicercaCategoria.PerformClick(), Scegli("Descrizione", categoria))
+        Premi(f.btnSalva)
+        Dim idMat = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        Assert.Equal(idCat & " 2.500", Ambiente.Valore("SELECT CONCAT(id_categoria, ' ', PrezzoA) FROM materiali WHERE id_sys=@p0", idMat))
+
+        Ambiente.EseguiConDialogo(Sub() f.barClientiAggiungi.PerformClick(), Scegli("Ragione", cliente))
+        Ambiente.Esegui(Sub() Vista(f, "devGridClientiListino").SetRowCellValue(0, "Listino", 4.5D))
+        Ambiente.EseguiConDialogo(Sub() f.barFornitoriAggiungi.PerformClick(), Scegli("Ragione", ragione))
+        Assert.Equal(4.5D, CDec(Ambiente.Valore("SELECT Listino FROM materiali_listino_clienti WHERE id_mat=@p0 AND id_cli=@p1", idMat, idCli)))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM materiali_listino_fornitori WHERE id_mat=@p0 AND id_for=@p1", idMat, idFor)))
+
+        Ambiente.Esegui(Sub()
+                            f.btnDuplica.PerformClick()
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Equal(2L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM materiali WHERE Codice=@p0", codice)))
+    End Sub
+
+
+    <Fact>
+    Public Sub J21_VerniceELotto_IKitDelLottoEDellElencoESottoscorta()
+        Ambiente.Avvia()
+        Dim prodotto = Ambiente.Unico("VER")
+        Dim idFor = Fornitore(Ambiente.Unico("FOR"))
+        Dim f = Nuovo(Of frmTabMagazzino)(Function(m) m.btnTabellaVernici, "MAG")
+        Ambiente.Esegui(Sub()
+                            f.txtProdotto.Text = prodotto
+                            f.txtDescrizione.Text = "Primer"
+                            f.txtPuntoRiordino.Text = "10"
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Dim idMag = CLng(Ambiente.Valore("SELECT id_sys FROM magazzino_tipo WHERE Prodotto=@p0 AND PuntoRiordino=10", prodotto))
+        Dim lista = Elenco(Function(m) m.btnTabellaVernici, "MAG")
+        Dim v = Apri(Of frmTabMagazzino)(lista, "Prodotto", prodotto)
+        Ambiente.UltimiMessaggi()
+        Ambiente.EseguiConDialogo(Sub() v.barInserisciProvenienza.PerformClick(),
+                                  Sub(d)
+                                      Dim p = DirectCast(d, frmTabMagazzinoProvenienza)
+                                      p.btnSalva.PerformClick()
+                                      p.txtFornitore.Text = idFor.ToString
+                                      p.txtNKit.Text = "4"
+                                      p.dtScadenzaBaseNew.Text = Today.AddMonths(6).ToString("d")
+                                      p.btnSalva.PerformClick()
+                                  End Sub)
+        Dim messaggi = Ambiente.UltimiMessaggi()
+        Assert.Contains("'Fornitore' è vuoto", messaggi)
+        Assert.Contains("Stampare il barcode?", messaggi)
+        Assert.Equal(4L, CLng(Ambiente.Valore("SELECT Kit FROM magazzino_provenienza WHERE id_mag=@p0 AND id_for=@p1", idMag, idFor)))
+        Assert.Equal("4", Ambiente.Esegui(Function() v.txtKitTotali.Text))
+        Premi(lista.btnAggiorna)
+        Assert.Equal("SI", Righe(lista, "devGrid", "Prodotto", prodotto).Single()("SottoScorta"))
+    End Sub
+
 End Class
