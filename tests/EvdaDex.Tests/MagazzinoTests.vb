@@ -392,4 +392,85 @@ Public Class MagazzinoTests
         Assert.Equal("SI", Righe(lista, "devGrid", "Prodotto", prodotto).Single()("SottoScorta"))
     End Sub
 
+
+    ''' <summary>The messages stored by the SMTP sink (tools/smtp.sh, run/mail/new), newest first.</summary>
+    Private Shared Function Posta() As FileInfo()
+        Dim cartella = New DirectoryInfo(Path.GetDirectoryName(GetType(MagazzinoTests).Assembly.Location))
+        Do Until Directory.Exists(Path.Combine(cartella.FullName, "run", "mail", "new"))
+            cartella = cartella.Parent
+        Loop
+        Return New DirectoryInfo(Path.Combine(cartella.FullName, "run", "mail", "new")).GetFiles.OrderByDescending(Function(x) x.Name).ToArray
+    End Function
+
+    ''' <summary>The CSV attached to the newest message that holds the text, or "".</summary>
+    Private Shared Function CsvInviato(testo As String) As String
+        For Each messaggio In Posta()
+            Dim allegato = File.ReadAllText(messaggio.FullName).Split({"ReportVerniciSottoscorta.csv"}, StringSplitOptions.None).Last
+            Dim base64 = allegato.Split({vbCrLf & vbCrLf, vbLf & vbLf}, 2, StringSplitOptions.None).Last.Split("-"c)(0)
+            Dim csv = Text.Encoding.UTF8.GetString(Convert.FromBase64String(base64.Trim))
+            If csv.Contains(testo) Then Return csv
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>Runs the start-up timer of the main window again (what each start does after the
+    ''' login) and waits for it to finish.</summary>
+    Private Shared Sub Avvio()
+        Ambiente.Esegui(Sub() Ambiente.MDI.tTimerInit.Enabled = True)
+        For i = 1 To 100
+            If Not Ambiente.Esegui(Function() Ambiente.MDI.tTimerInit.Enabled) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Ambiente.Esegui(Sub() Application.DoEvents())
+    End Sub
+
+    <Fact>
+    Public Sub J22_InvioReport_DallElencoEAllAvvio_RecapitaIlCsvDelleVerniciSottoscorta()
+        Ambiente.Avvia()
+        Dim prodotto = Ambiente.Unico("VER")
+        Inserisci("INSERT INTO magazzino_tipo (Prodotto, Descrizione, PuntoRiordino) VALUES (@p0, 'Sottoscorta', 3)", prodotto)
+        Ambiente.EseguiConDialogo(Sub() Ambiente.MDI.btnOptionInvioReport.PerformClick(),
+                                  Sub(d)
+                                      Dim o = DirectCast(d, frmTabOpzioniInvioReport)
+                                      o.cmbInvio.SelectedIndex = 0
+                                      o.txtServerSmtp.Text = "localhost"
+                                      o.txtPortSmtp.Text = "2525"
+                                      o.txtSmtpUserName.Text = "magazzino@evdadex.test"
+                                      o.txtSmtpPassword.Text = ""
+                                      o.txtEmail.Text = "qualita@evdadex.test"
+                                      o.btnSalva.PerformClick()
+                                  End Sub)
+        Try
+            Dim lista = Elenco(Function(m) m.btnTabellaVernici, "MAG")
+            Premi(lista.btnAggiorna)
+            Ambiente.UltimiMessaggi()
+            Premi(lista.btnInvioReport)
+            Assert.Contains("inviato con successo", Ambiente.UltimiMessaggi())
+            Assert.Contains(prodotto & ";", CsvInviato(prodotto))
+
+            ' the under-stock list of its ribbon button holds only under-stock paints, and sends them too
+            Ambiente.Esegui(Sub() Ambiente.MDI.btnReportVernici.PerformClick())
+            Dim sottoscorta = Ultima(Of frmStatisticaVerniciSottoscorta)()
+            Premi(sottoscorta.btnAggiorna)
+            Assert.Single(Righe(sottoscorta, "devGrid", "Prodotto", prodotto))
+            Assert.Empty(Righe(sottoscorta, "devGrid", "SottoScorta", "NO"))
+            Dim messaggi = Posta().Length
+            Premi(sottoscorta.btnInvioReport)
+            Assert.Contains("inviato con successo", Ambiente.UltimiMessaggi())
+            Assert.Equal(messaggi + 1, Posta().Length)
+
+            ' the start-up send: weekly sent 3 days ago is not due; daily sent yesterday is
+            Ambiente.Valore("UPDATE tab_opzioni_invio_report SET tipologia_invio='S', data_invio=CURDATE() - INTERVAL 3 DAY WHERE id_sys=1")
+            Avvio()
+            Assert.Equal(messaggi + 1, Posta().Length)
+            Ambiente.Valore("UPDATE tab_opzioni_invio_report SET tipologia_invio='G', data_invio=CURDATE() - INTERVAL 1 DAY WHERE id_sys=1")
+            Avvio()
+            Assert.Equal(messaggi + 2, Posta().Length)
+            Assert.Equal(Today, CDate(Ambiente.Valore("SELECT data_invio FROM tab_opzioni_invio_report WHERE id_sys=1")))
+            Assert.Contains(prodotto & ";;Sottoscorta;;3;0;0;0;SI;0;", CsvInviato(prodotto))
+        Finally
+            Ambiente.Valore("UPDATE tab_opzioni_invio_report SET tipologia_invio='', smtp_server='' WHERE id_sys=1")
+        End Try
+    End Sub
+
 End Class
