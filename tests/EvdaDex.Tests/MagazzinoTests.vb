@@ -80,16 +80,20 @@ Public Class MagazzinoTests
                                End Function)
     End Function
 
-    ''' <summary>A print button reaches its report routine: the preview tab opens, or (layout not
-    ''' shipped) the routine stops at LoadLayout naming the layout.</summary>
+    ''' <summary>A print button reaches its report routine: its preview tab opens (and is closed
+    ''' again: previews of one name open once), or, with no layout shipped, the routine stops at
+    ''' LoadLayout naming the layout.</summary>
     Private Shared Sub Stampa(azione As Action, layout As String)
-        Dim schede = Ambiente.Esegui(Function() Ambiente.MDI.TabbedView.Documents.Count)
+        Dim prima = Ultima(Of frmReportViewer)()
         Try
             Ambiente.Esegui(azione)
-            Assert.True(Ultima(Of frmReportViewer)() IsNot Nothing AndAlso Ambiente.Esegui(Function() Ambiente.MDI.TabbedView.Documents.Count) > schede, "nessuna anteprima")
         Catch ex As Reflection.TargetInvocationException
             Assert.Contains(layout, ex.InnerException.Message)
+            Return
         End Try
+        Dim anteprima = Ultima(Of frmReportViewer)()
+        Assert.True(anteprima IsNot Nothing AndAlso anteprima IsNot prima, "nessuna anteprima")
+        Ambiente.Esegui(Sub() anteprima.Close())
     End Sub
 
     ''' <summary>A row typed in with SQL where another area's form would make it; returns its id.</summary>
@@ -471,6 +475,96 @@ Public Class MagazzinoTests
         Finally
             Ambiente.Valore("UPDATE tab_opzioni_invio_report SET tipologia_invio='', smtp_server='' WHERE id_sys=1")
         End Try
+    End Sub
+
+
+    <Fact>
+    Public Sub J23_GruppoNormative_ControlloRevisioniAggiornaNormativeEStampe()
+        Ambiente.Avvia()
+        Dim descrizione = Ambiente.Unico("GNO")
+        Dim g = Nuovo(Of frmTabGruppiNormative)(Function(m) m.btnGruppiNormative, "GNO")
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            g.txtDescrizione.Text = descrizione
+                            g.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("'Revisione'", Ambiente.UltimiMessaggi())
+        Ambiente.Esegui(Sub()
+                            g.txtRevisione.Text = "A"
+                            g.txtSigla.Text = "SG1"
+                            g.btnSalva.PerformClick()
+                        End Sub)
+        Dim idGrp = CLng(Ambiente.Esegui(Function() g.txtId_sys.Text))
+        Ambiente.EseguiConDialogo(Sub() g.barControlliAggiungi.PerformClick(),
+                                  Sub(d)
+                                      Dim c = DirectCast(d, frmTabControlliNormative)
+                                      c.txtDescrizione.Text = "Spessore"
+                                      c.cmbTipoControllo.SelectedIndex = 1
+                                      c.txtRevisione.Text = "1"
+                                      c.btnSalva.PerformClick()
+                                      c.Close()
+                                  End Sub)
+        Dim idCon = CLng(Ambiente.Valore("SELECT id_sys FROM controlli_normativa WHERE Id_grn=@p0 AND Tipo_Controllo='T'", idGrp))
+        Assert.Single(Righe(g, "devGridListaControlli", "id_sys", idCon))
+
+        Dim idNor = Inserisci("INSERT INTO normative (Codice, Descrizione, Id_Ngr) VALUES (@p0, 'Norma', @p1)", Ambiente.Unico("NOR"), idGrp)
+        Premi(g.btnAggiornaNormative)
+        Assert.Equal("SG1", Ambiente.Valore("SELECT Sigla FROM normative WHERE id_sys=@p0", idNor))
+        Assert.Equal(idCon, CLng(Ambiente.Valore("SELECT id_con FROM normative_controlli WHERE id_nor=@p0", idNor)))
+
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            g.txtRevisione.Text = "B"
+                            g.btnSalva.PerformClick()
+                            g.txtNoteRevisione.Text = "Spessori nuovi"
+                            g.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("inserire le Note", Ambiente.UltimiMessaggi())
+        Assert.Equal("B Spessori nuovi", Ambiente.Valore("SELECT CONCAT(Revisione, ' ', Note) FROM normative_gruppi_revisione WHERE Id_nor=@p0", idGrp))
+        Stampa(Sub() g.btnStampaScheda.PerformClick(), "repGruppiNormative.repx")
+        Stampa(Sub() g.btnStampaRevisioni.PerformClick(), "repGruppiNormativeRevisioni.repx")
+    End Sub
+
+    <Fact>
+    Public Sub J24_Normativa_GruppoMenuDeiControlliAttestatiECollaudatori()
+        Ambiente.Avvia()
+        Dim gruppo = Ambiente.Unico("GNO")
+        Dim idGrp = Inserisci("INSERT INTO normative_gruppi (Descrizione, Revisione, Sigla) VALUES (@p0, 'A', 'S')", gruppo)
+        Inserisci("INSERT INTO controlli_normativa (Descrizione, Tipo_Controllo, Id_grn) VALUES (@p0, 'T', @p1)", Ambiente.Unico("CNO"), idGrp)
+        Dim controllo = Ambiente.Unico("CNO")
+        Dim idCon = Inserisci("INSERT INTO controlli_normativa (Descrizione, Tipo_Controllo) VALUES (@p0, 'T')", controllo)
+        Dim cliente = Ambiente.Unico("CLI")
+        Dim idCli = Inserisci("INSERT INTO clienti (Ragione) VALUES (@p0)", cliente)
+        Dim collaudatore = Ambiente.Unico("COL")
+        Dim idCol = Inserisci("INSERT INTO utenti (Nome, `User`, Profilo) VALUES (@p0, @p0, 'C')", collaudatore)
+        Dim codice = Ambiente.Unico("NOR")
+
+        Dim n = Nuovo(Of frmTabNormative)(Function(m) m.btnNormative, "NOR")
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            n.txtCodiceNormativa.Text = codice
+                            n.txtDescrizione.Text = "Norma"
+                            n.txtRevisione.Text = "1"
+                            n.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("'Gruppo'", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() n.btnGruppoRicerca.PerformClick(), Scegli("Descrizione", gruppo))
+        Premi(n.btnSalva)
+        Dim idNor = CLng(Ambiente.Valore("SELECT id_sys FROM normative WHERE Codice=@p0 AND Id_Ngr=@p1", codice, idGrp))
+
+        n = Apri(Of frmTabNormative)(Elenco(Function(m) m.btnNormative, "NOR"), "Codice", codice)
+        Assert.Equal(1, Ambiente.Esegui(Function() Vista(n, "devGridListaControlli").DataRowCount))
+        ' the controls grid menu: Aggiungi and Elimina act on the standard's controls
+        Ambiente.EseguiConDialogo(Sub() n.barControlliAggiungi.PerformClick(), Scegli("Descrizione", controllo))
+        Assert.Equal(idCon, CLng(Ambiente.Valore("SELECT id_con FROM normative_controlli WHERE id_nor=@p0", idNor)))
+        Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM autorizzazioni_collaudatori WHERE id_nor=@p0", idNor)))
+        Premi(n.barControlliElimina)
+        Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM normative_controlli WHERE id_nor=@p0", idNor)))
+
+        Ambiente.EseguiConDialogo(Sub() n.barAttestatiAggiungi.PerformClick(), Scegli("Ragione", cliente))
+        Ambiente.EseguiConDialogo(Sub() n.barCollaudatoriAdd.PerformClick(), Scegli("Nome", collaudatore))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM normative_attestati WHERE id_nor=@p0 AND id_cli=@p1", idNor, idCli)))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM autorizzazioni_collaudatori WHERE id_nor=@p0 AND id_usr=@p1", idNor, idCol)))
     End Sub
 
 End Class
