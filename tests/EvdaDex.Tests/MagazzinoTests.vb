@@ -567,4 +567,118 @@ Public Class MagazzinoTests
         Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM autorizzazioni_collaudatori WHERE id_nor=@p0 AND id_usr=@p1", idNor, idCol)))
     End Sub
 
+
+    ''' <summary>An acceptance (J7) whose current step is a standard done outside by the supplier,
+    ''' with one control, and a next step; typed in with SQL. Returns the acceptance and step ids.</summary>
+    Private Shared Function LavorazioneEsterna(idFor As Long) As Long()
+        Dim idCli = Inserisci("INSERT INTO clienti (Ragione) VALUES (@p0)", Ambiente.Unico("CLI"))
+        Dim idPar = Inserisci("INSERT INTO partnumber (Codice, Descrizione) VALUES (@p0, 'Flangia')", Ambiente.Unico("PN"))
+        Dim idNor = Inserisci("INSERT INTO normative (Codice, Descrizione, Lavorazione_Esterna, Id_For) VALUES (@p0, 'Anodizzazione', 1, @p1)", Ambiente.Unico("NOR"), idFor)
+        Dim idCon = Inserisci("INSERT INTO controlli_normativa (Descrizione, Tipo_Controllo, Val1) VALUES ('Spessore', 'T', '12')")
+        Inserisci("INSERT INTO normative_controlli (id_nor, id_con) VALUES (@p0, @p1)", idNor, idCon)
+        Dim idAcc = Inserisci("INSERT INTO accettazioni (Anno, Numero, id_cli, id_par, quantita, iniziato, stato, riferimento_ciclo) " &
+                              "VALUES (YEAR(CURDATE()), 90000 + FLOOR(RAND() * 9999), @p0, @p1, 10, 'S', 'L', 'RC')", idCli, idPar)
+        Dim idLav = Inserisci("INSERT INTO lavorazioni (id_acc, id_nor, posizione, stato) VALUES (@p0, @p1, 1, 'C')", idAcc, idNor)
+        Inserisci("INSERT INTO lavorazioni (id_acc, id_nor, posizione, stato) VALUES (@p0, 0, 2, 'L')", idAcc)
+        Return {idAcc, idLav}
+    End Function
+
+    <Fact>
+    Public Sub J19_SpedizioneContoTerzi_DdtDellaLavorazioneEsternaEStampe()
+        Ambiente.Avvia()
+        Dim ragione = Ambiente.Unico("FOR")
+        Dim idFor = Fornitore(ragione)
+        Dim lav = LavorazioneEsterna(idFor)
+        Dim causale = Ambiente.Unico("SPE")
+        Inserisci("INSERT INTO causali_spedizioni (Descrizione) VALUES (@p0)", causale)
+        Dim vettore = Ambiente.Unico("VET")
+        Inserisci("INSERT INTO vettori (Nome) VALUES (@p0)", vettore)
+
+        Dim s = Nuovo(Of frmFornitoriSpedizioni)(Function(m) m.btnSpedizioniCT, "SCT")
+        Ambiente.UltimiMessaggi()
+        Premi(s.btnSalva)
+        Assert.Contains("'Fornitore' è vuoto", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() s.btnFornitoreRicerca.PerformClick(), Scegli("Ragione", ragione))
+        Ambiente.EseguiConDialogo(Sub() s.btnSpedizioneRicerca.PerformClick(), Scegli("Descrizione", causale))
+        Ambiente.EseguiConDialogo(Sub() s.btnVettoreRicerca.PerformClick(), Scegli("Nome", vettore))
+        Ambiente.EseguiConDialogo(Sub() s.barAggiungiRiga.PerformClick(), Scegli("id_sys", lav(1)))
+        Ambiente.Risposta = DialogResult.No
+        Try
+            Ambiente.Esegui(Sub()
+                                s.txtColli.Text = "2"
+                                s.txtAspettoBeni.Text = "Casse"
+                                Vista(s, "devGrid").SetRowCellValue(0, "Qnt. da spedire", 6)
+                                s.btnSalva.PerformClick()
+                            End Sub)
+        Finally
+            Ambiente.Risposta = DialogResult.Yes
+        End Try
+        Dim idBol = CLng(Ambiente.Esegui(Function() s.txtId_sys.Text))
+        Assert.Equal(idFor, CLng(Ambiente.Valore("SELECT Id_for FROM bolle WHERE id_sys=@p0 AND Tipo='X'", idBol)))
+        Assert.Equal(6L, CLng(Ambiente.Valore("SELECT qnt_spedita FROM bolle_item WHERE id_bol=@p0 AND id_lav=@p1 AND id_acc=@p2", idBol, lav(1), lav(0))))
+        Stampa(Sub() s.btnStampaDDT.PerformClick(), "repFornitoriDDT.repx")
+        Stampa(Sub() s.btnStampaOrdineAcquisto.PerformClick(), "repFornitoriOrdine.repx")
+    End Sub
+
+    <Fact>
+    Public Sub J20_RicezioneContoTerzi_ChiudeLaFaseScriveIControlliEdElimina()
+        Ambiente.Avvia()
+        Dim ragione = Ambiente.Unico("FOR")
+        Dim idFor = Fornitore(ragione)
+        Dim lav = LavorazioneEsterna(idFor)
+        Dim idBol = Inserisci("INSERT INTO bolle (Anno, Numero, Data, Tipo, Id_for) VALUES (YEAR(CURDATE()), 1, CURDATE(), 'X', @p0)", idFor)
+        Dim idItem = Inserisci("INSERT INTO bolle_item (id_bol, id_acc, id_lav, qnt_spedita) VALUES (@p0, @p1, @p2, 6)", idBol, lav(0), lav(1))
+
+        Dim r = Nuovo(Of frmFornitoriRicezioni)(Function(m) m.btnRicezioniCT, "RCT")
+        Ambiente.UltimiMessaggi()
+        Premi(r.btnSalva)
+        Assert.Contains("'DDT' è vuoto", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() r.btnFornitoreRicerca.PerformClick(), Scegli("Ragione", ragione))
+        Ambiente.EseguiConDialogo(Sub() r.barAggiungiRiga.PerformClick(), Scegli("id_sys", idItem))
+        Ambiente.Esegui(Sub()
+                            r.txtDDT.Text = "D" & idItem
+                            r.txtDataDDT.Text = Today.ToString("d")
+                            r.btnSalva.PerformClick()
+                        End Sub)
+        Dim idRic = CLng(Ambiente.Esegui(Function() r.txtId_sys.Text))
+        Assert.Equal(6L, CLng(Ambiente.Valore("SELECT qnt_ricevuta FROM ricezione_ct WHERE id_sys=@p0 AND id_lav=@p1", idRic, lav(1))))
+        Assert.Equal("F 6", Ambiente.Valore("SELECT CONCAT(stato, ' ', qnt_lavorata) FROM lavorazioni WHERE id_sys=@p0", lav(1)))
+        Assert.Equal("C", Ambiente.Valore("SELECT stato FROM lavorazioni WHERE id_acc=@p0 AND posizione=2", lav(0)))
+        Assert.Equal(6L, CLng(Ambiente.Valore("SELECT qnt_ricevuta FROM bolle_item WHERE id_sys=@p0", idItem)))
+        Assert.Equal("12", Ambiente.Valore("SELECT valore1 FROM lavorazione_controlli WHERE id_lav=@p0", lav(1)))
+
+        Premi(r.btnElimina)
+        Assert.Equal("D", Ambiente.Valore("SELECT flag FROM ricezione_ct WHERE id_sys=@p0", idRic))
+        Assert.Equal("", Ambiente.Esegui(Function() r.txtId_sys.Text))
+    End Sub
+
+
+    <Fact>
+    Public Sub Sottoscorta_KitNonScadutiSottoIlPuntoDiRiordinoEAccettazioniAttive()
+        Ambiente.Avvia()
+        ' lots of each paint (kits, expired?, active?) with reorder point 10
+        Dim lotti = {({5, 0, 1}, {0, 0, 0}), ({8, 0, 1}, {4, 1, 1}), ({12, 0, 1}, {3, 1, 0}), ({0, 0, 0}, {0, 0, 0})}
+        Dim attese = {"5 0 5 SI 0", "12 4 8 SI 0", "12 0 12 NO 0", "0 0 0 SI 1"}
+        Dim prodotti As New List(Of String)
+        For Each coppia In lotti
+            Dim prodotto = Ambiente.Unico("VER")
+            prodotti.Add(prodotto)
+            Dim idMag = Inserisci("INSERT INTO magazzino_tipo (Prodotto, PuntoRiordino) VALUES (@p0, 10)", prodotto)
+            For Each l In {coppia.Item1, coppia.Item2}.Where(Function(x) x(0) > 0)
+                Inserisci("INSERT INTO magazzino_provenienza (id_mag, Kit, scadenza_base_new, flag) VALUES (@p0, @p1, @p2, @p3)",
+                          idMag, l(0), Today.AddDays(If(l(1) = 1, -1, 30)), If(l(2) = 1, "A", "D"))
+            Next
+            If coppia.Item1(0) = 0 Then
+                Dim idAcc = Inserisci("INSERT INTO accettazioni (stato, flag) VALUES ('L', 'A')")
+                Inserisci("INSERT INTO lavorazioni (id_acc, id_mag) VALUES (@p0, @p1)", idAcc, idMag)
+            End If
+        Next
+        Dim lista = Elenco(Function(m) m.btnTabellaVernici, "MAG")
+        Premi(lista.btnAggiorna)
+        For i = 0 To 3
+            Dim r = Righe(lista, "devGrid", "Prodotto", prodotti(i)).Single
+            Assert.Equal(attese(i), String.Join(" ", {"KitTot", "KitScaduto", "KitNonScaduti", "SottoScorta", "nAccettazioniAttive"}.Select(Function(c) r(c).ToString)))
+        Next
+    End Sub
+
 End Class
