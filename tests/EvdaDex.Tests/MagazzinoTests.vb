@@ -433,6 +433,15 @@ Public Class MagazzinoTests
         Ambiente.Avvia()
         Dim prodotto = Ambiente.Unico("VER")
         Inserisci("INSERT INTO magazzino_tipo (Prodotto, Descrizione, PuntoRiordino) VALUES (@p0, 'Sottoscorta', 3)", prodotto)
+        ' no SMTP server set: nothing is sent
+        Ambiente.Valore("UPDATE tab_opzioni_invio_report SET smtp_server='' WHERE id_sys=1")
+        Dim lista = Elenco(Function(m) m.btnTabellaVernici, "MAG")
+        Dim messaggi = Posta().Length
+        Ambiente.UltimiMessaggi()
+        Premi(lista.btnInvioReport)
+        Assert.DoesNotContain("inviato", Ambiente.UltimiMessaggi())
+        Assert.Equal(messaggi, Posta().Length)
+
         Ambiente.EseguiConDialogo(Sub() Ambiente.MDI.btnOptionInvioReport.PerformClick(),
                                   Sub(d)
                                       Dim o = DirectCast(d, frmTabOpzioniInvioReport)
@@ -445,7 +454,6 @@ Public Class MagazzinoTests
                                       o.btnSalva.PerformClick()
                                   End Sub)
         Try
-            Dim lista = Elenco(Function(m) m.btnTabellaVernici, "MAG")
             Premi(lista.btnAggiorna)
             Ambiente.UltimiMessaggi()
             Premi(lista.btnInvioReport)
@@ -458,7 +466,7 @@ Public Class MagazzinoTests
             Premi(sottoscorta.btnAggiorna)
             Assert.Single(Righe(sottoscorta, "devGrid", "Prodotto", prodotto))
             Assert.Empty(Righe(sottoscorta, "devGrid", "SottoScorta", "NO"))
-            Dim messaggi = Posta().Length
+            messaggi = Posta().Length
             Premi(sottoscorta.btnInvioReport)
             Assert.Contains("inviato con successo", Ambiente.UltimiMessaggi())
             Assert.Equal(messaggi + 1, Posta().Length)
