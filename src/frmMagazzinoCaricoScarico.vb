@@ -376,7 +376,8 @@ err_init:
             txtDestinatario.Tag = objDataReader("id_des")
             txtDestinatario.Text = objDataReader("id_des")
             txtDestinatarioDescrizione.Text = objDataReader("Ragione")
-            txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
+            ' A document saved with no reference date has NULL there and keeps the field empty.
+            If Not IsDBNull(objDataReader("riferimento_data")) Then txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
             txtRiferimentoDocumento.Text = objDataReader("riferimento")
             txtNote.Text = objDataReader("Note")
 
@@ -465,7 +466,8 @@ err_init:
             txtDestinatario.Tag = objDataReader("id_des")
             txtDestinatario.Text = objDataReader("id_des")
             txtDestinatarioDescrizione.Text = objDataReader("Ragione")
-            txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
+            ' A document saved with no reference date has NULL there and keeps the field empty.
+            If Not IsDBNull(objDataReader("riferimento_data")) Then txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
             txtRiferimentoDocumento.Text = objDataReader("riferimento")
             txtNote.Text = objDataReader("Note")
 

@@ -54,6 +54,11 @@ Public Class MagazzinoTests
         Ambiente.Esegui(Sub() pulsante.PerformClick())
     End Sub
 
+    ''' <summary>The list reloaded with all its rows (Tutti), not the first 1000.</summary>
+    Private Shared Sub TutteLeRighe(lista As frmAnaRicercaDati)
+        Premi(If(Ambiente.Esegui(Function() lista.btnTutti.Checked), lista.btnAggiorna, lista.btnTutti))
+    End Sub
+
     ''' <summary>Opens the record of the list row whose column holds the value (Modifica).</summary>
     Private Shared Function Apri(Of T As Form)(lista As frmAnaRicercaDati, colonna As String, valore As Object) As T
         Modifica(lista, colonna, valore)
@@ -61,8 +66,8 @@ Public Class MagazzinoTests
     End Function
 
     Private Shared Sub Modifica(lista As frmAnaRicercaDati, colonna As String, valore As Object)
+        TutteLeRighe(lista)
         Ambiente.Esegui(Sub()
-                            lista.btnAggiorna.PerformClick()
                             Dim v = Vista(lista, "devGrid")
                             For h = 0 To v.RowCount - 1
                                 If v.GetRowCellValue(h, colonna).ToString = valore.ToString Then v.FocusedRowHandle = h
@@ -227,6 +232,8 @@ Public Class MagazzinoTests
         Assert.Equal(3D, CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", id2)))
         Assert.Equal(2L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM materiali_documenti_item WHERE Id_rif=@p0 AND Tab_rif='CARMAG'", idCarico)))
         Stampa(Sub() c.btnStampa.PerformClick(), "repCaricoMagazzino.repx")
+        Dim riaperto = Apri(Of frmMagazzinoCaricoScarico)(Elenco(Function(m) m.btnCaricoMagazzino, "CMM"), "id_sys", idCarico)
+        Assert.Equal(2, Ambiente.Esegui(Function() Vista(riaperto, "devGridMateriali").DataRowCount))
 
         Dim s = Nuovo(Of frmMagazzinoCaricoScarico)(Function(m) m.btnScaricoMagazzino, "SMM")
         Documento(s, Causale("S"), cliente, dep, New Dictionary(Of String, Integer) From {{m1, 2}})
@@ -392,7 +399,7 @@ Public Class MagazzinoTests
         Assert.Contains("Stampare il barcode?", messaggi)
         Assert.Equal(4L, CLng(Ambiente.Valore("SELECT Kit FROM magazzino_provenienza WHERE id_mag=@p0 AND id_for=@p1", idMag, idFor)))
         Assert.Equal("4", Ambiente.Esegui(Function() v.txtKitTotali.Text))
-        Premi(lista.btnAggiorna)
+        TutteLeRighe(lista)
         Assert.Equal("SI", Righe(lista, "devGrid", "Prodotto", prodotto).Single()("SottoScorta"))
     End Sub
 
@@ -454,7 +461,7 @@ Public Class MagazzinoTests
                                       o.btnSalva.PerformClick()
                                   End Sub)
         Try
-            Premi(lista.btnAggiorna)
+            TutteLeRighe(lista)
             Ambiente.UltimiMessaggi()
             Premi(lista.btnInvioReport)
             Assert.Contains("inviato con successo", Ambiente.UltimiMessaggi())
@@ -682,7 +689,7 @@ Public Class MagazzinoTests
             End If
         Next
         Dim lista = Elenco(Function(m) m.btnTabellaVernici, "MAG")
-        Premi(lista.btnAggiorna)
+        TutteLeRighe(lista)
         For i = 0 To 3
             Dim r = Righe(lista, "devGrid", "Prodotto", prodotti(i)).Single
             Assert.Equal(attese(i), String.Join(" ", {"KitTot", "KitScaduto", "KitNonScaduti", "SottoScorta", "nAccettazioniAttive"}.Select(Function(c) r(c).ToString)))
