@@ -376,7 +376,8 @@ err_init:
             txtDestinatario.Tag = objDataReader("id_des")
             txtDestinatario.Text = objDataReader("id_des")
             txtDestinatarioDescrizione.Text = objDataReader("Ragione")
-            txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
+            ' A document saved with no reference date has NULL there and keeps the field empty.
+            If Not IsDBNull(objDataReader("riferimento_data")) Then txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
             txtRiferimentoDocumento.Text = objDataReader("riferimento")
             txtNote.Text = objDataReader("Note")
 
@@ -465,7 +466,8 @@ err_init:
             txtDestinatario.Tag = objDataReader("id_des")
             txtDestinatario.Text = objDataReader("id_des")
             txtDestinatarioDescrizione.Text = objDataReader("Ragione")
-            txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
+            ' A document saved with no reference date has NULL there and keeps the field empty.
+            If Not IsDBNull(objDataReader("riferimento_data")) Then txtRiferimentoData.Text = FormatDateTime(CDate(objDataReader("riferimento_data").ToString), DateFormat.GeneralDate)
             txtRiferimentoDocumento.Text = objDataReader("riferimento")
             txtNote.Text = objDataReader("Note")
 
@@ -864,7 +866,7 @@ err_init:
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("PrezzoA"), nPrezzoA)
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("PrezzoV"), nPrezzoV)
 
-                nDispo = getDisponibilitaMaterialeDeposito(objDataReader("id_mat"), cmbDepositi.EditValue)
+                nDispo = getDisponibilitaMaterialeDeposito(objDataReader("Id_sys"), cmbDepositi.EditValue)
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("Disponibilità"), nDispo)
 
                 devGridMaterialiView.SetRowCellValue(nRowIndex, devGridMaterialiView.Columns("Quantità"), "1")

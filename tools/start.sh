@@ -1,6 +1,7 @@
 #!/bin/bash
 # Builds the program, starts the private MariaDB (schema and seed on first run) and the program
-# under Mono. On a machine with no display it runs on a virtual one (xvfb-run).
+# under Mono, with the local SMTP sink (tools/smtp.sh). On a machine with no display it runs on a
+# virtual one (xvfb-run).
 set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
@@ -17,6 +18,12 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
   GATEWAY=$!
   trap 'kill $GATEWAY' EXIT
 fi
+bash tools/smtp.sh
+# The first time, the e-mail report options point at the sink: a daily report, the first one sent
+# at this start.
+mariadb --no-defaults -h 127.0.0.1 -u evdadex -pevdadex belralio -e "UPDATE tab_opzioni_invio_report SET \
+  tipologia_invio='G', smtp_server='localhost', smtp_port='${SMTP_PORT:-2525}', smtp_user='magazzino@evdadex.local', \
+  email_invio='qualita@evdadex.local' WHERE id_sys=1 AND IFNULL(smtp_server,'')=''"
 cd src/bin/Debug
 sed -i 's#https://www.invoice-gateway.example#http://127.0.0.1:8755#' EvdaDex.exe.config
 export MONO_IOMAP=all
