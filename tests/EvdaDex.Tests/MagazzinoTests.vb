@@ -89,15 +89,12 @@ Public Class MagazzinoTests
     ''' again: previews of one name open once), or, with no layout shipped, the routine stops at
     ''' LoadLayout naming the layout.</summary>
     Private Shared Sub Stampa(azione As Action, layout As String)
-        Dim prima = Ultima(Of frmReportViewer)()
-        Try
-            Ambiente.Esegui(azione)
-        Catch ex As Reflection.TargetInvocationException
-            Assert.Contains(layout, ex.InnerException.Message)
-            Return
-        End Try
+        ' previews left open (e.g. the one after Salva) would only be brought to front
+        Dim aperte = Ambiente.Esegui(Function() Ambiente.MDI.TabbedView.Documents.Select(Function(d) d.Form).OfType(Of frmReportViewer).ToList)
+        Ambiente.Esegui(Sub() aperte.ForEach(Sub(f) f.Close()))
+        Ambiente.Esegui(azione)
         Dim anteprima = Ultima(Of frmReportViewer)()
-        Assert.True(anteprima IsNot Nothing AndAlso anteprima IsNot prima, "nessuna anteprima")
+        Assert.True(anteprima IsNot Nothing AndAlso anteprima.mReport.GetLines.Count > 0, "nessuna anteprima")
         Ambiente.Esegui(Sub() anteprima.Close())
     End Sub
 
