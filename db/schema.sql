@@ -473,7 +473,7 @@ CREATE TABLE normative (
   Flag_Modifica INT DEFAULT 0,
   `Certificato_Conformità` INT DEFAULT 0,
   Richiesta_Qualifica INT DEFAULT 0,
-  Lavorazione_Esterna INT DEFAULT 0,
+  Lavorazione_Esterna CHAR(1) DEFAULT '0',
   Consumo_Materiale CHAR(1) DEFAULT 0,
   Default_Lavorazione CHAR(1) DEFAULT '',
   Id_For INT DEFAULT 0,

@@ -8,8 +8,9 @@ dotnet build src/EvdaDex.vbproj -nologo -v q
 bash db/start-db.sh
 cd src/bin/Debug
 export MONO_IOMAP=all
+source "$ROOT/tools/com5.sh" "$PWD"
 if [ -n "$DISPLAY" ]; then
-  exec mono EvdaDex.exe
+  mono EvdaDex.exe
 else
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" mono EvdaDex.exe
+  xvfb-run -a -s "-screen 0 1280x1024x24" mono EvdaDex.exe
 fi

@@ -9,4 +9,5 @@ bash db/start-db.sh
 RUNNER="$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48 -name xunit.console.exe | head -1)"
 cd tests/EvdaDex.Tests/bin/Debug
 export MONO_IOMAP=all
+source "$ROOT/tools/com5.sh" "$PWD"
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" EvdaDex.Tests.dll -parallel none -noappdomain -noshadow "$@"

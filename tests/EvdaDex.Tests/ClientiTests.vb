@@ -1,0 +1,155 @@
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Grid
+
+''' <summary>J4-J10, J25: customers, part numbers, offers, orders, acceptances, work processes.</summary>
+Public Class ClientiTests
+
+#Region "Aiuti"
+
+    Private Shared Function Sql(testo As String, ParamArray p() As Object) As Object
+        Ambiente.Avvia()
+        Return Ambiente.Valore(testo, p)
+    End Function
+
+    ''' <summary>The grid view of a form (the first grid when none is named).</summary>
+    Private Shared Function Vista(c As Control, Optional nome As String = Nothing) As GridView
+        For Each x As Control In c.Controls
+            If TypeOf x Is GridControl AndAlso (nome Is Nothing OrElse x.Name = nome) Then Return CType(CType(x, GridControl).MainView, GridView)
+            Dim v = Vista(x, nome)
+            If v IsNot Nothing Then Return v
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The last open tab of this name.</summary>
+    Private Shared Function Scheda(nome As String) As Form
+        Return Ambiente.Esegui(Function() Ambiente.MDI.TabbedView.Documents.Cast(Of Object).Select(Function(d) CType(d.Form, Form)).LastOrDefault(Function(f) f.Name = nome))
+    End Function
+
+    ''' <summary>Answers a frmSceltaDati: the row whose column holds the value, then Seleziona.</summary>
+    Private Shared Function Scegli(colonna As String, valore As Object, Optional poi As Action(Of Form) = Nothing) As Action(Of Form)
+        Return Sub(f)
+                   Ambiente.Dialogo = poi
+                   Dim v = Vista(f)
+                   Dim i = Enumerable.Range(0, v.RowCount).First(Function(r) CStr(v.GetRowCellValue(r, colonna)) = CStr(valore))
+                   v.FocusedRowHandle = i
+                   DirectCast(f, frmSceltaDati).btnSeleziona.PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Function Nuovo(testo As String, ParamArray p() As Object) As Long
+        Return CLng(Sql(testo & "; SELECT LAST_INSERT_ID()", p))
+    End Function
+
+    Private Shared Function Cliente() As Long
+        Return Nuovo("INSERT INTO clienti (Ragione, PIva) VALUES (@p0, '01234567890')", Ambiente.Unico("CLI"))
+    End Function
+
+    ''' <summary>A standard with one control (values V1, V2).</summary>
+    Private Shared Function Normativa(Optional sigla As String = "") As Long
+        Dim idCon = Nuovo("INSERT INTO controlli_normativa (Codice, Descrizione, Val1, Val2) VALUES (@p0, 'Spessore', 'V1', 'V2')", Ambiente.Unico("CON"))
+        Dim idNor = Nuovo("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla) VALUES (@p0, 'Normativa di prova', 'A', @p1)", Ambiente.Unico("NOR"), sigla)
+        Sql("INSERT INTO normative_controlli (id_nor, id_con, posizione) VALUES (@p0, @p1, 0)", idNor, idCon)
+        Return idNor
+    End Function
+
+    ''' <summary>A part number priced for a customer, with its standards (partnumber_normative).</summary>
+    Private Shared Function Partnumber(idCli As Long, listino As Decimal, ParamArray normative() As Long) As Long
+        Dim idPar = Nuovo("INSERT INTO partnumber (Codice, Revisione, Descrizione, Lead_Time) VALUES (@p0, 'A', 'Staffa', 5)", Ambiente.Unico("PN"))
+        Dim idPac = Nuovo("INSERT INTO partnumber_clienti (id_par, id_cli, listino) VALUES (@p0, @p1, @p2)", idPar, idCli, listino)
+        For i = 0 To normative.Length - 1
+            Sql("INSERT INTO partnumber_normative (id_pac, id_nor, posizione) VALUES (@p0, @p1, @p2)", idPac, normative(i), i)
+        Next
+        Return idPar
+    End Function
+
+    ''' <summary>A report routine reached: its viewer tab opened, or its layout looked for.</summary>
+    Private Shared Sub Stampa(azione As Action, nome As String, layout As String)
+        Ambiente.Esegui(Sub() Ambiente.MDI.TabbedView.Documents.Cast(Of Object).Select(Function(d) CType(d.Form, Form)).Where(Function(x) x.Name = nome).ToList.ForEach(Sub(x) x.Close()))
+        Try
+            Ambiente.Esegui(azione)
+        Catch ex As Exception When ex.InnerException IsNot Nothing AndAlso ex.InnerException.Message.Contains(layout)
+            Return
+        End Try
+        Assert.NotNull(Scheda(nome))
+    End Sub
+
+#End Region
+
+    <Fact>
+    Public Sub J4_AnagraficaCliente_SalvaListinoEStampa()
+        Dim ragione = Ambiente.Unico("CLI")
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnClienteRicerca.PerformClick())
+        Dim sg = CType(Scheda("Anagrafica Clienti"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
+        Dim f = CType(Scheda("Scheda Clienti"), frmClientiAnagrafica)
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            f.txtRagioneSociale.Text = ragione
+                            f.cmbRaggruppaOrdini.SelectedIndex = 0
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("Partita IVA o il Codice Fiscale", Ambiente.UltimiMessaggi())
+        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM clienti WHERE Ragione=@p0", ragione)))
+        Ambiente.Esegui(Sub()
+                            f.txtPartitaIva.Text = "01234567890"
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("Salvataggio effettuato", Ambiente.UltimiMessaggi())
+        Dim id = CLng(Sql("SELECT id_sys FROM clienti WHERE Ragione=@p0 AND CodiceDestinatario='0000000' AND CodiceNazione='IT'", ragione))
+        Assert.Equal(CStr(id), Ambiente.Esegui(Function() f.txtId_sys.Text))
+
+        ' the part-number price grid of the customer writes partnumber_clienti at once
+        Dim idPar = Partnumber(id, 10D)
+        Ambiente.Esegui(Sub()
+                            f.Compila()
+                            Vista(f).SetRowCellValue(0, "Listino", 12.5D)
+                        End Sub)
+        Assert.Equal(12.5D, CDec(Sql("SELECT listino FROM partnumber_clienti WHERE id_par=@p0", idPar)))
+        Stampa(Sub() f.btnStampaListinoCliente.PerformClick(), "Report Listini Clienti", "repClientiListini.repx")
+    End Sub
+
+    <Fact>
+    Public Sub J25_Partnumber_SalvaPrezziNormativeCopiaIncollaEStampaCiclo()
+        Dim idCli1 = Cliente(), idCli2 = Cliente(), idNor = Normativa()
+        Dim idPrg = Nuovo("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
+        Dim codice = Ambiente.Unico("PN")
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnGestionePartNumber.PerformClick())
+        Dim sg = CType(Scheda("Anagrafica PartNumber"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
+        Dim f = CType(Scheda("Gestione Partnumber"), frmPartnumberAnagrafica)
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            f.txtPartNumber.Text = codice
+                            f.txtDescrizione.Text = "Staffa"
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("'Programma' non è presente", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() f.btnProgrammaRicerca.PerformClick(), Scegli("Id_sys", idPrg))
+        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        Dim idPar = CLng(Sql("SELECT id_sys FROM partnumber WHERE Codice=@p0 AND Id_Pro=@p1", codice, idPrg))
+
+        ' customer prices, then a standard for the first customer's price row
+        Ambiente.EseguiConDialogo(Sub() f.barClientiAggiungi.PerformClick(), Scegli("id_sys", idCli1))
+        Ambiente.EseguiConDialogo(Sub() f.barClientiAggiungi.PerformClick(), Scegli("id_sys", idCli2))
+        Dim prezzi = Vista(f, "devGridClientiListino")
+        Ambiente.Esegui(Sub() prezzi.SetRowCellValue(0, "Listino", 7.25D))
+        Assert.Equal(7.25D, CDec(Sql("SELECT listino FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli1)))
+        Ambiente.Esegui(Sub() prezzi.FocusedRowHandle = 0)
+        Ambiente.EseguiConDialogo(Sub() f.barAggiungiNormativa.PerformClick(), Scegli("Id_sys", idNor))
+        Const conta = "SELECT COUNT(*) FROM partnumber_normative n JOIN partnumber_clienti c ON c.id_sys=n.id_pac WHERE c.id_par=@p0 AND c.id_cli=@p1 AND n.id_nor=@p2"
+        Assert.Equal(1L, CLng(Sql(conta, idPar, idCli1, idNor)))
+
+        ' copy the first customer's standards, paste them onto the second
+        Ambiente.Esegui(Sub()
+                            prezzi.SelectRow(0)
+                            f.barCopiaNormative.PerformClick()
+                            prezzi.FocusedRowHandle = 1
+                            prezzi.SelectRow(1)
+                            f.barIncollaNormative.PerformClick()
+                        End Sub)
+        Assert.Equal(1L, CLng(Sql(conta, idPar, idCli2, idNor)))
+        Stampa(Sub() f.btnStampaCiclo.PerformClick(), "Stampa Lavorazione", "repLavorazione.repx")
+    End Sub
+
+End Class
