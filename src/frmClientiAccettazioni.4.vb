@@ -164,8 +164,8 @@ Partial Public Class frmClientiAccettazioni
             devGridNormativeView.SetRowCellValue(numRowInGrid, "SIGLA", rsGrid("sigla"))
 
             'DataAvanzamento
-            If rsGrid("data").ToString = "0000-00-00 00:00:00" Then
-                ' A zero date-time means the step has never advanced, so the cell is left blank.
+            If rsGrid("data").ToString = "0000-00-00 00:00:00" OrElse IsDBNull(rsGrid("data")) Then
+                ' A zero or missing date-time means the step has never advanced, so the cell is left blank.
                 devGridNormativeView.SetRowCellValue(numRowInGrid, "DATA_AVANZAMENTO", "")
             Else
                 ' The text is parsed with the current culture, then shown as dd/MM/yyyy HH:mm:ss.

@@ -78,7 +78,7 @@ Partial Public Class frmClientiAccettazioni
 
     End Sub
 
-    Private Sub cmbRepartoLavorazione_Enter(sender As Object, e As EventArgs)
+    Private Sub cmbRepartoLavorazione_Enter(sender As Object, e As EventArgs) Handles cmbRepartoLavorazione.Enter
         ' Sending F4 opens the drop-down as soon as the field gets focus.
         SendKeys.Send("{F4}")
     End Sub

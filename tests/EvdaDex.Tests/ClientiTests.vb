@@ -74,6 +74,27 @@ Public Class ClientiTests
         Assert.NotNull(Scheda(nome))
     End Sub
 
+    ''' <summary>A new acceptance typed in: customer and part number through their lookups, DDT and
+    ''' quantities, the department; the standards grid is filled from the part number.</summary>
+    Private Shared Function NuovaAccettazione(idCli As Long, idPar As Long, Optional reparto As Boolean = True) As frmClientiAccettazioni
+        Dim idRep = Nuovo("INSERT INTO reparti_lavorazione (Descrizione) VALUES (@p0)", Ambiente.Unico("REP"))
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnAccettazione.PerformClick())
+        Dim sg = CType(Scheda("Accettazioni Clienti"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
+        Dim f = CType(Scheda("Accettazione Cliente"), frmClientiAccettazioni)
+        Ambiente.EseguiConDialogo(Sub() f.btnClienteRicerca.PerformClick(), Scegli("id_sys", idCli))
+        Ambiente.EseguiConDialogo(Sub() f.btnPartnumberRicerca.PerformClick(), Scegli("Id_sys", idPar))
+        Ambiente.Esegui(Sub()
+                            f.txtNumeroDDT.Text = "DDT-1"
+                            f.txtDataDDT.EditValue = Today
+                            f.txtQntDDT.Text = "100"
+                            f.txtQntRicevuta.Text = "100"
+                            f.txtQntLavorazione.Text = "100"
+                            If reparto Then f.cmbRepartoLavorazione.EditValue = CStr(idRep)
+                        End Sub)
+        Return f
+    End Function
+
 #End Region
 
     <Fact>
@@ -150,6 +171,80 @@ Public Class ClientiTests
                         End Sub)
         Assert.Equal(1L, CLng(Sql(conta, idPar, idCli2, idNor)))
         Stampa(Sub() f.btnStampaCiclo.PerformClick(), "Stampa Lavorazione", "repLavorazione.repx")
+    End Sub
+
+    <Fact>
+    Public Sub J7_Accettazione_SalvaCreaLeLavorazioniEStampaEtichetta()
+        Dim idCli = Cliente(), idNor1 = Normativa("AA"), idNor2 = Normativa("BB")
+        Dim idPar = Partnumber(idCli, 10D, idNor1, idNor2)
+        Dim f = NuovaAccettazione(idCli, idPar, reparto:=False)
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        Assert.Contains("'Reparto Lavorazione' è vuoto", Ambiente.UltimiMessaggi())
+        Ambiente.Esegui(Sub() f.cmbRepartoLavorazione.ItemIndex = 1)
+        Dim etichette = IO.Path.GetFullPath("COM5.txt") ' the port's stand-in writes beside it (tools/com5.sh)
+        Dim prima = If(IO.File.Exists(etichette), IO.File.ReadAllText(etichette).Length, 0)
+        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        Assert.Contains("salvata con successo", Ambiente.UltimiMessaggi())
+        Dim idAcc = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        Assert.Equal("L", Sql("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND id_par=@p1 AND id_cli=@p2 AND listino=10 AND quantita=100", idAcc, idPar, idCli))
+        ' one lavorazioni row per standard of the grid (the customer's two, in their order), the first one to do (C)
+        Dim righe = Ambiente.Esegui(Function() Vista(f).RowCount)
+        Assert.Equal(CLng(righe), CLng(Sql("SELECT COUNT(*) FROM lavorazioni WHERE id_acc=@p0", idAcc)))
+        Assert.True(CLng(Sql("SELECT posizione FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor1)) < CLng(Sql("SELECT posizione FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor2)))
+        Assert.Equal("C", Sql("SELECT stato FROM lavorazioni WHERE id_acc=@p0 ORDER BY posizione LIMIT 1", idAcc))
+        ' the barcode label (EPL) went to COM5: year and number, the standards' sigle
+        Dim numero = CLng(Sql("SELECT Numero FROM accettazioni WHERE id_sys=@p0", idAcc))
+        Threading.Thread.Sleep(300)
+        Dim epl = IO.File.ReadAllText(etichette).Substring(prima)
+        Assert.Contains("B532,128,0,3,2,4,79,B,""" & Today.Year & numero.ToString("00000") & """", epl)
+        Assert.Contains("AA-BB-", epl)
+    End Sub
+
+    ''' <summary>A saved acceptance of two standards; returns its form (kept open).</summary>
+    Private Shared Function AccettazioneSalvata(ByRef idAcc As Long, ByRef barcode As String) As frmClientiAccettazioni
+        Dim idCli = Cliente()
+        Dim f = NuovaAccettazione(idCli, Partnumber(idCli, 10D, Normativa("AA"), Normativa("BB")))
+        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        idAcc = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        barcode = CStr(Sql("SELECT CONCAT(anno, LPAD(numero, 5, '0')) FROM accettazioni WHERE id_sys=@p0", idAcc))
+        Ambiente.UltimiMessaggi()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub J8_IniziaLavorazioneDaBarcodeEModificaCiclo()
+        Dim idAcc As Long, barcode As String = Nothing
+        Dim acc = AccettazioneSalvata(idAcc, barcode)
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnLavorazioni.PerformClick())
+        Dim sg = CType(Scheda("Lavorazioni Clienti"), frmAnaRicercaDati)
+        Dim leggi As Action(Of Form) = Sub(d)
+                                           Dim l = CType(d, frmLavorazione)
+                                           l.txtBarcode.Text = barcode
+                                           l.btnAvanzaLavorazione.PerformClick()
+                                           l.Close()
+                                       End Sub
+        Ambiente.EseguiConDialogo(Sub() sg.btnIniziaLavorazione.PerformClick(), leggi)
+        Assert.Contains("iniziata con successo", Ambiente.UltimiMessaggi())
+        Assert.Equal("S", Sql("SELECT iniziato FROM accettazioni WHERE id_sys=@p0 AND data_inizio=CURDATE()", idAcc))
+        Ambiente.EseguiConDialogo(Sub() sg.btnIniziaLavorazione.PerformClick(), leggi)
+        Assert.Contains("già stata iniziata", Ambiente.UltimiMessaggi())
+
+        ' the first step done from the acceptance (Cambio Stato) gets its controls; Modifica Ciclo edits them
+        Ambiente.Esegui(Sub()
+                            acc.btnAggiorna.PerformClick()
+                            Vista(acc).FocusedRowHandle = 0
+                            acc.barCambioStato.PerformClick()
+                        End Sub)
+        Ambiente.Esegui(Sub() acc.btnEditCiclo.PerformClick())
+        Dim odl = CType(Scheda("Scheda Lavorazione"), frmODLModifica)
+        Threading.Thread.Sleep(1000) ' the form loads on its timer
+        Ambiente.Esegui(Sub()
+                            Dim controlli = Vista(odl, "devGridControlli")
+                            controlli.SetRowCellValue(0, "valore1", "12,5")
+                            controlli.UpdateCurrentRow()
+                        End Sub)
+        Assert.Equal("12,5", Sql("SELECT c.valore1 FROM lavorazione_controlli c JOIN lavorazioni l ON l.id_sys=c.id_lav WHERE l.id_acc=@p0", idAcc))
     End Sub
 
 End Class
