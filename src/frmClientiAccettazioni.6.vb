@@ -478,9 +478,10 @@ Partial Public Class frmClientiAccettazioni
 
         If txtId_sys.Text <> String.Empty Then
             ' m_ID_Select is set to the open record first, so Compila reloads this same
-            ' acceptance.
+            ' acceptance with its own price; it is zeroed after, as Load does.
             m_ID_Select = txtId_sys.Text
             Call Compila()
+            m_ID_Select = 0
         End If
     End Sub
 End Class

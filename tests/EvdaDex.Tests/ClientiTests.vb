@@ -212,22 +212,134 @@ Public Class ClientiTests
         Return f
     End Function
 
+    ''' <summary>Inizia Lavorazione of the Lavorazioni list: the barcode read into frmLavorazione.</summary>
+    Private Shared Sub IniziaDaBarcode(barcode As String)
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnLavorazioni.PerformClick())
+        Dim sg = CType(Scheda("Lavorazioni Clienti"), frmAnaRicercaDati)
+        Ambiente.EseguiConDialogo(Sub() sg.btnIniziaLavorazione.PerformClick(),
+                                  Sub(d)
+                                      Dim l = CType(d, frmLavorazione)
+                                      l.txtBarcode.Text = barcode
+                                      l.btnAvanzaLavorazione.PerformClick()
+                                      l.Close() ' as Esc, when the code is refused
+                                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J7_MenuLavorazioni_DuplicaEliminaEStampaCiclo()
+        Dim idAcc As Long, barcode As String = Nothing
+        Dim acc = AccettazioneSalvata(idAcc, barcode)
+        Dim idNor3 = Normativa("CC")
+        Const sigle = "SELECT GROUP_CONCAT(n.Sigla ORDER BY l.posizione SEPARATOR '|') FROM lavorazioni l JOIN normative n ON n.id_sys=l.id_nor WHERE l.id_acc=@p0"
+        ' Inserisci Normativa at the end, Porta sopra, Salva: the steps are rewritten in the grid's order
+        Ambiente.Esegui(Sub() acc.btnAggiorna.PerformClick())
+        Ambiente.EseguiConDialogo(Sub() acc.barInserisciNormativa.PerformClick(), Scegli("id_sys", idNor3))
+        Ambiente.Esegui(Sub()
+                            Vista(acc).FocusedRowHandle = 2
+                            acc.barPortaSopra.PerformClick()
+                            acc.btnSalva.PerformClick()
+                        End Sub)
+        Assert.EndsWith("AA|CC|BB", CStr(Sql(sigle, idAcc)))
+        ' Visualizza Controlli shows the standard's control
+        Dim controlli = -1
+        Ambiente.EseguiConDialogo(Sub()
+                                      Vista(acc).FocusedRowHandle = 1
+                                      acc.barVisualizzaControlli.PerformClick()
+                                  End Sub, Sub(d)
+                                               controlli = Vista(d).RowCount
+                                               d.Close()
+                                           End Sub)
+        Assert.Equal(1, controlli)
+        Stampa(Sub() acc.btnStampaODL.PerformClick(), "Stampa Lavorazione", "repLavorazione.repx")
+        Stampa(Sub() acc.btnStampaODLRidotto.PerformClick(), "Stampa Lavorazione Ridotta", "repLavorazione.repx")
+
+        ' Duplica keeps customer and DDT, a new part number and save make a second acceptance
+        Ambiente.UltimiMessaggi()
+        Dim idPar2 = Partnumber(CLng(Sql("SELECT id_cli FROM accettazioni WHERE id_sys=@p0", idAcc)), 5D, Normativa("DD"))
+        Ambiente.Esegui(Sub() acc.btnDuplica.PerformClick())
+        Ambiente.EseguiConDialogo(Sub() acc.btnPartnumberRicerca.PerformClick(), Scegli("Id_sys", idPar2))
+        Ambiente.Esegui(Sub()
+                            acc.txtQntDDT.Text = "20"
+                            acc.txtQntRicevuta.Text = "20"
+                            acc.txtQntLavorazione.Text = "20"
+                            acc.cmbGestioneVernice.SelectedIndex = 0
+                            acc.cmbRepartoLavorazione.ItemIndex = 1
+                            acc.btnSalva.PerformClick()
+                        End Sub)
+        Dim idCopia = CLng(Ambiente.Esegui(Function() acc.txtId_sys.Text))
+        Assert.NotEqual(idAcc, idCopia)
+        Assert.Equal("DDT-1", Sql("SELECT numero_ddt FROM accettazioni WHERE id_sys=@p0 AND id_par=@p1 AND quantita=20 AND listino=5", idCopia, idPar2))
+
+        ' Elimina: a finished acceptance is refused, an open one is deactivated
+        Sql("UPDATE accettazioni SET stato='F' WHERE id_sys=@p0", idCopia)
+        Ambiente.Esegui(Sub()
+                            acc.btnAggiorna.PerformClick()
+                            acc.btnElimina.PerformClick()
+                        End Sub)
+        Assert.Contains("stato Finito", Ambiente.UltimiMessaggi())
+        Sql("UPDATE accettazioni SET stato='L' WHERE id_sys=@p0", idCopia)
+        Ambiente.Esegui(Sub()
+                            acc.btnAggiorna.PerformClick()
+                            acc.btnElimina.PerformClick()
+                        End Sub)
+        Assert.Equal("D", Sql("SELECT flag FROM accettazioni WHERE id_sys=@p0", idCopia))
+    End Sub
+
+    <Fact>
+    Public Sub J10_DividiLavorazioneECreaCicloDiLavoro()
+        Dim idAcc As Long, barcode As String = Nothing
+        Dim acc = AccettazioneSalvata(idAcc, barcode)
+        IniziaDaBarcode(barcode)
+        ' first step done: the split is made on the second one (C) with the first one's quantity
+        Ambiente.Esegui(Sub()
+                            acc.btnAggiorna.PerformClick()
+                            Vista(acc).FocusedRowHandle = 0
+                            acc.barCambioStato.PerformClick()
+                        End Sub)
+        Dim idLav2 = CLng(Sql("SELECT id_sys FROM lavorazioni WHERE id_acc=@p0 AND stato='C'", idAcc))
+        Ambiente.UltimiMessaggi()
+        Dim attuali As String = Nothing
+        Ambiente.EseguiConDialogo(Sub()
+                                      acc.btnAggiorna.PerformClick()
+                                      acc.btnDividiLavorazione.PerformClick()
+                                  End Sub,
+                                  Sub(d)
+                                      Dim dv = CType(d, frmLavorazioneDividi)
+                                      attuali = dv.txtQntAttuali.Text
+                                      dv.txtQuantitaNuova.Text = "100"
+                                      dv.btnOK.PerformClick()
+                                      dv.txtQuantitaNuova.Text = "60"
+                                      dv.btnOK.PerformClick()
+                                  End Sub)
+        Assert.Equal("100", attuali)
+        Assert.Contains("deve essere minore della Quantità Attuale", Ambiente.UltimiMessaggi())
+        Assert.Equal(60L, CLng(Sql("SELECT qnt_inizio FROM lavorazioni WHERE id_sys=@p0", idLav2)))
+        Dim idLdi = CLng(Sql("SELECT id_sys FROM lavorazioni_divise WHERE id_lav=@p0 AND quantita=40 AND attivata=0", idLav2))
+
+        ' Registro Lavorazioni Divise: Crea Ciclo di Lavoro makes a new acceptance of 40 from the split step on
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnLavorazioniDivise.PerformClick())
+        Dim sg = CType(Scheda("Registro Lavorazioni Divise"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub()
+                            sg.btnAggiorna.PerformClick()
+                            Dim v = Vista(sg)
+                            v.FocusedRowHandle = Enumerable.Range(0, v.RowCount).First(Function(r) CLng(v.GetRowCellValue(r, "id_sys")) = idLdi)
+                            sg.btnIniziaLavorazione.PerformClick()
+                        End Sub)
+        Assert.Equal(1L, CLng(Sql("SELECT attivata FROM lavorazioni_divise WHERE id_sys=@p0", idLdi)))
+        Dim idNuova = CLng(Sql("SELECT MAX(id_sys) FROM accettazioni WHERE id_par=(SELECT id_par FROM accettazioni WHERE id_sys=@p0)", idAcc))
+        Assert.NotEqual(idAcc, idNuova)
+        Assert.Equal("L", Sql("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND quantita=40 AND iniziato='S'", idNuova))
+        Assert.Equal("F|C", Sql("SELECT GROUP_CONCAT(stato ORDER BY posizione SEPARATOR '|') FROM lavorazioni WHERE id_acc=@p0", idNuova))
+    End Sub
+
     <Fact>
     Public Sub J8_IniziaLavorazioneDaBarcodeEModificaCiclo()
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
-        Ambiente.Esegui(Sub() Ambiente.MDI.btnLavorazioni.PerformClick())
-        Dim sg = CType(Scheda("Lavorazioni Clienti"), frmAnaRicercaDati)
-        Dim leggi As Action(Of Form) = Sub(d)
-                                           Dim l = CType(d, frmLavorazione)
-                                           l.txtBarcode.Text = barcode
-                                           l.btnAvanzaLavorazione.PerformClick()
-                                           l.Close()
-                                       End Sub
-        Ambiente.EseguiConDialogo(Sub() sg.btnIniziaLavorazione.PerformClick(), leggi)
+        IniziaDaBarcode(barcode)
         Assert.Contains("iniziata con successo", Ambiente.UltimiMessaggi())
         Assert.Equal("S", Sql("SELECT iniziato FROM accettazioni WHERE id_sys=@p0 AND data_inizio=CURDATE()", idAcc))
-        Ambiente.EseguiConDialogo(Sub() sg.btnIniziaLavorazione.PerformClick(), leggi)
+        IniziaDaBarcode(barcode)
         Assert.Contains("già stata iniziata", Ambiente.UltimiMessaggi())
 
         ' the first step done from the acceptance (Cambio Stato) gets its controls; Modifica Ciclo edits them
