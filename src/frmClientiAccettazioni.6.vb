@@ -385,12 +385,15 @@ Partial Public Class frmClientiAccettazioni
             cmd.CommandText = "SELECT id_pac FROM  partnumber_normative WHERE id_pac=" & Val(nId_paz)
             rdr = cmd.ExecuteReader()
             ' Standards are written only when none are stored yet for this customer part. An
-            ' existing list is never changed here.
-            If rdr.Read = False Then
+            ' existing list is never changed here. The reader is closed first: the inserts run on
+            ' connDB too.
+            Dim bNessuna As Boolean = Not rdr.Read
+            rdr.Close()
+            If bNessuna Then
 
                 With Me.devGridNormativeView
                     For nRowGridControl = 0 To .DataRowCount - 1
-                        If Me.devGridNormativeView.GetRowCellValue(nRowGridControl, devGridNormativeView.Columns("TIPO")) <> "*" Then
+                        If Me.devGridNormativeView.GetRowCellValue(nRowGridControl, devGridNormativeView.Columns("TIPO")).ToString <> "*" Then
 
                             MYDB = New clsSqlDB
                             MYDB.MySqlConnection = connDB

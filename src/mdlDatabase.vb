@@ -153,7 +153,7 @@ Module mdlDatabase
         m_ConnectionString = "Data Source=" & MSQL_Server & ";Initial Catalog=" & MSQL_Database & ";Persist Security Info=True;User ID=" & MSQL_User & ";Password=" & MSQL_Password & ";"
         ' m_ConnectionString is reused by every helper in this module that opens its own
         ' connection. It must be set here before any of them run.
-        ' User variables (set @row_num) are allowed: the standard's controls and the offer print count rows with them.
+        ' User variables (set @row_num) are allowed: the lists of a standard's controls count rows with them.
         m_ConnectionString = "server=" & MSQL_Server & ";user id=" & MSQL_User & ";password=" & MSQL_Password & ";database=" & MSQL_Database & ";Allow User Variables=True"
         connDB.ConnectionString = m_ConnectionString
         connDB.Open()

@@ -33,6 +33,7 @@ Public Class ClientiTests
                    Dim v = Vista(f)
                    Dim i = Enumerable.Range(0, v.RowCount).First(Function(r) CStr(v.GetRowCellValue(r, colonna)) = CStr(valore))
                    v.FocusedRowHandle = i
+                   v.SelectRow(i) ' the lists with check boxes take the selected rows
                    DirectCast(f, frmSceltaDati).btnSeleziona.PerformClick()
                End Sub
     End Function
@@ -171,6 +172,97 @@ Public Class ClientiTests
                         End Sub)
         Assert.Equal(1L, CLng(Sql(conta, idPar, idCli2, idNor)))
         Stampa(Sub() f.btnStampaCiclo.PerformClick(), "Stampa Lavorazione", "repLavorazione.repx")
+    End Sub
+
+    <Fact>
+    Public Sub J5_Offerta_CondizioniRigheAggiornaListinoEStampa()
+        Dim idCli = Cliente(), idPar = Partnumber(idCli, 10D)
+        Dim idPag = Nuovo("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("PAG"))
+        Dim idCon = Nuovo("INSERT INTO condizioni_offerta (Descrizione) VALUES (@p0)", Ambiente.Unico("COF"))
+        Dim dicitura = Ambiente.Unico("DOF")
+        Nuovo("INSERT INTO diciture_offerte (Descrizione) VALUES (@p0)", dicitura)
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnOfferte.PerformClick())
+        Dim sg = CType(Scheda("Offerte Clienti"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
+        Dim f = CType(Scheda("Offerta Cliente"), frmClientiOfferte)
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        Assert.Contains("'Cliente' è vuoto", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() f.btnClienteRicerca.PerformClick(), Scegli("id_sys", idCli))
+        Ambiente.EseguiConDialogo(Sub() f.btnPagamentoRicerca.PerformClick(), Scegli("Id_sys", idPag))
+        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        Dim idOff = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        Assert.Equal(idCli, CLng(Sql("SELECT Id_cli FROM offerte WHERE id_sys=@p0 AND id_pag=@p1", idOff, idPag)))
+
+        ' a condition, a part-number line at the customer's price, its price changed, a wording
+        Ambiente.EseguiConDialogo(Sub() f.barAttestatiAggiungi.PerformClick(), Scegli("id_sys", idCon))
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM offerte_condizioni WHERE id_off=@p0 AND id_con=@p1", idOff, idCon)))
+        Ambiente.EseguiConDialogo(Sub() f.barPartnumberInserisci.PerformClick(), Scegli("id_sys", idPar))
+        Assert.Equal(10D, CDec(Sql("SELECT Prezzo FROM offerte_partnumber WHERE id_off=@p0 AND id_par=@p1", idOff, idPar)))
+        Dim righe = Vista(f, "devGridListaPartnumber")
+        Ambiente.Esegui(Sub()
+                            righe.SetRowCellValue(0, "Prezzo", 8.5D)
+                            righe.FocusedRowHandle = 0
+                        End Sub)
+        Ambiente.EseguiConDialogo(Sub() f.barPartnumberAggiorna.PerformClick(), Scegli("Descrizione", dicitura))
+        Assert.Equal(dicitura, Sql("SELECT rif_cliente FROM offerte_partnumber WHERE id_off=@p0 AND Prezzo=8.5", idOff))
+
+        ' Salva: the ticked line (AggiornaListino) writes the customer's price list; then Stampa
+        Ambiente.Risposta = DialogResult.No
+        Try
+            Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        Finally
+            Ambiente.Risposta = DialogResult.Yes
+        End Try
+        Assert.Equal(8.5D, CDec(Sql("SELECT listino FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli)))
+        Stampa(Sub() f.btnStampa.PerformClick(), "Report Offerta", "repClientiOfferte.repx")
+    End Sub
+
+    <Fact>
+    Public Sub J6_Ordine_RigheDaPartnumberEDaAccettazioneEvadiStampaElimina()
+        Dim idAcc As Long, barcode As String = Nothing
+        Dim acc = AccettazioneSalvata(idAcc, barcode)
+        Dim idCli = CLng(Sql("SELECT id_cli FROM accettazioni WHERE id_sys=@p0", idAcc))
+        Dim idPar = Partnumber(idCli, 12D)
+        Dim idPag = Nuovo("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("PAG"))
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnOrdini.PerformClick())
+        Dim sg = CType(Scheda("Ordini Clienti"), frmAnaRicercaDati)
+        Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
+        Dim f = CType(Scheda("Ordine Cliente"), frmClientiOrdini)
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        Assert.Contains("selezionare un Cliente esistente", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() f.btnClienteRicerca.PerformClick(), Scegli("id_sys", idCli))
+        Ambiente.EseguiConDialogo(Sub() f.btnPagamentoRicerca.PerformClick(), Scegli("Id_sys", idPag))
+        Ambiente.Esegui(Sub()
+                            f.txtRiferimentoCliente.Text = "ODA-77"
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Dim idOrd = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        Assert.Equal("L", Sql("SELECT Stato FROM ordini WHERE id_sys=@p0 AND Id_cli=@p1 AND riferimento='ODA-77'", idOrd, idCli))
+
+        ' lines: from the part-number list (customer price), from the acceptance (linked back), quantity edited
+        Ambiente.EseguiConDialogo(Sub() f.barPartnumberElenco.PerformClick(), Scegli("Id_sys", idPar))
+        Assert.Equal(12D, CDec(Sql("SELECT Prezzo FROM ordini_partnumber WHERE id_ord=@p0 AND id_par=@p1", idOrd, idPar)))
+        Ambiente.EseguiConDialogo(Sub() f.barPartnumberAssocia.PerformClick(), Scegli("id_sys", idAcc))
+        Dim idRiga = CLng(Sql("SELECT id_sys FROM ordini_partnumber WHERE id_ord=@p0 AND id_acc=@p1 AND Quantita=100", idOrd, idAcc))
+        Assert.Equal(idRiga, CLng(Sql("SELECT id_rif FROM accettazioni WHERE id_sys=@p0", idAcc)))
+        Dim righe = Vista(f)
+        Ambiente.Esegui(Sub()
+                            Dim r = Enumerable.Range(0, righe.RowCount).First(Function(i) CLng(righe.GetRowCellValue(i, "id_par")) = idPar)
+                            righe.SetRowCellValue(r, "Quantita", 5)
+                        End Sub)
+        Assert.Equal(5L, CLng(Sql("SELECT Quantita FROM ordini_partnumber WHERE id_ord=@p0 AND id_par=@p1", idOrd, idPar)))
+
+        ' Evadi (twice: the second is refused), Stampa, Elimina (frees the acceptance)
+        Ambiente.Esegui(Sub() f.btnEvadiOrdine.PerformClick())
+        Ambiente.Esegui(Sub() f.btnEvadiOrdine.PerformClick())
+        Assert.Contains("già stato Evaso", Ambiente.UltimiMessaggi())
+        Assert.Equal("E", Sql("SELECT Stato FROM ordini WHERE id_sys=@p0", idOrd))
+        Stampa(Sub() f.btnStampa.PerformClick(), "Report Ordine", "repClientiOrdine.repx")
+        Ambiente.Esegui(Sub() f.btnElimina.PerformClick())
+        Assert.Equal("D", Sql("SELECT flag FROM ordini WHERE id_sys=@p0", idOrd))
+        Assert.Equal(0L, CLng(Sql("SELECT id_rif FROM accettazioni WHERE id_sys=@p0", idAcc)))
     End Sub
 
     <Fact>
@@ -330,6 +422,132 @@ Public Class ClientiTests
         Assert.NotEqual(idAcc, idNuova)
         Assert.Equal("L", Sql("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND quantita=40 AND iniziato='S'", idNuova))
         Assert.Equal("F|C", Sql("SELECT GROUP_CONCAT(stato ORDER BY posizione SEPARATOR '|') FROM lavorazioni WHERE id_acc=@p0", idNuova))
+    End Sub
+
+    <Fact>
+    Public Sub J9_TestReport_NuovoSalvaStampaElimina()
+        Dim idAcc As Long, barcode As String = Nothing
+        AccettazioneSalvata(idAcc, barcode)
+        Dim idPrg = Nuovo("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
+        Sql("UPDATE partnumber SET Id_Pro=@p1 WHERE id_sys=(SELECT id_par FROM accettazioni WHERE id_sys=@p0)", idAcc, idPrg)
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnTestReport.PerformClick())
+        Dim sg = CType(Scheda("Test Report"), frmAnaRicercaDati)
+        Dim tipo = ""
+        Ambiente.EseguiConDialogo(Sub() sg.btnNuovo.PerformClick(),
+                                  Sub(d)
+                                      Dim n = CType(d, frmTestReportNew)
+                                      n.btnCreaReport.PerformClick() ' no type chosen
+                                      n.cmbTestReport.SelectedIndex = 1
+                                      Ambiente.Dialogo = Scegli("id_sys", idAcc)
+                                      n.btnClienteAccettazione.PerformClick()
+                                      n.btnCreaReport.PerformClick()
+                                  End Sub)
+        Assert.Contains("inserire un tipo report", Ambiente.UltimiMessaggi())
+        Dim f = CType(Scheda("Test Report"), frmTestReportDati)
+        Ambiente.Esegui(Sub()
+                            f.txtPartita.Text = "P-9"
+                            f.txtSpessoreRilevato.Text = "25"
+                            f.cmbEsito.SelectedIndex = 1
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Equal("Positivo", Sql("SELECT esito FROM test_report WHERE id_acc=@p0 AND tipo='Applicazione Vernice' AND partita='P-9' AND id_usr=1", idAcc))
+        Stampa(Sub() f.btnStampa.PerformClick(), "Report Test Vernice", "repTestVernice.repx")
+        Ambiente.Esegui(Sub() f.btnElimina.PerformClick())
+        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM test_report WHERE id_acc=@p0", idAcc)))
+    End Sub
+
+    <Fact>
+    Public Sub Accettazione_ControlliDelSalvataggioEPartnumberSenzaPrezzoDelCliente()
+        Dim idCli = Cliente(), idCli2 = Cliente(), idNor = Normativa("AA")
+        Dim idPar = Partnumber(idCli, 10D, idNor)
+        ' the part number has no price for this customer: it is offered for the price list (Yes)
+        Dim f = NuovaAccettazione(idCli2, idPar)
+        Assert.Contains("non è disponibile nella lista dei clienti", Ambiente.UltimiMessaggi())
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli2)))
+        ' no standards: refused; one inserted, more to work than received: refused
+        Ambiente.Esegui(Sub()
+                            Do While Vista(f).RowCount > 0
+                                Vista(f).FocusedRowHandle = 0
+                                f.barEliminaNormativa.PerformClick()
+                            Loop
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("non ci sono Normative selezionate", Ambiente.UltimiMessaggi())
+        Ambiente.EseguiConDialogo(Sub() f.barInserisciNormativa.PerformClick(), Scegli("id_sys", idNor))
+        Ambiente.Esegui(Sub()
+                            f.txtQntLavorazione.Text = "150"
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Assert.Contains("maggiori delle quantita ricevute", Ambiente.UltimiMessaggi())
+        Ambiente.Esegui(Sub()
+                            f.txtQntLavorazione.Text = "100"
+                            f.btnSalva.PerformClick()
+                        End Sub)
+        Dim idAcc = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
+        Assert.Equal("C", Sql("SELECT stato FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor))
+        ' the standards chosen become the customer's standards for this part number
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM partnumber_normative n JOIN partnumber_clienti c ON c.id_sys=n.id_pac WHERE c.id_par=@p0 AND c.id_cli=@p1 AND n.id_nor=@p2", idPar, idCli2, idNor)))
+        ' a finished acceptance asks before saving; No keeps it as it was
+        Sql("UPDATE accettazioni SET stato='F' WHERE id_sys=@p0", idAcc)
+        Ambiente.Esegui(Sub() f.btnAggiorna.PerformClick())
+        Ambiente.Risposta = DialogResult.No
+        Try
+            Ambiente.Esegui(Sub()
+                                f.txtNote.Text = "modificata"
+                                f.btnSalva.PerformClick()
+                            End Sub)
+        Finally
+            Ambiente.Risposta = DialogResult.Yes
+        End Try
+        Assert.Contains("stato FINITO", Ambiente.UltimiMessaggi())
+        Assert.Equal("", Sql("SELECT note FROM accettazioni WHERE id_sys=@p0", idAcc))
+    End Sub
+
+    <Fact>
+    Public Sub CambiaStatoNormativa_InOrdineFinoAChiudereLAccettazione_EQuantitaDellaDivisione()
+        Dim idAcc As Long, barcode As String = Nothing
+        Dim acc = AccettazioneSalvata(idAcc, barcode)
+        IniziaDaBarcode(barcode)
+        Dim cambia = Sub(riga As Integer) Ambiente.Esegui(Sub()
+                                                              acc.btnAggiorna.PerformClick()
+                                                              Vista(acc).FocusedRowHandle = riga
+                                                              acc.barCambioStato.PerformClick()
+                                                          End Sub)
+        Const stati = "SELECT GROUP_CONCAT(stato ORDER BY posizione SEPARATOR '|') FROM lavorazioni WHERE id_acc=@p0"
+        Ambiente.UltimiMessaggi()
+        cambia(1)
+        Assert.Contains("precedente non è stata ancora lavorata", Ambiente.UltimiMessaggi())
+        Assert.Equal("C|", Sql(stati, idAcc))
+        cambia(0)
+        Assert.Equal("F|C", Sql(stati, idAcc))
+        ' the step's controls are copied with their values, the quantities set to the received ones
+        Dim idLav1 = CLng(Sql("SELECT id_sys FROM lavorazioni WHERE id_acc=@p0 AND stato='F'", idAcc))
+        Assert.Equal("V1", Sql("SELECT valore1 FROM lavorazione_controlli WHERE id_lav=@p0", idLav1))
+        Assert.Equal(100L, CLng(Sql("SELECT qnt_lavorata FROM lavorazioni WHERE id_sys=@p0 AND id_col=1 AND data=CURDATE()", idLav1)))
+        cambia(0)
+        Assert.Contains("è stata già lavorata", Ambiente.UltimiMessaggi())
+
+        ' split: the new quantity must be between 1 and the current one (exclusive)
+        Dim esito As DialogResult
+        Ambiente.EseguiConDialogo(Sub()
+                                      acc.btnAggiorna.PerformClick()
+                                      acc.btnDividiLavorazione.PerformClick()
+                                  End Sub,
+                                  Sub(d)
+                                      Dim dv = CType(d, frmLavorazioneDividi)
+                                      dv.txtQuantitaNuova.Text = "0"
+                                      dv.btnOK.PerformClick()
+                                      esito = dv.DialogResult
+                                      dv.btnAnnulla.PerformClick()
+                                  End Sub)
+        Assert.Contains("maggiore di 0", Ambiente.UltimiMessaggi())
+        Assert.Equal(DialogResult.None, esito)
+        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM lavorazioni_divise d JOIN lavorazioni l ON l.id_sys=d.id_lav WHERE l.id_acc=@p0", idAcc)))
+
+        ' the last step closes the acceptance (F) with the quantity worked
+        cambia(1)
+        Assert.Equal("F|F", Sql(stati, idAcc))
+        Assert.Equal("F", Sql("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND qnt_lavorata=100", idAcc))
     End Sub
 
     <Fact>
