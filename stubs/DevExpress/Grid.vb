@@ -47,6 +47,8 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.SelectionChanged, Sub(s, e) View?.OnSelectionChanged()
             AddHandler Grid.ColumnHeaderMouseClick, Sub(s, e) View?.OnColumnHeaderClick(e)
             AddHandler Grid.DataError, Sub(s, e) e.ThrowException = False
+            ' leaving the grid posts the focused row (ValidateRow), as a change of row does
+            AddHandler Grid.Leave, Sub(s, e) View?.UpdateCurrentRow()
             AddHandler Grid.MouseClick, Sub(s, e) OnMouseClick(e)
             AddHandler Grid.Click, Sub(s, e) OnClick(e)
             AddHandler Grid.KeyDown, Sub(s, e) OnKeyDown(e)
