@@ -27,9 +27,8 @@ Public Class ClientiTests
     End Function
 
     ''' <summary>Answers a frmSceltaDati: the row whose column holds the value, then Seleziona.</summary>
-    Private Shared Function Scegli(colonna As String, valore As Object, Optional poi As Action(Of Form) = Nothing) As Action(Of Form)
+    Private Shared Function Scegli(colonna As String, valore As Object) As Action(Of Form)
         Return Sub(f)
-                   Ambiente.Dialogo = poi
                    Dim v = Vista(f)
                    Dim i = Enumerable.Range(0, v.RowCount).First(Function(r) CStr(v.GetRowCellValue(r, colonna)) = CStr(valore))
                    v.FocusedRowHandle = i
@@ -92,6 +91,11 @@ Public Class ClientiTests
                             f.txtQntRicevuta.Text = "100"
                             f.txtQntLavorazione.Text = "100"
                             If reparto Then f.cmbRepartoLavorazione.EditValue = CStr(idRep)
+                            ' the company's default standards (P/U), if the shared data has any, are taken out
+                            Dim v = Vista(f)
+                            For r = v.RowCount - 1 To 0 Step -1
+                                If v.GetRowCellValue(r, "TIPO").ToString = "*" Then v.FocusedRowHandle = r : f.barEliminaNormativa.PerformClick()
+                            Next
                         End Sub)
         Return f
     End Function
@@ -432,7 +436,6 @@ Public Class ClientiTests
         Sql("UPDATE partnumber SET Id_Pro=@p1 WHERE id_sys=(SELECT id_par FROM accettazioni WHERE id_sys=@p0)", idAcc, idPrg)
         Ambiente.Esegui(Sub() Ambiente.MDI.btnTestReport.PerformClick())
         Dim sg = CType(Scheda("Test Report"), frmAnaRicercaDati)
-        Dim tipo = ""
         Ambiente.EseguiConDialogo(Sub() sg.btnNuovo.PerformClick(),
                                   Sub(d)
                                       Dim n = CType(d, frmTestReportNew)
