@@ -16,7 +16,6 @@ mariadb --no-defaults -h 127.0.0.1 -u evdadex -pevdadex belralio \
 if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
   mono stubs/InvoiceGateway/bin/Debug/InvoiceGateway.exe 8755 "$ROOT/run/invoice-gateway" >/dev/null 2>&1 &
   GATEWAY=$!
-  trap 'kill $GATEWAY' EXIT
 fi
 bash tools/smtp.sh
 # The first time, the e-mail report options point at the sink: a daily report, the first one sent
@@ -27,6 +26,9 @@ mariadb --no-defaults -h 127.0.0.1 -u evdadex -pevdadex belralio -e "UPDATE tab_
 cd src/bin/Debug
 sed -i 's#https://www.invoice-gateway.example#http://127.0.0.1:8755#' EvdaDex.exe.config
 export MONO_IOMAP=all
+source "$ROOT/tools/com5.sh" "$PWD"
+# the stand-ins started here end with this script
+trap 'kill ${GATEWAY:-} ${COM5_PID:-} 2>/dev/null' EXIT
 if [ -n "$DISPLAY" ]; then
   mono EvdaDex.exe
 else

@@ -11,7 +11,6 @@ bash db/start-db.sh
 if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
   mono stubs/InvoiceGateway/bin/Debug/InvoiceGateway.exe 8755 "$ROOT/run/invoice-gateway" >/dev/null 2>&1 &
   GATEWAY=$!
-  trap 'kill $GATEWAY' EXIT
   sleep 1
 fi
 bash tools/smtp.sh
@@ -21,4 +20,7 @@ cd tests/EvdaDex.Tests/bin/Debug
 R=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48
 cp $R/*.exe $R/*.dll $R/*.config .
 export MONO_IOMAP=all
+source "$ROOT/tools/com5.sh" "$PWD"
+# the stand-ins started here end with this script
+trap 'kill ${GATEWAY:-} ${COM5_PID:-} 2>/dev/null' EXIT
 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe EvdaDex.Tests.dll -parallel none -noappdomain -noshadow "$@"
