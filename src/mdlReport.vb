@@ -1416,9 +1416,9 @@ Module mdlReport
                 sDate = dataRow("data").ToString()
 
                 ' A control without its own date takes the operation date, which the query already
-                ' formats as dd/mm/yyyy. Any text that parses as a date is then reprinted in the
+                ' formats as dd/mm/yyyy (empty for an operation not done yet). Any text that parses as a date is then reprinted in the
                 ' short date format of the current culture.
-                If sDate = String.Empty Then sDate = myReader1("data")
+                If sDate = String.Empty Then sDate = myReader1("data").ToString
                 If IsDate(sDate) = True Then sDate = FormatDateTime(sDate, vbShortDate)
 
                 ' The first control of an operation carries the operation number and the "codice

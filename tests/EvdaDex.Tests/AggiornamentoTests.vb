@@ -4,6 +4,10 @@ Imports System.Reflection
 ''' <summary>J3's update check and J58 Teleaggiornamento, with the update place on this machine.</summary>
 Public Class AggiornamentoTests
 
+    Public Sub New()
+        Ambiente.ChiudiSchede()
+    End Sub
+
     Private Shared Sub Opzione(valore As String)
         Ambiente.Valore("UPDATE tab_opzioni SET update_software=@p0", valore)
     End Sub

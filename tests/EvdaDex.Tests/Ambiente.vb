@@ -91,6 +91,24 @@ Public Module Ambiente
         End If
     End Sub
 
+    ''' <summary>Closes the tabs that earlier tests left open (all but Start), answering No to any
+    ''' question, so that a test's document or report tab is not an older one brought forward.</summary>
+    Public Sub ChiudiSchede()
+        Avvia()
+        Dim r = Risposta
+        Risposta = DialogResult.No
+        Try
+            Esegui(Sub()
+                       For Each d In MDI.TabbedView.Documents.ToList
+                           If d.Form.Name <> "Start" Then d.Form.Close()
+                       Next
+                   End Sub)
+        Finally
+            Risposta = r
+        End Try
+        UltimiMessaggi()
+    End Sub
+
     ''' <summary>Runs a on the program's UI thread; an exception there is thrown here.</summary>
     Public Sub Esegui(a As Action)
         Avvia()

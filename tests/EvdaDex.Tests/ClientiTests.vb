@@ -4,6 +4,10 @@ Imports DevExpress.XtraGrid.Views.Grid
 ''' <summary>J4-J10, J25: customers, part numbers, offers, orders, acceptances, work processes.</summary>
 Public Class ClientiTests
 
+    Public Sub New()
+        Ambiente.ChiudiSchede()
+    End Sub
+
 #Region "Aiuti"
 
     Private Shared Function Sql(testo As String, ParamArray p() As Object) As Object

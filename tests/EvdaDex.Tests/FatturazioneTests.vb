@@ -8,6 +8,10 @@ Imports DevExpress.XtraGrid.Views.Grid
 ''' the e-invoice window (against stubs/InvoiceGateway on 127.0.0.1:8755, started by tools/test.sh).</summary>
 Public Class FatturazioneTests
 
+    Public Sub New()
+        Ambiente.ChiudiSchede()
+    End Sub
+
     Private Const Gateway As String = "http://127.0.0.1:8755"
 
     ''' <summary>A customer with complete e-invoice data, its VAT (22%) and payment, and two finished

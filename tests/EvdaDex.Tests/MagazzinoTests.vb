@@ -6,6 +6,10 @@ Imports DevExpress.XtraGrid.Views.Grid
 ''' documents, movements, inventory, instruments; then the stock and under-stock rules.</summary>
 Public Class MagazzinoTests
 
+    Public Sub New()
+        Ambiente.ChiudiSchede()
+    End Sub
+
 #Region "Aiuti"
 
     ''' <summary>The view of a grid of the form, by the grid's control name.</summary>

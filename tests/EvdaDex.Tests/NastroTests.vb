@@ -1,6 +1,10 @@
 ''' <summary>Every button of the ribbon opens its form through frmMDI's own handler.</summary>
 Public Class NastroTests
 
+    Public Sub New()
+        Ambiente.ChiudiSchede()
+    End Sub
+
     <Fact>
     Public Sub OgniPulsanteDelNastro_ApreLaSuaFormSenzaErrori()
         Ambiente.Avvia()

@@ -6,6 +6,10 @@ Imports System.Text
 ''' on the document's layout; Gestione Stampe (J57) lists the layouts.</summary>
 Public Class ReportTests
 
+    Public Sub New()
+        Ambiente.ChiudiSchede()
+    End Sub
+
     ''' <summary>Inserts one row (campi as "col=@p0, ...") and returns its id.</summary>
     Private Shared Function Id(tabella As String, campi As String, ParamArray valori() As Object) As Integer
         Ambiente.Avvia()

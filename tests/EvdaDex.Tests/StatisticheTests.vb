@@ -11,6 +11,10 @@ Imports DevExpress.XtraGrid.Views.Grid
 ''' </summary>
 Public Class StatisticheTests
 
+    Public Sub New()
+        Ambiente.ChiudiSchede()
+    End Sub
+
     Private Class Documenti
         Public Cliente, Clp, Pn, Nor, NorVernice, Fornitore, Pag, Iva, A1, A2, L1, Lc As Long
         Public NumA1, NumA2, NumFat As Integer

@@ -8,7 +8,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class TabelleTests
 
     Public Sub New()
-        Ambiente.Avvia()
+        Ambiente.ChiudiSchede()
     End Sub
 
     ''' <summary>A click on the ribbon button of that name (on the UI thread).</summary>
