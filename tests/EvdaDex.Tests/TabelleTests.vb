@@ -442,7 +442,8 @@ Public Class TabelleTests
         Ambiente.Valore("INSERT IGNORE INTO clienti (id_sys, Ragione) VALUES (180, 'Dranerix')")
         Dim idPar = Ambiente.Valore("INSERT INTO partnumber (Codice) VALUES (@p0); SELECT LAST_INSERT_ID()", Ambiente.Unico("PN"))
         Dim idPac = Ambiente.Valore("INSERT INTO partnumber_clienti (id_par, id_cli, listino) VALUES (@p0, 180, 12.35); SELECT LAST_INSERT_ID()", idPar)
-        Ambiente.Valore("INSERT INTO partnumber_normative (id_pac, id_nor, posizione, id_mag) VALUES (@p0, 7, 2, 3)", idPac)
+        Dim idNor = Ambiente.Valore("INSERT INTO normative (Codice) VALUES (@p0); SELECT LAST_INSERT_ID()", Ambiente.Unico("NOR"))
+        Ambiente.Valore("INSERT INTO partnumber_normative (id_pac, id_nor, posizione, id_mag) VALUES (@p0, @p1, 2, 3)", idPac, idNor)
         Dim ultimo = Ambiente.Valore("SELECT MAX(id_sys) FROM partnumber_clienti")
         Try
             ' the designer hides the button (Visibility Never): shown for the click, hidden again
@@ -453,7 +454,7 @@ Public Class TabelleTests
                             End Sub)
             Dim copia = Ambiente.Valore("SELECT id_sys FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=180 AND id_sys>@p1 AND listino=16.05 AND data_listino=CURDATE()", idPar, ultimo)
             Assert.NotNull(copia)
-            Assert.Equal("7|2|3", Ambiente.Valore("SELECT CONCAT(id_nor, '|', posizione, '|', id_mag) FROM partnumber_normative WHERE id_pac=@p0", copia))
+            Assert.Equal(idNor & "|2|3", Ambiente.Valore("SELECT CONCAT(id_nor, '|', posizione, '|', id_mag) FROM partnumber_normative WHERE id_pac=@p0", copia))
             Assert.Contains("successo", Ambiente.UltimiMessaggi())
         Finally
             ' each run copies every row of customer 180: the copies this run made go, so the rows do not double run after run
