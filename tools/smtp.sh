@@ -12,8 +12,9 @@ DIR="$ROOT/run/smtp"
 PORT="${SMTP_PORT:-2525}"
 mkdir -p "$DIR" "$ROOT/run/mail/tmp" "$ROOT/run/mail/new" "$ROOT/run/mail/cur"
 if [ ! -f "$DIR/cert.pem" ]; then
-  # the OU (from the checkout's path) keeps the certificates of two checkouts apart in Mono's store
-  openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/OU=$(echo "$ROOT" | md5sum | cut -c1-8)/CN=localhost" \
+  # a new OU for each certificate keeps it apart from older ones in Mono's store (Mono picks a
+  # trusted certificate by its subject)
+  openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/OU=$(date +%s%N | md5sum | cut -c1-8)/CN=localhost" \
     -addext "subjectAltName=DNS:localhost,IP:127.0.0.1" -keyout "$DIR/key.pem" -out "$DIR/cert.pem" 2>/dev/null
 fi
 cert-sync --quiet --user "$DIR/cert.pem" >/dev/null 2>&1 || true

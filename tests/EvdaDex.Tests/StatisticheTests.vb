@@ -58,7 +58,9 @@ Public Class StatisticheTests
         ' group 24 is one of the paint groups J40 selects
         d.NorVernice = Id("INSERT INTO normative (Codice, Descrizione, Id_Ngr) VALUES (@p0, 'Verniciatura', 24)", Ambiente.Unico("VER"))
         Dim spe = Id("INSERT INTO causali_spedizioni (Descrizione) VALUES ('Reso lavorato')")
-        d.Pag = Id("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("RIBA "))
+        ' ids 1-29 have payment codes of their own in the export: this one takes the area code
+        d.Pag = CLng(Ambiente.Valore("INSERT INTO tipo_pagamento (id_sys, Descrizione) SELECT GREATEST(IFNULL(MAX(id_sys), 0) + 1, 100), @p0 FROM tipo_pagamento; " &
+                                     "SELECT id_sys FROM tipo_pagamento WHERE Descrizione=@p0", Ambiente.Unico("RIBA ")))
         d.Iva = Id("INSERT INTO codice_iva (Codice, Descrizione, Aliquota) VALUES ('22', 'Iva 22%', 22)")
         d.A1 = Id("INSERT INTO accettazioni (Anno, Numero, data_ricezione, id_cli, id_par, quantita, listino, data_consegna, iniziato, stato, qnt_lavorata, gestione_vernice, data_fine_lavorazione, numero_ddt, data_ddt) " &
                   "VALUES (2025, @p0, '2025-03-03', @p1, @p2, 10, 12.5, '2025-03-05', 'S', 'L', 10, 1, '2025-03-07', 'C1', '2025-03-01')", d.NumA1, d.Cliente, d.Pn)
