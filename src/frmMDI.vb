@@ -82,14 +82,11 @@ Partial Public Class frmMDI
                 If DateDiff(DateInterval.Day, CDate(dtblOpzioniInvio.Rows(0).Item("data_invio")), Today) < nGiorni Then Exit Sub
             End If
 
-            'Vernici sottoscorta e accettazioni attive come le calcola l'elenco Magazzino Vernici
-            Dim oRicerca As New frmAnaRicercaDati
-            oRicerca.m_TipoRicerca = "MAG"
-            oRicerca.m_LoadAll = True
-            oRicerca.CompilaGrid()
-            Dim oGridRicerca As DevExpress.XtraGrid.GridControl = oRicerca.Controls.Find("devGrid", True)(0)
-            CreateFileToSendEmail(oGridRicerca.DataSource, oRicerca.oTableAccettazioniAttive)
-            oRicerca.Dispose()
+            'Vernici sottoscorta e accettazioni attive come le mostra il report Vernici Sottoscorta
+            Dim oVernici As New frmStatisticaVerniciSottoscorta
+            oVernici.CompilaGrid()
+            CreateFileToSendEmail(oVernici.devGrid.DataSource, oVernici.oTableAccettazioniAttive)
+            oVernici.Dispose()
 
             If EmailSend() = True Then
                 Dim sqlDb As New clsSqlDB

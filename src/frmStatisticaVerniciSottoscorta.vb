@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class frmStatisticaVerniciSottoscorta
 
-    Private oTableAccettazioniAttive As DataTable
+    Friend oTableAccettazioniAttive As DataTable
 
     Private Sub frmStatisticaVerniciSottoscorta_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         CompilaGrid()
