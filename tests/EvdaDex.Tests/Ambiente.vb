@@ -194,6 +194,7 @@ Public Module Ambiente
 
     ''' <summary>A one-value query on the program's database.</summary>
     Public Function Valore(sql As String, ParamArray parametri() As Object) As Object
+        Avvia()
         Using cn As New MySql.Data.MySqlClient.MySqlConnection(m_ConnectionString)
             cn.Open()
             Using cmd As New MySql.Data.MySqlClient.MySqlCommand(sql, cn)
@@ -203,6 +204,11 @@ Public Module Ambiente
                 Return cmd.ExecuteScalar
             End Using
         End Using
+    End Function
+
+    ''' <summary>A row typed in with SQL where the test needs it as it stands; returns its new id.</summary>
+    Public Function Inserisci(sql As String, ParamArray parametri() As Object) As Long
+        Return CLng(Valore(sql & "; SELECT LAST_INSERT_ID()", parametri))
     End Function
 
     ''' <summary>The open tab whose form has this name (Nothing if none).</summary>

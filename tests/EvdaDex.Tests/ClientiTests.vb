@@ -10,11 +10,6 @@ Public Class ClientiTests
 
 #Region "Aiuti"
 
-    Private Shared Function Sql(testo As String, ParamArray p() As Object) As Object
-        Ambiente.Avvia()
-        Return Ambiente.Valore(testo, p)
-    End Function
-
     ''' <summary>The grid view of a form (the first grid when none is named).</summary>
     Private Shared Function Vista(c As Control, Optional nome As String = Nothing) As GridView
         For Each x As Control In c.Controls
@@ -41,28 +36,24 @@ Public Class ClientiTests
                End Sub
     End Function
 
-    Private Shared Function Nuovo(testo As String, ParamArray p() As Object) As Long
-        Return CLng(Sql(testo & "; SELECT LAST_INSERT_ID()", p))
-    End Function
-
     Private Shared Function Cliente() As Long
-        Return Nuovo("INSERT INTO clienti (Ragione, PIva) VALUES (@p0, '01234567890')", Ambiente.Unico("CLI"))
+        Return Ambiente.Inserisci("INSERT INTO clienti (Ragione, PIva) VALUES (@p0, '01234567890')", Ambiente.Unico("CLI"))
     End Function
 
     ''' <summary>A standard with one control (values V1, V2).</summary>
     Private Shared Function Normativa(Optional sigla As String = "") As Long
-        Dim idCon = Nuovo("INSERT INTO controlli_normativa (Codice, Descrizione, Val1, Val2) VALUES (@p0, 'Spessore', 'V1', 'V2')", Ambiente.Unico("CON"))
-        Dim idNor = Nuovo("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla) VALUES (@p0, 'Normativa di prova', 'A', @p1)", Ambiente.Unico("NOR"), sigla)
-        Sql("INSERT INTO normative_controlli (id_nor, id_con, posizione) VALUES (@p0, @p1, 0)", idNor, idCon)
+        Dim idCon = Ambiente.Inserisci("INSERT INTO controlli_normativa (Codice, Descrizione, Val1, Val2) VALUES (@p0, 'Spessore', 'V1', 'V2')", Ambiente.Unico("CON"))
+        Dim idNor = Ambiente.Inserisci("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla) VALUES (@p0, 'Normativa di prova', 'A', @p1)", Ambiente.Unico("NOR"), sigla)
+        Ambiente.Valore("INSERT INTO normative_controlli (id_nor, id_con, posizione) VALUES (@p0, @p1, 0)", idNor, idCon)
         Return idNor
     End Function
 
     ''' <summary>A part number priced for a customer, with its standards (partnumber_normative).</summary>
     Private Shared Function Partnumber(idCli As Long, listino As Decimal, ParamArray normative() As Long) As Long
-        Dim idPar = Nuovo("INSERT INTO partnumber (Codice, Revisione, Descrizione, Lead_Time) VALUES (@p0, 'A', 'Staffa', 5)", Ambiente.Unico("PN"))
-        Dim idPac = Nuovo("INSERT INTO partnumber_clienti (id_par, id_cli, listino) VALUES (@p0, @p1, @p2)", idPar, idCli, listino)
+        Dim idPar = Ambiente.Inserisci("INSERT INTO partnumber (Codice, Revisione, Descrizione, Lead_Time) VALUES (@p0, 'A', 'Staffa', 5)", Ambiente.Unico("PN"))
+        Dim idPac = Ambiente.Inserisci("INSERT INTO partnumber_clienti (id_par, id_cli, listino) VALUES (@p0, @p1, @p2)", idPar, idCli, listino)
         For i = 0 To normative.Length - 1
-            Sql("INSERT INTO partnumber_normative (id_pac, id_nor, posizione) VALUES (@p0, @p1, @p2)", idPac, normative(i), i)
+            Ambiente.Valore("INSERT INTO partnumber_normative (id_pac, id_nor, posizione) VALUES (@p0, @p1, @p2)", idPac, normative(i), i)
         Next
         Return idPar
     End Function
@@ -81,7 +72,7 @@ Public Class ClientiTests
     ''' <summary>A new acceptance typed in: customer and part number through their lookups, DDT and
     ''' quantities, the department; the standards grid is filled from the part number.</summary>
     Private Shared Function NuovaAccettazione(idCli As Long, idPar As Long, Optional reparto As Boolean = True) As frmClientiAccettazioni
-        Dim idRep = Nuovo("INSERT INTO reparti_lavorazione (Descrizione) VALUES (@p0)", Ambiente.Unico("REP"))
+        Dim idRep = Ambiente.Inserisci("INSERT INTO reparti_lavorazione (Descrizione) VALUES (@p0)", Ambiente.Unico("REP"))
         Ambiente.Esegui(Sub() Ambiente.MDI.btnAccettazione.PerformClick())
         Dim sg = CType(Scheda("Accettazioni Clienti"), frmAnaRicercaDati)
         Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
@@ -120,13 +111,13 @@ Public Class ClientiTests
                             f.btnSalva.PerformClick()
                         End Sub)
         Assert.Contains("Partita IVA o il Codice Fiscale", Ambiente.UltimiMessaggi())
-        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM clienti WHERE Ragione=@p0", ragione)))
+        Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM clienti WHERE Ragione=@p0", ragione)))
         Ambiente.Esegui(Sub()
                             f.txtPartitaIva.Text = "01234567890"
                             f.btnSalva.PerformClick()
                         End Sub)
         Assert.Contains("Salvataggio effettuato", Ambiente.UltimiMessaggi())
-        Dim id = CLng(Sql("SELECT id_sys FROM clienti WHERE Ragione=@p0 AND CodiceDestinatario='0000000' AND CodiceNazione='IT'", ragione))
+        Dim id = CLng(Ambiente.Valore("SELECT id_sys FROM clienti WHERE Ragione=@p0 AND CodiceDestinatario='0000000' AND CodiceNazione='IT'", ragione))
         Assert.Equal(CStr(id), Ambiente.Esegui(Function() f.txtId_sys.Text))
 
         ' the part-number price grid of the customer writes partnumber_clienti at once
@@ -135,14 +126,14 @@ Public Class ClientiTests
                             f.Compila()
                             Vista(f).SetRowCellValue(0, "Listino", 12.5D)
                         End Sub)
-        Assert.Equal(12.5D, CDec(Sql("SELECT listino FROM partnumber_clienti WHERE id_par=@p0", idPar)))
+        Assert.Equal(12.5D, CDec(Ambiente.Valore("SELECT listino FROM partnumber_clienti WHERE id_par=@p0", idPar)))
         Stampa(Sub() f.btnStampaListinoCliente.PerformClick(), "Report Listini Clienti", "repClientiListini.repx")
     End Sub
 
     <Fact>
     Public Sub J25_Partnumber_SalvaPrezziNormativeCopiaIncollaEStampaCiclo()
         Dim idCli1 = Cliente(), idCli2 = Cliente(), idNor = Normativa()
-        Dim idPrg = Nuovo("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
+        Dim idPrg = Ambiente.Inserisci("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
         Dim codice = Ambiente.Unico("PN")
         Ambiente.Esegui(Sub() Ambiente.MDI.btnGestionePartNumber.PerformClick())
         Dim sg = CType(Scheda("Anagrafica PartNumber"), frmAnaRicercaDati)
@@ -157,18 +148,18 @@ Public Class ClientiTests
         Assert.Contains("'Programma' non è presente", Ambiente.UltimiMessaggi())
         Ambiente.EseguiConDialogo(Sub() f.btnProgrammaRicerca.PerformClick(), Scegli("Id_sys", idPrg))
         Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
-        Dim idPar = CLng(Sql("SELECT id_sys FROM partnumber WHERE Codice=@p0 AND Id_Pro=@p1", codice, idPrg))
+        Dim idPar = CLng(Ambiente.Valore("SELECT id_sys FROM partnumber WHERE Codice=@p0 AND Id_Pro=@p1", codice, idPrg))
 
         ' customer prices, then a standard for the first customer's price row
         Ambiente.EseguiConDialogo(Sub() f.barClientiAggiungi.PerformClick(), Scegli("id_sys", idCli1))
         Ambiente.EseguiConDialogo(Sub() f.barClientiAggiungi.PerformClick(), Scegli("id_sys", idCli2))
         Dim prezzi = Vista(f, "devGridClientiListino")
         Ambiente.Esegui(Sub() prezzi.SetRowCellValue(0, "Listino", 7.25D))
-        Assert.Equal(7.25D, CDec(Sql("SELECT listino FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli1)))
+        Assert.Equal(7.25D, CDec(Ambiente.Valore("SELECT listino FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli1)))
         Ambiente.Esegui(Sub() prezzi.FocusedRowHandle = 0)
         Ambiente.EseguiConDialogo(Sub() f.barAggiungiNormativa.PerformClick(), Scegli("Id_sys", idNor))
         Const conta = "SELECT COUNT(*) FROM partnumber_normative n JOIN partnumber_clienti c ON c.id_sys=n.id_pac WHERE c.id_par=@p0 AND c.id_cli=@p1 AND n.id_nor=@p2"
-        Assert.Equal(1L, CLng(Sql(conta, idPar, idCli1, idNor)))
+        Assert.Equal(1L, CLng(Ambiente.Valore(conta, idPar, idCli1, idNor)))
 
         ' copy the first customer's standards, paste them onto the second
         Ambiente.Esegui(Sub()
@@ -178,17 +169,17 @@ Public Class ClientiTests
                             prezzi.SelectRow(1)
                             f.barIncollaNormative.PerformClick()
                         End Sub)
-        Assert.Equal(1L, CLng(Sql(conta, idPar, idCli2, idNor)))
+        Assert.Equal(1L, CLng(Ambiente.Valore(conta, idPar, idCli2, idNor)))
         Stampa(Sub() f.btnStampaCiclo.PerformClick(), "Stampa Lavorazione", "repLavorazione.repx")
     End Sub
 
     <Fact>
     Public Sub J5_Offerta_CondizioniRigheAggiornaListinoEStampa()
         Dim idCli = Cliente(), idPar = Partnumber(idCli, 10D)
-        Dim idPag = Nuovo("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("PAG"))
-        Dim idCon = Nuovo("INSERT INTO condizioni_offerta (Descrizione) VALUES (@p0)", Ambiente.Unico("COF"))
+        Dim idPag = Ambiente.Inserisci("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("PAG"))
+        Dim idCon = Ambiente.Inserisci("INSERT INTO condizioni_offerta (Descrizione) VALUES (@p0)", Ambiente.Unico("COF"))
         Dim dicitura = Ambiente.Unico("DOF")
-        Nuovo("INSERT INTO diciture_offerte (Descrizione) VALUES (@p0)", dicitura)
+        Ambiente.Inserisci("INSERT INTO diciture_offerte (Descrizione) VALUES (@p0)", dicitura)
         Ambiente.Esegui(Sub() Ambiente.MDI.btnOfferte.PerformClick())
         Dim sg = CType(Scheda("Offerte Clienti"), frmAnaRicercaDati)
         Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
@@ -200,20 +191,20 @@ Public Class ClientiTests
         Ambiente.EseguiConDialogo(Sub() f.btnPagamentoRicerca.PerformClick(), Scegli("Id_sys", idPag))
         Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
         Dim idOff = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
-        Assert.Equal(idCli, CLng(Sql("SELECT Id_cli FROM offerte WHERE id_sys=@p0 AND id_pag=@p1", idOff, idPag)))
+        Assert.Equal(idCli, CLng(Ambiente.Valore("SELECT Id_cli FROM offerte WHERE id_sys=@p0 AND id_pag=@p1", idOff, idPag)))
 
         ' a condition, a part-number line at the customer's price, its price changed, a wording
         Ambiente.EseguiConDialogo(Sub() f.barAttestatiAggiungi.PerformClick(), Scegli("id_sys", idCon))
-        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM offerte_condizioni WHERE id_off=@p0 AND id_con=@p1", idOff, idCon)))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM offerte_condizioni WHERE id_off=@p0 AND id_con=@p1", idOff, idCon)))
         Ambiente.EseguiConDialogo(Sub() f.barPartnumberInserisci.PerformClick(), Scegli("id_sys", idPar))
-        Assert.Equal(10D, CDec(Sql("SELECT Prezzo FROM offerte_partnumber WHERE id_off=@p0 AND id_par=@p1", idOff, idPar)))
+        Assert.Equal(10D, CDec(Ambiente.Valore("SELECT Prezzo FROM offerte_partnumber WHERE id_off=@p0 AND id_par=@p1", idOff, idPar)))
         Dim righe = Vista(f, "devGridListaPartnumber")
         Ambiente.Esegui(Sub()
                             righe.SetRowCellValue(0, "Prezzo", 8.5D)
                             righe.FocusedRowHandle = 0
                         End Sub)
         Ambiente.EseguiConDialogo(Sub() f.barPartnumberAggiorna.PerformClick(), Scegli("Descrizione", dicitura))
-        Assert.Equal(dicitura, Sql("SELECT rif_cliente FROM offerte_partnumber WHERE id_off=@p0 AND Prezzo=8.5", idOff))
+        Assert.Equal(dicitura, Ambiente.Valore("SELECT rif_cliente FROM offerte_partnumber WHERE id_off=@p0 AND Prezzo=8.5", idOff))
 
         ' Salva: the ticked line (AggiornaListino) writes the customer's price list; then Stampa
         Ambiente.Risposta = DialogResult.No
@@ -222,7 +213,7 @@ Public Class ClientiTests
         Finally
             Ambiente.Risposta = DialogResult.Yes
         End Try
-        Assert.Equal(8.5D, CDec(Sql("SELECT listino FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli)))
+        Assert.Equal(8.5D, CDec(Ambiente.Valore("SELECT listino FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli)))
         Stampa(Sub() f.btnStampa.PerformClick(), "Report Offerta", "repClientiOfferte.repx")
     End Sub
 
@@ -230,9 +221,9 @@ Public Class ClientiTests
     Public Sub J6_Ordine_RigheDaPartnumberEDaAccettazioneEvadiStampaElimina()
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
-        Dim idCli = CLng(Sql("SELECT id_cli FROM accettazioni WHERE id_sys=@p0", idAcc))
+        Dim idCli = CLng(Ambiente.Valore("SELECT id_cli FROM accettazioni WHERE id_sys=@p0", idAcc))
         Dim idPar = Partnumber(idCli, 12D)
-        Dim idPag = Nuovo("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("PAG"))
+        Dim idPag = Ambiente.Inserisci("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("PAG"))
         Ambiente.Esegui(Sub() Ambiente.MDI.btnOrdini.PerformClick())
         Dim sg = CType(Scheda("Ordini Clienti"), frmAnaRicercaDati)
         Ambiente.Esegui(Sub() sg.btnNuovo.PerformClick())
@@ -247,30 +238,30 @@ Public Class ClientiTests
                             f.btnSalva.PerformClick()
                         End Sub)
         Dim idOrd = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
-        Assert.Equal("L", Sql("SELECT Stato FROM ordini WHERE id_sys=@p0 AND Id_cli=@p1 AND riferimento='ODA-77'", idOrd, idCli))
+        Assert.Equal("L", Ambiente.Valore("SELECT Stato FROM ordini WHERE id_sys=@p0 AND Id_cli=@p1 AND riferimento='ODA-77'", idOrd, idCli))
 
         ' lines: from the part-number list (customer price), from the acceptance (linked back), quantity edited
         Ambiente.EseguiConDialogo(Sub() f.barPartnumberElenco.PerformClick(), Scegli("Id_sys", idPar))
-        Assert.Equal(12D, CDec(Sql("SELECT Prezzo FROM ordini_partnumber WHERE id_ord=@p0 AND id_par=@p1", idOrd, idPar)))
+        Assert.Equal(12D, CDec(Ambiente.Valore("SELECT Prezzo FROM ordini_partnumber WHERE id_ord=@p0 AND id_par=@p1", idOrd, idPar)))
         Ambiente.EseguiConDialogo(Sub() f.barPartnumberAssocia.PerformClick(), Scegli("id_sys", idAcc))
-        Dim idRiga = CLng(Sql("SELECT id_sys FROM ordini_partnumber WHERE id_ord=@p0 AND id_acc=@p1 AND Quantita=100", idOrd, idAcc))
-        Assert.Equal(idRiga, CLng(Sql("SELECT id_rif FROM accettazioni WHERE id_sys=@p0", idAcc)))
+        Dim idRiga = CLng(Ambiente.Valore("SELECT id_sys FROM ordini_partnumber WHERE id_ord=@p0 AND id_acc=@p1 AND Quantita=100", idOrd, idAcc))
+        Assert.Equal(idRiga, CLng(Ambiente.Valore("SELECT id_rif FROM accettazioni WHERE id_sys=@p0", idAcc)))
         Dim righe = Vista(f)
         Ambiente.Esegui(Sub()
                             Dim r = Enumerable.Range(0, righe.RowCount).First(Function(i) CLng(righe.GetRowCellValue(i, "id_par")) = idPar)
                             righe.SetRowCellValue(r, "Quantita", 5)
                         End Sub)
-        Assert.Equal(5L, CLng(Sql("SELECT Quantita FROM ordini_partnumber WHERE id_ord=@p0 AND id_par=@p1", idOrd, idPar)))
+        Assert.Equal(5L, CLng(Ambiente.Valore("SELECT Quantita FROM ordini_partnumber WHERE id_ord=@p0 AND id_par=@p1", idOrd, idPar)))
 
         ' Evadi (twice: the second is refused), Stampa, Elimina (frees the acceptance)
         Ambiente.Esegui(Sub() f.btnEvadiOrdine.PerformClick())
         Ambiente.Esegui(Sub() f.btnEvadiOrdine.PerformClick())
         Assert.Contains("già stato Evaso", Ambiente.UltimiMessaggi())
-        Assert.Equal("E", Sql("SELECT Stato FROM ordini WHERE id_sys=@p0", idOrd))
+        Assert.Equal("E", Ambiente.Valore("SELECT Stato FROM ordini WHERE id_sys=@p0", idOrd))
         Stampa(Sub() f.btnStampa.PerformClick(), "Report Ordine", "repClientiOrdine.repx")
         Ambiente.Esegui(Sub() f.btnElimina.PerformClick())
-        Assert.Equal("D", Sql("SELECT flag FROM ordini WHERE id_sys=@p0", idOrd))
-        Assert.Equal(0L, CLng(Sql("SELECT id_rif FROM accettazioni WHERE id_sys=@p0", idAcc)))
+        Assert.Equal("D", Ambiente.Valore("SELECT flag FROM ordini WHERE id_sys=@p0", idOrd))
+        Assert.Equal(0L, CLng(Ambiente.Valore("SELECT id_rif FROM accettazioni WHERE id_sys=@p0", idAcc)))
     End Sub
 
     <Fact>
@@ -287,14 +278,14 @@ Public Class ClientiTests
         Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
         Assert.Contains("salvata con successo", Ambiente.UltimiMessaggi())
         Dim idAcc = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
-        Assert.Equal("L", Sql("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND id_par=@p1 AND id_cli=@p2 AND listino=10 AND quantita=100", idAcc, idPar, idCli))
+        Assert.Equal("L", Ambiente.Valore("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND id_par=@p1 AND id_cli=@p2 AND listino=10 AND quantita=100", idAcc, idPar, idCli))
         ' one lavorazioni row per standard of the grid (the customer's two, in their order), the first one to do (C)
         Dim righe = Ambiente.Esegui(Function() Vista(f).RowCount)
-        Assert.Equal(CLng(righe), CLng(Sql("SELECT COUNT(*) FROM lavorazioni WHERE id_acc=@p0", idAcc)))
-        Assert.True(CLng(Sql("SELECT posizione FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor1)) < CLng(Sql("SELECT posizione FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor2)))
-        Assert.Equal("C", Sql("SELECT stato FROM lavorazioni WHERE id_acc=@p0 ORDER BY posizione LIMIT 1", idAcc))
+        Assert.Equal(CLng(righe), CLng(Ambiente.Valore("SELECT COUNT(*) FROM lavorazioni WHERE id_acc=@p0", idAcc)))
+        Assert.True(CLng(Ambiente.Valore("SELECT posizione FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor1)) < CLng(Ambiente.Valore("SELECT posizione FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor2)))
+        Assert.Equal("C", Ambiente.Valore("SELECT stato FROM lavorazioni WHERE id_acc=@p0 ORDER BY posizione LIMIT 1", idAcc))
         ' the barcode label (EPL) went to COM5: year and number, the standards' sigle
-        Dim numero = CLng(Sql("SELECT Numero FROM accettazioni WHERE id_sys=@p0", idAcc))
+        Dim numero = CLng(Ambiente.Valore("SELECT Numero FROM accettazioni WHERE id_sys=@p0", idAcc))
         Threading.Thread.Sleep(300)
         Dim epl = IO.File.ReadAllText(etichette).Substring(prima)
         Assert.Contains("B532,128,0,3,2,4,79,B,""" & Today.Year & numero.ToString("00000") & """", epl)
@@ -307,7 +298,7 @@ Public Class ClientiTests
         Dim f = NuovaAccettazione(idCli, Partnumber(idCli, 10D, Normativa("AA"), Normativa("BB")))
         Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
         idAcc = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
-        barcode = CStr(Sql("SELECT CONCAT(anno, LPAD(numero, 5, '0')) FROM accettazioni WHERE id_sys=@p0", idAcc))
+        barcode = CStr(Ambiente.Valore("SELECT CONCAT(anno, LPAD(numero, 5, '0')) FROM accettazioni WHERE id_sys=@p0", idAcc))
         Ambiente.UltimiMessaggi()
         Return f
     End Function
@@ -339,7 +330,7 @@ Public Class ClientiTests
                             acc.barPortaSopra.PerformClick()
                             acc.btnSalva.PerformClick()
                         End Sub)
-        Assert.EndsWith("AA|CC|BB", CStr(Sql(sigle, idAcc)))
+        Assert.EndsWith("AA|CC|BB", CStr(Ambiente.Valore(sigle, idAcc)))
         ' Visualizza Controlli shows the standard's control
         Dim controlli = -1
         Ambiente.EseguiConDialogo(Sub()
@@ -355,7 +346,7 @@ Public Class ClientiTests
 
         ' Duplica keeps customer and DDT, a new part number and save make a second acceptance
         Ambiente.UltimiMessaggi()
-        Dim idPar2 = Partnumber(CLng(Sql("SELECT id_cli FROM accettazioni WHERE id_sys=@p0", idAcc)), 5D, Normativa("DD"))
+        Dim idPar2 = Partnumber(CLng(Ambiente.Valore("SELECT id_cli FROM accettazioni WHERE id_sys=@p0", idAcc)), 5D, Normativa("DD"))
         Ambiente.Esegui(Sub() acc.btnDuplica.PerformClick())
         Ambiente.EseguiConDialogo(Sub() acc.btnPartnumberRicerca.PerformClick(), Scegli("Id_sys", idPar2))
         Ambiente.Esegui(Sub()
@@ -368,21 +359,21 @@ Public Class ClientiTests
                         End Sub)
         Dim idCopia = CLng(Ambiente.Esegui(Function() acc.txtId_sys.Text))
         Assert.NotEqual(idAcc, idCopia)
-        Assert.Equal("DDT-1", Sql("SELECT numero_ddt FROM accettazioni WHERE id_sys=@p0 AND id_par=@p1 AND quantita=20 AND listino=5", idCopia, idPar2))
+        Assert.Equal("DDT-1", Ambiente.Valore("SELECT numero_ddt FROM accettazioni WHERE id_sys=@p0 AND id_par=@p1 AND quantita=20 AND listino=5", idCopia, idPar2))
 
         ' Elimina: a finished acceptance is refused, an open one is deactivated
-        Sql("UPDATE accettazioni SET stato='F' WHERE id_sys=@p0", idCopia)
+        Ambiente.Valore("UPDATE accettazioni SET stato='F' WHERE id_sys=@p0", idCopia)
         Ambiente.Esegui(Sub()
                             acc.btnAggiorna.PerformClick()
                             acc.btnElimina.PerformClick()
                         End Sub)
         Assert.Contains("stato Finito", Ambiente.UltimiMessaggi())
-        Sql("UPDATE accettazioni SET stato='L' WHERE id_sys=@p0", idCopia)
+        Ambiente.Valore("UPDATE accettazioni SET stato='L' WHERE id_sys=@p0", idCopia)
         Ambiente.Esegui(Sub()
                             acc.btnAggiorna.PerformClick()
                             acc.btnElimina.PerformClick()
                         End Sub)
-        Assert.Equal("D", Sql("SELECT flag FROM accettazioni WHERE id_sys=@p0", idCopia))
+        Assert.Equal("D", Ambiente.Valore("SELECT flag FROM accettazioni WHERE id_sys=@p0", idCopia))
     End Sub
 
     <Fact>
@@ -396,7 +387,7 @@ Public Class ClientiTests
                             Vista(acc).FocusedRowHandle = 0
                             acc.barCambioStato.PerformClick()
                         End Sub)
-        Dim idLav2 = CLng(Sql("SELECT id_sys FROM lavorazioni WHERE id_acc=@p0 AND stato='C'", idAcc))
+        Dim idLav2 = CLng(Ambiente.Valore("SELECT id_sys FROM lavorazioni WHERE id_acc=@p0 AND stato='C'", idAcc))
         Ambiente.UltimiMessaggi()
         Dim attuali As String = Nothing
         Ambiente.EseguiConDialogo(Sub()
@@ -413,8 +404,8 @@ Public Class ClientiTests
                                   End Sub)
         Assert.Equal("100", attuali)
         Assert.Contains("deve essere minore della Quantità Attuale", Ambiente.UltimiMessaggi())
-        Assert.Equal(60L, CLng(Sql("SELECT qnt_inizio FROM lavorazioni WHERE id_sys=@p0", idLav2)))
-        Dim idLdi = CLng(Sql("SELECT id_sys FROM lavorazioni_divise WHERE id_lav=@p0 AND quantita=40 AND attivata=0", idLav2))
+        Assert.Equal(60L, CLng(Ambiente.Valore("SELECT qnt_inizio FROM lavorazioni WHERE id_sys=@p0", idLav2)))
+        Dim idLdi = CLng(Ambiente.Valore("SELECT id_sys FROM lavorazioni_divise WHERE id_lav=@p0 AND quantita=40 AND attivata=0", idLav2))
 
         ' Registro Lavorazioni Divise: Crea Ciclo di Lavoro makes a new acceptance of 40 from the split step on
         Ambiente.Esegui(Sub() Ambiente.MDI.btnLavorazioniDivise.PerformClick())
@@ -425,19 +416,19 @@ Public Class ClientiTests
                             v.FocusedRowHandle = Enumerable.Range(0, v.RowCount).First(Function(r) CLng(v.GetRowCellValue(r, "id_sys")) = idLdi)
                             sg.btnIniziaLavorazione.PerformClick()
                         End Sub)
-        Assert.Equal(1L, CLng(Sql("SELECT attivata FROM lavorazioni_divise WHERE id_sys=@p0", idLdi)))
-        Dim idNuova = CLng(Sql("SELECT MAX(id_sys) FROM accettazioni WHERE id_par=(SELECT id_par FROM accettazioni WHERE id_sys=@p0)", idAcc))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT attivata FROM lavorazioni_divise WHERE id_sys=@p0", idLdi)))
+        Dim idNuova = CLng(Ambiente.Valore("SELECT MAX(id_sys) FROM accettazioni WHERE id_par=(SELECT id_par FROM accettazioni WHERE id_sys=@p0)", idAcc))
         Assert.NotEqual(idAcc, idNuova)
-        Assert.Equal("L", Sql("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND quantita=40 AND iniziato='S'", idNuova))
-        Assert.Equal("F|C", Sql("SELECT GROUP_CONCAT(stato ORDER BY posizione SEPARATOR '|') FROM lavorazioni WHERE id_acc=@p0", idNuova))
+        Assert.Equal("L", Ambiente.Valore("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND quantita=40 AND iniziato='S'", idNuova))
+        Assert.Equal("F|C", Ambiente.Valore("SELECT GROUP_CONCAT(stato ORDER BY posizione SEPARATOR '|') FROM lavorazioni WHERE id_acc=@p0", idNuova))
     End Sub
 
     <Fact>
     Public Sub J9_TestReport_NuovoSalvaStampaElimina()
         Dim idAcc As Long, barcode As String = Nothing
         AccettazioneSalvata(idAcc, barcode)
-        Dim idPrg = Nuovo("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
-        Sql("UPDATE partnumber SET Id_Pro=@p1 WHERE id_sys=(SELECT id_par FROM accettazioni WHERE id_sys=@p0)", idAcc, idPrg)
+        Dim idPrg = Ambiente.Inserisci("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
+        Ambiente.Valore("UPDATE partnumber SET Id_Pro=@p1 WHERE id_sys=(SELECT id_par FROM accettazioni WHERE id_sys=@p0)", idAcc, idPrg)
         Ambiente.Esegui(Sub() Ambiente.MDI.btnTestReport.PerformClick())
         Dim sg = CType(Scheda("Test Report"), frmAnaRicercaDati)
         Ambiente.EseguiConDialogo(Sub() sg.btnNuovo.PerformClick(),
@@ -457,10 +448,10 @@ Public Class ClientiTests
                             f.cmbEsito.SelectedIndex = 1
                             f.btnSalva.PerformClick()
                         End Sub)
-        Assert.Equal("Positivo", Sql("SELECT esito FROM test_report WHERE id_acc=@p0 AND tipo='Applicazione Vernice' AND partita='P-9' AND id_usr=1", idAcc))
+        Assert.Equal("Positivo", Ambiente.Valore("SELECT esito FROM test_report WHERE id_acc=@p0 AND tipo='Applicazione Vernice' AND partita='P-9' AND id_usr=1", idAcc))
         Stampa(Sub() f.btnStampa.PerformClick(), "Report Test Vernice", "repTestVernice.repx")
         Ambiente.Esegui(Sub() f.btnElimina.PerformClick())
-        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM test_report WHERE id_acc=@p0", idAcc)))
+        Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM test_report WHERE id_acc=@p0", idAcc)))
     End Sub
 
     <Fact>
@@ -470,7 +461,7 @@ Public Class ClientiTests
         ' the part number has no price for this customer: it is offered for the price list (Yes)
         Dim f = NuovaAccettazione(idCli2, idPar)
         Assert.Contains("non è disponibile nella lista dei clienti", Ambiente.UltimiMessaggi())
-        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli2)))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM partnumber_clienti WHERE id_par=@p0 AND id_cli=@p1", idPar, idCli2)))
         ' no standards: refused; one inserted, more to work than received: refused
         Ambiente.Esegui(Sub()
                             Do While Vista(f).RowCount > 0
@@ -491,11 +482,11 @@ Public Class ClientiTests
                             f.btnSalva.PerformClick()
                         End Sub)
         Dim idAcc = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
-        Assert.Equal("C", Sql("SELECT stato FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor))
+        Assert.Equal("C", Ambiente.Valore("SELECT stato FROM lavorazioni WHERE id_acc=@p0 AND id_nor=@p1", idAcc, idNor))
         ' the standards chosen become the customer's standards for this part number
-        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM partnumber_normative n JOIN partnumber_clienti c ON c.id_sys=n.id_pac WHERE c.id_par=@p0 AND c.id_cli=@p1 AND n.id_nor=@p2", idPar, idCli2, idNor)))
+        Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM partnumber_normative n JOIN partnumber_clienti c ON c.id_sys=n.id_pac WHERE c.id_par=@p0 AND c.id_cli=@p1 AND n.id_nor=@p2", idPar, idCli2, idNor)))
         ' a finished acceptance asks before saving; No keeps it as it was
-        Sql("UPDATE accettazioni SET stato='F' WHERE id_sys=@p0", idAcc)
+        Ambiente.Valore("UPDATE accettazioni SET stato='F' WHERE id_sys=@p0", idAcc)
         Ambiente.Esegui(Sub() f.btnAggiorna.PerformClick())
         Ambiente.Risposta = DialogResult.No
         Try
@@ -507,7 +498,7 @@ Public Class ClientiTests
             Ambiente.Risposta = DialogResult.Yes
         End Try
         Assert.Contains("stato FINITO", Ambiente.UltimiMessaggi())
-        Assert.Equal("", Sql("SELECT note FROM accettazioni WHERE id_sys=@p0", idAcc))
+        Assert.Equal("", Ambiente.Valore("SELECT note FROM accettazioni WHERE id_sys=@p0", idAcc))
     End Sub
 
     <Fact>
@@ -524,13 +515,13 @@ Public Class ClientiTests
         Ambiente.UltimiMessaggi()
         cambia(1)
         Assert.Contains("precedente non è stata ancora lavorata", Ambiente.UltimiMessaggi())
-        Assert.Equal("C|", Sql(stati, idAcc))
+        Assert.Equal("C|", Ambiente.Valore(stati, idAcc))
         cambia(0)
-        Assert.Equal("F|C", Sql(stati, idAcc))
+        Assert.Equal("F|C", Ambiente.Valore(stati, idAcc))
         ' the step's controls are copied with their values, the quantities set to the received ones
-        Dim idLav1 = CLng(Sql("SELECT id_sys FROM lavorazioni WHERE id_acc=@p0 AND stato='F'", idAcc))
-        Assert.Equal("V1", Sql("SELECT valore1 FROM lavorazione_controlli WHERE id_lav=@p0", idLav1))
-        Assert.Equal(100L, CLng(Sql("SELECT qnt_lavorata FROM lavorazioni WHERE id_sys=@p0 AND id_col=1 AND data=CURDATE()", idLav1)))
+        Dim idLav1 = CLng(Ambiente.Valore("SELECT id_sys FROM lavorazioni WHERE id_acc=@p0 AND stato='F'", idAcc))
+        Assert.Equal("V1", Ambiente.Valore("SELECT valore1 FROM lavorazione_controlli WHERE id_lav=@p0", idLav1))
+        Assert.Equal(100L, CLng(Ambiente.Valore("SELECT qnt_lavorata FROM lavorazioni WHERE id_sys=@p0 AND id_col=1 AND data=CURDATE()", idLav1)))
         cambia(0)
         Assert.Contains("è stata già lavorata", Ambiente.UltimiMessaggi())
 
@@ -549,12 +540,12 @@ Public Class ClientiTests
                                   End Sub)
         Assert.Contains("maggiore di 0", Ambiente.UltimiMessaggi())
         Assert.Equal(DialogResult.None, esito)
-        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM lavorazioni_divise d JOIN lavorazioni l ON l.id_sys=d.id_lav WHERE l.id_acc=@p0", idAcc)))
+        Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM lavorazioni_divise d JOIN lavorazioni l ON l.id_sys=d.id_lav WHERE l.id_acc=@p0", idAcc)))
 
         ' the last step closes the acceptance (F) with the quantity worked
         cambia(1)
-        Assert.Equal("F|F", Sql(stati, idAcc))
-        Assert.Equal("F", Sql("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND qnt_lavorata=100", idAcc))
+        Assert.Equal("F|F", Ambiente.Valore(stati, idAcc))
+        Assert.Equal("F", Ambiente.Valore("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND qnt_lavorata=100", idAcc))
     End Sub
 
     <Fact>
@@ -563,7 +554,7 @@ Public Class ClientiTests
         Dim acc = AccettazioneSalvata(idAcc, barcode)
         IniziaDaBarcode(barcode)
         Assert.Contains("iniziata con successo", Ambiente.UltimiMessaggi())
-        Assert.Equal("S", Sql("SELECT iniziato FROM accettazioni WHERE id_sys=@p0 AND data_inizio=CURDATE()", idAcc))
+        Assert.Equal("S", Ambiente.Valore("SELECT iniziato FROM accettazioni WHERE id_sys=@p0 AND data_inizio=CURDATE()", idAcc))
         IniziaDaBarcode(barcode)
         Assert.Contains("già stata iniziata", Ambiente.UltimiMessaggi())
 
@@ -581,7 +572,7 @@ Public Class ClientiTests
                             controlli.SetRowCellValue(0, "valore1", "12,5")
                             controlli.UpdateCurrentRow()
                         End Sub)
-        Assert.Equal("12,5", Sql("SELECT c.valore1 FROM lavorazione_controlli c JOIN lavorazioni l ON l.id_sys=c.id_lav WHERE l.id_acc=@p0", idAcc))
+        Assert.Equal("12,5", Ambiente.Valore("SELECT c.valore1 FROM lavorazione_controlli c JOIN lavorazioni l ON l.id_sys=c.id_lav WHERE l.id_acc=@p0", idAcc))
     End Sub
 
 End Class

@@ -102,11 +102,6 @@ Public Class MagazzinoTests
         Ambiente.Esegui(Sub() anteprima.Close())
     End Sub
 
-    ''' <summary>A row typed in with SQL where another area's form would make it; returns its id.</summary>
-    Private Shared Function Inserisci(sql As String, ParamArray p() As Object) As Long
-        Return CLng(Ambiente.Valore(sql & "; SELECT LAST_INSERT_ID()", p))
-    End Function
-
     Private Shared Function Fornitore(ragione As String) As Long
         Return Inserisci("INSERT INTO fornitori (Ragione, PIva) VALUES (@p0, '01234567890')", ragione)
     End Function

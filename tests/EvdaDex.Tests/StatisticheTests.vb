@@ -23,10 +23,6 @@ Public Class StatisticheTests
 
     Private Shared ReadOnly m_Doc As New Lazy(Of Documenti)(AddressOf Inserisci)
 
-    Private Shared Function Id(sql As String, ParamArray p() As Object) As Long
-        Return CLng(Ambiente.Valore(sql & "; SELECT LAST_INSERT_ID()", p))
-    End Function
-
     ''' <summary>A1: 10 pieces of the PN (LT 3) received Mon 3/3/2025, due 5/3, in work (L), finished
     ''' Fri 7/3, price 12.50, paint managed; 6 shipped on DDT B1 (10/3), invoiced (FAT 12/3, bolli 2).
     ''' A2: 4 pieces received Tue 4/3, due 3/3, finished 4/3 (F), price 0; sent to the supplier for
@@ -44,46 +40,46 @@ Public Class StatisticheTests
         d.Scala = Ambiente.Unico("HR")
         d.DescFor = Ambiente.Unico("FORNITORE ")
         d.NumA1 = r.Next(100000, 999999) : d.NumA2 = d.NumA1 + 1 : d.NumFat = r.Next(100000, 999999)
-        d.Cliente = Id("INSERT INTO clienti (Ragione, Nazione) VALUES (@p0, 'Italia')", d.Ragione)
-        d.Clp = Id("INSERT INTO clienti_principali (Descrizione) VALUES (@p0)", d.DescClp)
-        Dim prg = Id("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG "))
-        Dim tpt = Id("INSERT INTO tipo_parti (Descrizione) VALUES (@p0)", Ambiente.Unico("TPT "))
-        d.Pn = Id("INSERT INTO partnumber (Codice, Descrizione, Lead_Time, Id_Tpa, Id_Pro, Id_Clp, Materiale) VALUES (@p0, 'Flangia', 3, @p1, @p2, @p3, 'AL')", d.CodPn, tpt, prg, d.Clp)
+        d.Cliente = Ambiente.Inserisci("INSERT INTO clienti (Ragione, Nazione) VALUES (@p0, 'Italia')", d.Ragione)
+        d.Clp = Ambiente.Inserisci("INSERT INTO clienti_principali (Descrizione) VALUES (@p0)", d.DescClp)
+        Dim prg = Ambiente.Inserisci("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG "))
+        Dim tpt = Ambiente.Inserisci("INSERT INTO tipo_parti (Descrizione) VALUES (@p0)", Ambiente.Unico("TPT "))
+        d.Pn = Ambiente.Inserisci("INSERT INTO partnumber (Codice, Descrizione, Lead_Time, Id_Tpa, Id_Pro, Id_Clp, Materiale) VALUES (@p0, 'Flangia', 3, @p1, @p2, @p3, 'AL')", d.CodPn, tpt, prg, d.Clp)
         Dim grp As Long
         Do ' not one of the paint groups J40 selects
-            grp = Id("INSERT INTO normative_gruppi (Descrizione, Sigla) VALUES (@p0, 'GS')", Ambiente.Unico("GRUPPO "))
+            grp = Ambiente.Inserisci("INSERT INTO normative_gruppi (Descrizione, Sigla) VALUES (@p0, 'GS')", Ambiente.Unico("GRUPPO "))
         Loop While {24, 25, 30, 98, 128}.Contains(grp)
-        d.Fornitore = Id("INSERT INTO fornitori (Ragione) VALUES (@p0)", d.DescFor)
-        d.Nor = Id("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla, Id_Ngr, Lavorazione_Esterna, Id_For) VALUES (@p0, 'Anodizzazione', 'A', 'AN', @p1, 1, @p2)", d.CodNor, grp, d.Fornitore)
+        d.Fornitore = Ambiente.Inserisci("INSERT INTO fornitori (Ragione) VALUES (@p0)", d.DescFor)
+        d.Nor = Ambiente.Inserisci("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla, Id_Ngr, Lavorazione_Esterna, Id_For) VALUES (@p0, 'Anodizzazione', 'A', 'AN', @p1, 1, @p2)", d.CodNor, grp, d.Fornitore)
         ' group 24 is one of the paint groups J40 selects
-        d.NorVernice = Id("INSERT INTO normative (Codice, Descrizione, Id_Ngr) VALUES (@p0, 'Verniciatura', 24)", Ambiente.Unico("VER"))
-        Dim spe = Id("INSERT INTO causali_spedizioni (Descrizione) VALUES ('Reso lavorato')")
+        d.NorVernice = Ambiente.Inserisci("INSERT INTO normative (Codice, Descrizione, Id_Ngr) VALUES (@p0, 'Verniciatura', 24)", Ambiente.Unico("VER"))
+        Dim spe = Ambiente.Inserisci("INSERT INTO causali_spedizioni (Descrizione) VALUES ('Reso lavorato')")
         ' ids 1-29 have payment codes of their own in the export: this one takes the area code
         d.Pag = CLng(Ambiente.Valore("INSERT INTO tipo_pagamento (id_sys, Descrizione) SELECT GREATEST(IFNULL(MAX(id_sys), 0) + 1, 100), @p0 FROM tipo_pagamento; " &
                                      "SELECT id_sys FROM tipo_pagamento WHERE Descrizione=@p0", Ambiente.Unico("RIBA ")))
-        d.Iva = Id("INSERT INTO codice_iva (Codice, Descrizione, Aliquota) VALUES ('22', 'Iva 22%', 22)")
-        d.A1 = Id("INSERT INTO accettazioni (Anno, Numero, data_ricezione, id_cli, id_par, quantita, listino, data_consegna, iniziato, stato, qnt_lavorata, gestione_vernice, data_fine_lavorazione, numero_ddt, data_ddt) " &
+        d.Iva = Ambiente.Inserisci("INSERT INTO codice_iva (Codice, Descrizione, Aliquota) VALUES ('22', 'Iva 22%', 22)")
+        d.A1 = Ambiente.Inserisci("INSERT INTO accettazioni (Anno, Numero, data_ricezione, id_cli, id_par, quantita, listino, data_consegna, iniziato, stato, qnt_lavorata, gestione_vernice, data_fine_lavorazione, numero_ddt, data_ddt) " &
                   "VALUES (2025, @p0, '2025-03-03', @p1, @p2, 10, 12.5, '2025-03-05', 'S', 'L', 10, 1, '2025-03-07', 'C1', '2025-03-01')", d.NumA1, d.Cliente, d.Pn)
-        d.A2 = Id("INSERT INTO accettazioni (Anno, Numero, data_ricezione, id_cli, id_par, quantita, listino, data_consegna, iniziato, stato, qnt_lavorata, data_fine_lavorazione) " &
+        d.A2 = Ambiente.Inserisci("INSERT INTO accettazioni (Anno, Numero, data_ricezione, id_cli, id_par, quantita, listino, data_consegna, iniziato, stato, qnt_lavorata, data_fine_lavorazione) " &
                   "VALUES (2025, @p0, '2025-03-04', @p1, @p2, 4, 0, '2025-03-03', 'S', 'F', 4, '2025-03-04')", d.NumA2, d.Cliente, d.Pn)
-        d.L1 = Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-04', '10:00', 10, 1, 'C')", d.A1, d.Nor)
-        Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 2, @p1, '2025-03-05', '11:00', 10, 1, 'C')", d.A1, d.NorVernice)
-        Dim l3 = Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-05', '09:00', 4, 1, 'C')", d.A2, d.Nor)
-        Id("INSERT INTO lavorazioni (id_acc, posizione, id_nor, stato) VALUES (@p0, 2, @p1, '')", d.A2, d.Nor)
-        d.Lc = Id("INSERT INTO lavorazione_controlli (id_lav, qnt_scarto, data) VALUES (@p0, 3, '2025-03-05')", d.L1)
-        Dim fat = Id("INSERT INTO fatture (Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta, bolli) VALUES (@p0, @p1, '2025-03-12', @p2, @p3, @p4, 75, 16.5, 2)", Today.Year, d.NumFat, d.Cliente, d.Pag, d.Iva)
-        Dim b1 = Id("INSERT INTO bolle (Anno, Numero, Data, Id_cli, Id_for, Id_spe) VALUES (2025, @p0, '2025-03-10', @p1, 0, @p2)", d.NumA1, d.Cliente, spe)
-        Dim bi1 = Id("INSERT INTO bolle_item (id_bol, id_acc, qnt_spedita, id_fat) VALUES (@p0, @p1, 6, @p2)", b1, d.A1, fat)
-        Id("INSERT INTO fatture_item (id_fat, id_ddt, prezzo) VALUES (@p0, @p1, 12.5)", fat, bi1)
-        Dim b2 = Id("INSERT INTO bolle (Anno, Numero, Data, Id_cli, Id_for, Id_spe) VALUES (2025, @p0, '2025-03-06', 0, @p1, @p2)", d.NumA2, d.Fornitore, spe)
-        Id("INSERT INTO bolle_item (id_bol, id_acc, id_lav, qnt_spedita) VALUES (@p0, @p1, @p2, 4)", b2, d.A2, l3)
-        Id("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) VALUES ('C', 2025, @p0, '2025-03-13', @p1, @p2, @p3, 10, 2.2)", d.NumFat, d.Cliente, d.Pag, d.Iva)
-        Id("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) VALUES ('D', 2025, @p0, '2025-03-14', @p1, @p2, @p3, 5, 1.1)", d.NumFat, d.Cliente, d.Pag, d.Iva)
-        Dim pc = Id("INSERT INTO partnumber_clienti (id_par, id_cli, listino) VALUES (@p0, @p1, 9.75)", d.Pn, d.Cliente)
-        Id("INSERT INTO partnumber_normative (id_pac, id_nor, posizione) VALUES (@p0, @p1, 1)", pc, d.Nor)
-        Dim off = Id("INSERT INTO offerte (Anno, Numero, Data, Id_cli, id_pag) VALUES (2025, @p0, '2025-03-02', @p1, @p2)", d.NumA1, d.Cliente, d.Pag)
-        Id("INSERT INTO offerte_partnumber (id_off, codice_par_new, Quantita, Prezzo) VALUES (@p0, @p1, 2, 10), (@p0, @p1, 3, 10)", off, d.CodPn)
-        Id("INSERT INTO registrazioni_durometro (Scala, Tolleranza, Lettura1, Lettura2, Lettura3, Media, Data, id_col) VALUES (@p0, '2', 60, 62, 64, 62, '2024-06-03', 1)", d.Scala)
+        d.L1 = Ambiente.Inserisci("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-04', '10:00', 10, 1, 'C')", d.A1, d.Nor)
+        Ambiente.Inserisci("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 2, @p1, '2025-03-05', '11:00', 10, 1, 'C')", d.A1, d.NorVernice)
+        Dim l3 = Ambiente.Inserisci("INSERT INTO lavorazioni (id_acc, posizione, id_nor, data, ora, qnt_lavorata, id_col, stato) VALUES (@p0, 1, @p1, '2025-03-05', '09:00', 4, 1, 'C')", d.A2, d.Nor)
+        Ambiente.Inserisci("INSERT INTO lavorazioni (id_acc, posizione, id_nor, stato) VALUES (@p0, 2, @p1, '')", d.A2, d.Nor)
+        d.Lc = Ambiente.Inserisci("INSERT INTO lavorazione_controlli (id_lav, qnt_scarto, data) VALUES (@p0, 3, '2025-03-05')", d.L1)
+        Dim fat = Ambiente.Inserisci("INSERT INTO fatture (Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta, bolli) VALUES (@p0, @p1, '2025-03-12', @p2, @p3, @p4, 75, 16.5, 2)", Today.Year, d.NumFat, d.Cliente, d.Pag, d.Iva)
+        Dim b1 = Ambiente.Inserisci("INSERT INTO bolle (Anno, Numero, Data, Id_cli, Id_for, Id_spe) VALUES (2025, @p0, '2025-03-10', @p1, 0, @p2)", d.NumA1, d.Cliente, spe)
+        Dim bi1 = Ambiente.Inserisci("INSERT INTO bolle_item (id_bol, id_acc, qnt_spedita, id_fat) VALUES (@p0, @p1, 6, @p2)", b1, d.A1, fat)
+        Ambiente.Inserisci("INSERT INTO fatture_item (id_fat, id_ddt, prezzo) VALUES (@p0, @p1, 12.5)", fat, bi1)
+        Dim b2 = Ambiente.Inserisci("INSERT INTO bolle (Anno, Numero, Data, Id_cli, Id_for, Id_spe) VALUES (2025, @p0, '2025-03-06', 0, @p1, @p2)", d.NumA2, d.Fornitore, spe)
+        Ambiente.Inserisci("INSERT INTO bolle_item (id_bol, id_acc, id_lav, qnt_spedita) VALUES (@p0, @p1, @p2, 4)", b2, d.A2, l3)
+        Ambiente.Inserisci("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) VALUES ('C', 2025, @p0, '2025-03-13', @p1, @p2, @p3, 10, 2.2)", d.NumFat, d.Cliente, d.Pag, d.Iva)
+        Ambiente.Inserisci("INSERT INTO note_cd (Tipo, Anno, Numero, Data, id_cli, id_pag, id_iva, imponibile, imposta) VALUES ('D', 2025, @p0, '2025-03-14', @p1, @p2, @p3, 5, 1.1)", d.NumFat, d.Cliente, d.Pag, d.Iva)
+        Dim pc = Ambiente.Inserisci("INSERT INTO partnumber_clienti (id_par, id_cli, listino) VALUES (@p0, @p1, 9.75)", d.Pn, d.Cliente)
+        Ambiente.Inserisci("INSERT INTO partnumber_normative (id_pac, id_nor, posizione) VALUES (@p0, @p1, 1)", pc, d.Nor)
+        Dim off = Ambiente.Inserisci("INSERT INTO offerte (Anno, Numero, Data, Id_cli, id_pag) VALUES (2025, @p0, '2025-03-02', @p1, @p2)", d.NumA1, d.Cliente, d.Pag)
+        Ambiente.Inserisci("INSERT INTO offerte_partnumber (id_off, codice_par_new, Quantita, Prezzo) VALUES (@p0, @p1, 2, 10), (@p0, @p1, 3, 10)", off, d.CodPn)
+        Ambiente.Inserisci("INSERT INTO registrazioni_durometro (Scala, Tolleranza, Lettura1, Lettura2, Lettura3, Media, Data, id_col) VALUES (@p0, '2', 60, 62, 64, 62, '2024-06-03', 1)", d.Scala)
         Return d
     End Function
 
@@ -148,7 +144,7 @@ Public Class StatisticheTests
         r = Riga(Vista(fd), "Scala", d.Scala)
         Assert.Equal({62D, 60D}, {CDec(r("Media")), CDec(r("Lettura1"))})
         Assert.Equal(Ambiente.Valore("SELECT nome FROM utenti WHERE id_sys=1"), r("Collaudatore"))
-        Id("INSERT INTO registrazioni_durometro (Scala, Media, Data, id_col) VALUES (@p0, 58, '2024-06-04', 1)", d.Scala)
+        Ambiente.Inserisci("INSERT INTO registrazioni_durometro (Scala, Media, Data, id_col) VALUES (@p0, 58, '2024-06-04', 1)", d.Scala)
         Ambiente.Esegui(Sub() fd.btnAggiorna.PerformClick())
         Assert.Equal(2, Righe(Vista(fd), "Scala", d.Scala).Count)
         stampe.Add(Tuple.Create(d.Scala, CType(fd.btnStampa, DevExpress.XtraBars.BarItem), CType(fd.btnEsporta, DevExpress.XtraBars.BarItem)))
