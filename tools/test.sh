@@ -19,6 +19,8 @@ cd tests/EvdaDex.Tests/bin/Debug
 # where the entry assembly is, as when EvdaDex.exe runs.
 R=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48
 cp $R/*.exe $R/*.dll $R/*.config .
+# the runner reads the program's settings from the program's own .config, as EvdaDex.exe does
+cp EvdaDex.exe.config xunit.console.exe.config
 export MONO_IOMAP=all
 source "$ROOT/tools/com5.sh" "$PWD"
 # the stand-ins started here end with this script

@@ -50,14 +50,26 @@ Public Class AvvioTests
                                           d.btnOK.PerformClick()
                                       End Sub)
             Assert.True(ok)
-            Assert.Equal(server, Ambiente.Esegui(Function() EvdaDex.My.Settings.SQLServer))
             Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM utenti WHERE id_sys=1")))
+
+            ' what the dialog saves is read back by a fresh load of the settings (the next start)
+            Salva("127.0.0.9")
+            Assert.Equal("127.0.0.9", Ambiente.Esegui(Function() New EvdaDex.My.MySettings().SQLServer))
         Finally
-            Ambiente.Esegui(Sub()
-                                MSQL_Server = server
-                                dbConnOpen()
-                            End Sub)
+            Salva(server)
+            Ambiente.Esegui(Function() dbConnOpen())
         End Try
+    End Sub
+
+    ''' <summary>Impostazioni Server: the server typed in and Salva.</summary>
+    Private Sub Salva(server As String)
+        Ambiente.Esegui(Sub()
+                            Using d As New frmSQLServer
+                                d.Show()
+                                d.txtServer.Text = server
+                                d.btnOK.PerformClick()
+                            End Using
+                        End Sub)
     End Sub
 
 End Class
