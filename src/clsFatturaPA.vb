@@ -89,7 +89,7 @@ Public Class clsFatturaPA
             ' this query.
             oTable = getDataTable("note_cd_item", "SELECT note_cd_item.quantita AS pn_qnt, note_cd_item.prezzo," &
                                                   "partnumber.codice AS pn_codice, IF(note_cd_item.id_fat > 0, partnumber.descrizione , note_cd_item.descrizione) AS pn_descrizione, " & _
-                                                  "'" & oTableFattura.Rows(0).Item("CodiceIvaFattura") & "' AS CodiceIvaItem, " & oTableFattura.Rows(0).Item("Aliquota").ToString.Replace(",", ".") & " AS aliquota, " & _
+                                                  "'" & oTableFattura.Rows(0).Item("CodiceIvaFattura") & "' AS CodiceIvaItem, " & oTableFattura.Rows(0).Item("Aliquota") & " AS aliquota, " & _
                                                   " ' ' AS RiferimentoOrdine, ' 'AS RiferimentoPart," & _
                                                    "' ' RiferimentoMS, CONCAT(fatture.anno,'/', fatture.numero) AS RiFatturaMS" & _
                                                   " FROM note_cd_item " & _

@@ -158,9 +158,9 @@ Public Class frmStrumenti
             txtReparto.Text = dr("reparto").ToString
             txtDataScadenza.Text = FormatDateTime(dr("data_scadenza").ToString, DateFormat.ShortDate)
             If CDate(dr("data_scadenza").ToString()) < Today Then
-                cmbScaduto.SelectedIndex = 0
-            Else
                 cmbScaduto.SelectedIndex = 1
+            Else
+                cmbScaduto.SelectedIndex = 0
             End If
             txtTaraturaMatricola.Text = dr("tarato_con").ToString
             cmbSoggTaratura.SelectedIndex = dr("sogg_taratura").ToString

@@ -164,6 +164,26 @@ Public Class FatturazioneTests
         Assert.Equal("75.00|125.00|50.00", Voce(x, "PrezzoTotale"))
         Assert.Equal("250.00|55.00", Voce(x, "ImponibileImporto") & "|" & Voce(x, "Imposta"))
         Assert.Equal("305.00", Voce(x, "ImportoTotaleDocumento"))
+
+        ' reopened from the list, the lines keep their VAT rate: a changed price is taxed at 22%
+        Ambiente.Esegui(Sub()
+                            f.Close()
+                            lista.btnAggiorna.PerformClick()
+                            Dim v = Griglia(lista)
+                            For h = 0 To v.RowCount - 1
+                                If CLng(v.GetRowCellValue(h, "id_sys")) = idFat Then v.FocusedRowHandle = h
+                            Next
+                            lista.btnModifica.PerformClick()
+                        End Sub)
+        f = Ambiente.Esegui(Function() Ambiente.MDI.TabbedView.Documents.Select(Function(d) d.Form).OfType(Of frmClientiFatture).Last)
+        Ambiente.Esegui(Sub()
+                            Griglia(f).SetRowCellValue(2, "Prezzo", 60)
+                            Ambiente.Risposta = DialogResult.No
+                            f.btnSalva.PerformClick()
+                            Ambiente.Risposta = DialogResult.Yes
+                        End Sub)
+        Assert.Equal("260.000|57.200", Ambiente.Valore("SELECT CONCAT(imponibile, '|', imposta) FROM fatture WHERE id_sys=@p0", idFat))
+        Assert.Equal("317.20", Voce(FileXml(Ambiente.Valore("SELECT Numero FROM fatture WHERE id_sys=@p0", idFat)), "ImportoTotaleDocumento"))
     End Sub
 
     <Fact>

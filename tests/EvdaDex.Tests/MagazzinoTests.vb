@@ -308,6 +308,14 @@ Public Class MagazzinoTests
                             f.btnSalva.PerformClick()
                         End Sub)
         Assert.Equal("Calibro", Ambiente.Valore("SELECT strumento FROM strumenti WHERE matricola=@p0", matricola))
+        ' the record read again (Compila): Scaduto NO while the date is ahead, SI once it has passed
+        Dim scaduto = Function() Ambiente.Esegui(Function()
+                                                     f.Compila()
+                                                     Return f.cmbScaduto.Text
+                                                 End Function)
+        Assert.Equal("NO", scaduto())
+        Ambiente.Valore("UPDATE strumenti SET data_scadenza=@p1 WHERE matricola=@p0", matricola, Today.AddDays(-1))
+        Assert.Equal("SI", scaduto())
 
         Dim csv = Path.Combine(Path.GetTempPath(), matricola & ".csv")
         File.WriteAllLines(csv, {"Ordine;Matricola;Strumento;Grandezza;Frequenza;TaratoDa;Reparto;InUso;;Soggetto;Scadenza;;;TaratoCon;Note"}.Concat(

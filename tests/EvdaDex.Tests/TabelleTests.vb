@@ -184,7 +184,7 @@ Public Class TabelleTests
                        i.txtDescrizione.Text = descr : i.txtAliquota.Text = "22"
                        i.btnSalva.PerformClick()
                    End Sub)
-        Assert.Equal("22.00", Ambiente.Valore("SELECT Aliquota FROM codice_iva WHERE Descrizione=@p0", descr).ToString.Replace(",", "."))
+        Assert.Equal(22, Ambiente.Valore("SELECT Aliquota FROM codice_iva WHERE Descrizione=@p0", descr))
         Assert.NotEqual("", Ambiente.Valore("SELECT Codice FROM codice_iva WHERE Descrizione=@p0", descr))
 
         ' Stampa of the editor: the Iva report tab with the new code
