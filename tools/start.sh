@@ -1,7 +1,7 @@
 #!/bin/bash
 # Builds the program, starts the private MariaDB (schema and seed on first run) and the program
-# under Mono, with the local SMTP sink (tools/smtp.sh). On a machine with no display it runs on a
-# virtual one (xvfb-run).
+# under Mono, with the local SMTP sink (tools/smtp.sh) and the PDF printer (tools/printer.sh). On a
+# machine with no display it runs on a virtual one (xvfb-run).
 set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
@@ -18,6 +18,7 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
   GATEWAY=$!
 fi
 bash tools/smtp.sh
+bash tools/printer.sh
 # The first time, the e-mail report options point at the sink: a daily report, the first one sent
 # at this start.
 mariadb --no-defaults -h 127.0.0.1 -u evdadex -pevdadex belralio -e "UPDATE tab_opzioni_invio_report SET \

@@ -1,6 +1,7 @@
 #!/bin/bash
 # Builds the program and its tests, starts the private MariaDB (db/start-db.sh), then runs the
-# xunit tests under Mono on a virtual display. tools/smtp.sh starts the local SMTP sink.
+# xunit tests under Mono on a virtual display. tools/smtp.sh starts the local SMTP sink,
+# tools/printer.sh the PDF printer.
 set -e
 ROOT="$(cd "$(dirname "$0")/.." && pwd)"
 cd "$ROOT"
@@ -14,6 +15,7 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/8755) 2>/dev/null; then
   sleep 1
 fi
 bash tools/smtp.sh
+bash tools/printer.sh
 cd tests/EvdaDex.Tests/bin/Debug
 # The runner sits beside the program: the program's folders (temp, report, download...) are made
 # where the entry assembly is, as when EvdaDex.exe runs.

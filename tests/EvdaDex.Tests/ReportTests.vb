@@ -108,6 +108,59 @@ Public Class ReportTests
         Assert.Contains("PEZZO " & u, testo)
     End Sub
 
+    ''' <summary>The text of the PDF files that the printer stand-in (tools/printer.sh, cups-pdf)
+    ''' writes in ~/PDF after a time, waiting up to 60 s for one that holds the text.</summary>
+    Private Shared Function Stampato(dopo As DateTime, testo As String) As String
+        Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim letti = ""
+        For i = 1 To 120
+            letti = ""
+            For Each file In If(IO.Directory.Exists(cartella), IO.Directory.GetFiles(cartella, "*.pdf"), {})
+                If IO.File.GetLastWriteTime(file) < dopo Then Continue For
+                Using p = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    letti &= p.StandardOutput.ReadToEnd
+                    p.WaitForExit()
+                End Using
+            Next
+            If letti.Contains(testo) Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Return letti
+    End Function
+
+    <Fact>
+    Public Sub Stampa_ListaFattureEAnteprimaSullaStampante()
+        Dim u = Ambiente.Unico("S")
+        Dim nFat = CInt(Ambiente.Valore("SELECT IFNULL(MAX(Numero), 0) + 1 FROM fatture WHERE Anno=2097"))
+        Dim fat = Id("fatture", "Anno=2097, Numero=@p0, Data=CURDATE(), id_cli=@p1", nFat, Id("clienti", "Ragione=@p0", "CLI " & u))
+        Id("fatture_item", "id_fat=@p0, pn_codice=@p1, pn_descrizione=@p2, pn_qnt=3, prezzo=10", fat, "PN" & u, "LISTA " & u)
+        Dim inizio = Now.AddSeconds(-2)
+
+        ' Fatture di Vendita: the invoice's row focused, Stampa prints it on the default printer
+        Ambiente.Esegui(Sub() Ambiente.MDI.btnFattureVendita.PerformClick())
+        Dim lista = DirectCast(Ambiente.Scheda("Fatture di Vendita"), frmAnaRicercaDati)
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            lista.btnAggiorna.PerformClick()
+                            Dim v = DirectCast(DirectCast(lista.Controls.Find("devGrid", True)(0), DevExpress.XtraGrid.GridControl).MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+                            For h = 0 To v.RowCount - 1
+                                If CLng(v.GetRowCellValue(h, "id_sys")) = fat Then v.FocusedRowHandle = h
+                            Next
+                            lista.btnStampa.PerformClick()
+                        End Sub)
+        Assert.Equal("", Ambiente.UltimiMessaggi())
+        Assert.Contains("PN" & u, Stampato(inizio, "LISTA " & u))
+
+        ' the same invoice from its viewer's Stampa
+        Id("fatture_item", "id_fat=@p0, pn_codice=@p1, pn_descrizione=@p2, pn_qnt=1, prezzo=10", fat, "PN" & u, "ANTEPRIMA " & u)
+        inizio = Now.AddSeconds(-2)
+        Ambiente.Esegui(Sub() ReportClientiFattura(fat))
+        Dim r = DirectCast(Ambiente.Scheda("Report Fattura 2097-" & nFat), frmReportViewer)
+        Ambiente.Esegui(Sub() r.btnStampa.PerformClick())
+        Assert.Equal("", Ambiente.UltimiMessaggi())
+        Assert.Contains("LISTA " & u, Stampato(inizio, "ANTEPRIMA " & u))
+    End Sub
+
     <Fact>
     Public Sub DocumentiFornitori_DdtEOrdini()
         Dim u = Ambiente.Unico("F")
