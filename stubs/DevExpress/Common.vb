@@ -1,6 +1,6 @@
 ' Stand-in for DevExpress (not served by any registry): the shared appearance, format and data
 ' types, the repository item base, XtraForm, and the plain PDF / tab-separated writers that the
-' grid and report stand-ins use for their exports.
+' grid and report stand-ins use for their exports, and the grid's .xlsx workbook (ClosedXML).
 Imports System.IO
 Imports System.Text
 
@@ -91,14 +91,44 @@ Namespace DevExpress.Utils
             File.WriteAllText(path, sb.ToString, Encoding.UTF8)
         End Sub
 
+        ''' <summary>A workbook (ClosedXML) of one sheet: the captions, then the rows.</summary>
+        Public Sub WriteXlsx(path As String, headers As IList(Of String), rows As IEnumerable(Of IList(Of String)))
+            Using wb As New ClosedXML.Excel.XLWorkbook
+                Dim ws = wb.Worksheets.Add("Dati")
+                Dim r = 1
+                For Each riga In {headers}.Concat(rows)
+                    For c = 0 To riga.Count - 1
+                        ws.Cell(r, c + 1).Value = If(riga(c), "")
+                    Next
+                    r += 1
+                Next
+                ' through a stream: the workbook is written whatever the file's extension
+                Using fs = File.Create(path)
+                    wb.SaveAs(fs)
+                End Using
+            End Using
+        End Sub
+
         Private Function Clean(s As String) As String
             If s Is Nothing Then Return ""
             Return s.Replace(vbTab, " ").Replace(vbCr, " ").Replace(vbLf, " ")
         End Function
 
-        ''' <summary>A minimal PDF: the lines in Courier, 60 lines a page.</summary>
-        Public Sub WritePdf(path As String, lines As IList(Of String))
+        ''' <summary>A minimal PDF: the lines in Courier, 60 lines a page; a line longer than 160
+        ''' characters goes on, indented, over the next ones (broken after a " | " where there is one).</summary>
+        Public Sub WritePdf(path As String, text As IList(Of String))
             Const perPage As Integer = 60
+            Dim lines As New List(Of String)
+            For Each l In text
+                Dim t = If(l, "")
+                Do While t.Length > 160
+                    Dim cut = t.LastIndexOf(" | ", 159) + 3
+                    If cut < 20 Then cut = 160
+                    lines.Add(t.Substring(0, cut))
+                    t = "    " & t.Substring(cut)
+                Loop
+                lines.Add(t)
+            Next
             Dim pages As New List(Of List(Of String))
             For i = 0 To Math.Max(lines.Count - 1, 0) Step perPage
                 pages.Add(lines.Skip(i).Take(perPage).ToList)
@@ -115,9 +145,7 @@ Namespace DevExpress.Utils
                 objs.Add(enc.GetBytes("<< /Type /Page /Parent 2 0 R /MediaBox [0 0 842 595] /Resources << /Font << /F1 3 0 R >> >> /Contents " & (5 + p * 2) & " 0 R >>"))
                 Dim content As New StringBuilder("BT /F1 8 Tf 30 565 Td 9 TL" & vbLf)
                 For Each l In pages(p)
-                    Dim t = If(l, "")
-                    If t.Length > 160 Then t = t.Substring(0, 160)
-                    content.Append("(" & t.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") Tj T*" & vbLf)
+                    content.Append("(" & l.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)") & ") Tj T*" & vbLf)
                 Next
                 content.Append("ET")
                 Dim data = enc.GetBytes(content.ToString)

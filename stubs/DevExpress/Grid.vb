@@ -3,7 +3,8 @@
 ' virtual mode; its GridView holds the bound DataTable (through a DataView that does the sorting) and
 ' maps row handles, columns (FieldName <-> DataTable column), cell values, focus, selection and
 ' events onto that DataGridView. Grouping and footers are not drawn; the filter editor sets a row
-' filter on the DataView (the auto-filter row is not drawn).
+' filter on the DataView. The auto filter row is a strip of text boxes above the column headers,
+' one over each visible column: the text typed in one keeps the rows whose column contains it.
 Imports DevExpress.Data
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -24,6 +25,8 @@ Namespace DevExpress.XtraGrid
         Public Const InvalidRowHandle As Integer = Integer.MinValue
 
         Friend ReadOnly Grid As New InnerGrid
+        ''' <summary>The auto filter row (GridOptionsView.ShowAutoFilterRow): its boxes are the GridView's.</summary>
+        Friend ReadOnly FilterRow As New Panel With {.Dock = DockStyle.Top, .Visible = False}
         Private _mainView As BaseView
         Private _dataSource As Object
 
@@ -35,6 +38,10 @@ Namespace DevExpress.XtraGrid
             Size = New Size(400, 200)
             Grid.Dock = DockStyle.Fill
             Controls.Add(Grid)
+            Controls.Add(FilterRow)
+            AddHandler Grid.ColumnWidthChanged, Sub(s, e) View?.LayoutFilterRow()
+            AddHandler Grid.Scroll, Sub(s, e) View?.LayoutFilterRow()
+            AddHandler Grid.SizeChanged, Sub(s, e) View?.LayoutFilterRow()
             AddHandler Grid.CellValueNeeded, Sub(s, e) View?.OnCellValueNeeded(e)
             AddHandler Grid.CellValuePushed, Sub(s, e) View?.OnCellValuePushed(e)
             AddHandler Grid.CellFormatting, Sub(s, e) View?.OnCellFormatting(e)
@@ -115,8 +122,10 @@ Namespace DevExpress.XtraGrid
             StubExport.WriteTsv(filePath, View.ExportHeaders, View.ExportRows)
         End Sub
 
+        ''' <summary>A workbook (ClosedXML) of the visible columns as shown.</summary>
         Public Sub ExportToXlsx(filePath As String)
-            ExportToXls(filePath)
+            If View Is Nothing Then Return
+            StubExport.WriteXlsx(filePath, View.ExportHeaders, View.ExportRows)
         End Sub
 
         Public Sub ExportToPdf(filePath As String)
@@ -127,6 +136,11 @@ Namespace DevExpress.XtraGrid
                 lines.Add(String.Join(" | ", r))
             Next
             StubExport.WritePdf(filePath, lines)
+        End Sub
+
+        ''' <summary>Enter in the auto filter row reaches the grid's KeyDown, as a key in its cells does.</summary>
+        Friend Sub FilterKeyDown(e As KeyEventArgs)
+            OnKeyDown(e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -695,7 +709,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
+        ''' <summary>On the auto filter row: its box of the focused column takes the focus (once the form shows).</summary>
         Public Sub ShowEditor()
+            If _focused = GridControl.AutoFilterRowHandle AndAlso _grid IsNot Nothing Then
+                Dim tb = If(FilterBoxes.FirstOrDefault(Function(x) x.Tag Is _focusedColumn), FilterBoxes.FirstOrDefault)
+                If tb IsNot Nothing AndAlso tb.FindForm IsNot Nothing Then tb.FindForm.ActiveControl = tb
+                Return
+            End If
             If Dgv Is Nothing OrElse IndexOfHandle(_focused) < 0 Then Return
             MoveDgvCurrent()
             If Dgv.CurrentCell IsNot Nothing Then Dgv.BeginEdit(True)
@@ -915,7 +935,60 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 _syncing = False
             End Try
             Dim shown = Dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(x) x.Visible AndAlso x.Tag IsNot Nothing).Select(Function(x) x.Tag)
-            If Not shown.SequenceEqual(_visibleOrder) Then RebuildColumns()
+            If Not shown.SequenceEqual(_visibleOrder) Then RebuildColumns() Else BuildFilterRow()
+        End Sub
+
+        ''' <summary>The auto filter row's boxes, one a visible column (made again, keeping their texts,
+        ''' when the visible columns change). Typing filters; Down goes into the rows; Enter is the grid's.</summary>
+        Friend Sub BuildFilterRow()
+            If _grid Is Nothing Then Return
+            Dim p = _grid.FilterRow
+            p.Visible = OptionsView.ShowAutoFilterRow
+            Dim cols = If(OptionsView.ShowAutoFilterRow, _visibleOrder, New List(Of GridColumn))
+            Dim old = FilterBoxes
+            If old.Select(Function(x) x.Tag).SequenceEqual(cols) Then
+                LayoutFilterRow()
+                Return
+            End If
+            For Each col In cols
+                Dim tb As New TextBox With {.Tag = col, .Text = If(old.FirstOrDefault(Function(x) x.Tag Is col)?.Text, "")}
+                AddHandler tb.TextChanged, Sub(s, e)
+                                               ApplicaFiltro()
+                                               SyncRows()
+                                               RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
+                                           End Sub
+                AddHandler tb.KeyDown, Sub(s, e)
+                                           If e.KeyCode = Keys.Down AndAlso DataCount > 0 Then
+                                               FocusedRowHandle = Math.Max(_focused, 0)
+                                               _grid.Focus()
+                                           ElseIf e.KeyCode = Keys.Enter Then
+                                               _grid.FilterKeyDown(e)
+                                           End If
+                                       End Sub
+                p.Controls.Add(tb)
+                p.Height = tb.Height
+            Next
+            For Each x In old
+                x.Dispose()
+            Next
+            LayoutFilterRow()
+        End Sub
+
+        Private ReadOnly Property FilterBoxes As List(Of Control)
+            Get
+                Return If(_grid Is Nothing, New List(Of Control), _grid.FilterRow.Controls.Cast(Of Control).ToList)
+            End Get
+        End Property
+
+        ''' <summary>Puts each filter box over its column, as the DataGridView is scrolled.</summary>
+        Friend Sub LayoutFilterRow()
+            If Dgv Is Nothing OrElse Not OptionsView.ShowAutoFilterRow Then Return
+            Dim boxes = FilterBoxes
+            Dim x = If(Dgv.RowHeadersVisible, Dgv.RowHeadersWidth, 0) - Dgv.HorizontalScrollingOffset
+            For Each dc In Dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex)
+                boxes.FirstOrDefault(Function(b) b.Tag Is dc.Tag AndAlso dc.Tag IsNot Nothing)?.SetBounds(x, 0, dc.Width, 0, BoundsSpecified.X Or BoundsSpecified.Width)
+                x += dc.Width
+            Next
         End Sub
 
         Friend Function GetVisibleIndex(col As GridColumn) As Integer
@@ -1026,18 +1099,27 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Sub ClearColumnsFilter()
             _filtro = ""
+            For Each tb In FilterBoxes
+                tb.Text = ""
+            Next
             ApplicaFiltro()
             SyncRows()
         End Sub
 
-        ''' <summary>Sets the row filter on the view's DataView (dropped if it names columns the data lacks).</summary>
+        ''' <summary>Sets the row filter on the view's DataView: the filter editor's (dropped if it names
+        ''' columns the data lacks) and the auto filter row's, a column's text containing the box's.</summary>
         Private Sub ApplicaFiltro()
             If _dv Is Nothing Then Return
+            Dim righe = From tb In FilterBoxes Let c = DirectCast(tb.Tag, GridColumn)
+                        Where tb.Text <> "" AndAlso Not c.IsUnbound AndAlso _table.Columns.Contains(c.FieldName)
+                        Select "CONVERT([" & c.FieldName.Replace("]", "\]") & "], 'System.String') LIKE '*" &
+                            String.Concat(tb.Text.Select(Function(ch) If("*%[]".Contains(ch), "[" & ch & "]", If(ch = "'"c, "''", CStr(ch))))) & "*'"
+            Dim colonne = String.Join(" AND ", righe)
             Try
-                _dv.RowFilter = _filtro
+                _dv.RowFilter = If(_filtro = "" OrElse colonne = "", _filtro & colonne, "(" & _filtro & ") AND " & colonne)
             Catch ex As Exception When TypeOf ex Is EvaluateException OrElse TypeOf ex Is SyntaxErrorException
                 _filtro = ""
-                _dv.RowFilter = ""
+                _dv.RowFilter = colonne
             End Try
         End Sub
 
@@ -1261,7 +1343,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Class GridOptionsView
         Friend Owner As GridView
         Private _showColumnHeaders As Boolean = True
-        Public Property ShowAutoFilterRow As Boolean
+        Private _showAutoFilterRow As Boolean
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowFooter As Boolean
         Public Property ShowFilterPanelMode As ShowFilterPanelMode
@@ -1275,6 +1357,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Set(value As Boolean)
                 _showColumnHeaders = value
                 Owner?.ApplyOptions()
+            End Set
+        End Property
+
+        Public Property ShowAutoFilterRow As Boolean
+            Get
+                Return _showAutoFilterRow
+            End Get
+            Set(value As Boolean)
+                _showAutoFilterRow = value
+                Owner?.BuildFilterRow()
             End Set
         End Property
     End Class

@@ -335,6 +335,28 @@ Public Class StatisticheTests
         Assert.Equal(1, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
     End Sub
 
+    ''' <summary>The Cliente lookup of Ritardi Belralio opens with the focus in its filter row's
+    ''' Ragione cell: what is typed there keeps the customers containing it; Enter chooses the first.</summary>
+    <Fact>
+    Public Sub RicercaCliente_LaRigaFiltroTieneIClientiCheContengonoIlTesto_InvioSceglie()
+        Dim u = Ambiente.Unico("RICERCA ")
+        Ambiente.Inserisci("INSERT INTO clienti (Ragione) VALUES (@p0)", u & " A")
+        Dim b = Ambiente.Inserisci("INSERT INTO clienti (Ragione) VALUES (@p0)", u & " B")
+        Dim f = Apri(Of frmStatiticaRitardiBelralio)(Function() Ambiente.MDI.btnStatRitardiMS)
+        Dim righe As New List(Of String())
+        Ambiente.EseguiConDialogo(Sub() f.btnClienteRicerca.PerformClick(),
+                                  Sub(d)
+                                      Dim cella = DirectCast(d.ActiveControl, TextBox)
+                                      For Each testo In {u.ToLower, u & " B"}
+                                          cella.Text = testo
+                                          righe.Add(Enumerable.Range(0, Vista(d).DataRowCount).Select(Function(h) CStr(Vista(d).GetRowCellValue(h, "Ragione"))).ToArray)
+                                      Next
+                                      GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cella, {New KeyEventArgs(Keys.Enter)})
+                                  End Sub)
+        Assert.Equal({({u & " A", u & " B"}), ({u & " B"})}, righe)
+        Assert.Equal({u & " B", CStr(b)}, Ambiente.Esegui(Function() {f.txtCliente.Text, CStr(f.txtCliente.Tag)}))
+    End Sub
+
     ''' <summary>J51: the scrap rows; a double click opens frmSegnalazioneAnomalia: Salva e Stampa writes
     ''' the check's texts, its SEG-ANO number and prints; Riattiva gives the scrap back to the
     ''' acceptance; Elimina scarto zeroes it (the row leaves the list).</summary>
@@ -478,6 +500,11 @@ Public Class StatisticheTests
                                nome.Text = percorso
                                DirectCast(d.AcceptButton, Button).PerformClick()
                            End Sub)
+        If IO.File.ReadAllText(percorso).StartsWith("PK") Then ' a workbook (ExportToXlsx): its rows as tab-separated lines
+            Using wb As New ClosedXML.Excel.XLWorkbook(IO.File.OpenRead(percorso))
+                Return String.Join(vbLf, wb.Worksheet(1).RowsUsed.Select(Function(r) String.Join(vbTab, r.CellsUsed.Select(Function(c) c.GetString))))
+            End Using
+        End If
         Return IO.File.ReadAllText(percorso)
     End Function
 
