@@ -558,10 +558,10 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            Dim stripHeight = 0
             For Each p In Pages
                 If p.Tab IsNot Nothing Then Continue For
-                Dim ts As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden}
+                ' the buttons wrap onto more rows (Flow) instead of going into an overflow menu
+                Dim ts As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .LayoutStyle = ToolStripLayoutStyle.Flow}
                 For Each g In p.Groups
                     If ts.Items.Count > 0 Then ts.Items.Add(New ToolStripSeparator)
                     ts.Items.Add(New ToolStripLabel(g.Text) With {.ForeColor = SystemColors.GrayText})
@@ -569,13 +569,29 @@ Namespace DevExpress.XtraBars.Ribbon
                         ts.Items.AddRange(it.MakeLinks(False))
                     Next
                 Next
-                stripHeight = Math.Max(stripHeight, ts.GetPreferredSize(Size.Empty).Height)
                 p.Tab = New TabPage(p.Text)
                 p.Tab.Controls.Add(ts)
                 _tabs.TabPages.Add(p.Tab)
             Next
-            If stripHeight > 0 Then Height = Font.Height + stripHeight + 24
+            FitHeight()
             If _selected IsNot Nothing Then SelectedPage = _selected
+        End Sub
+
+        ' the tabs laid out at this width, the height fitted to their rows, the tabs laid out again to it
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim h = Height
+            FitHeight()
+            If Height <> h Then MyBase.OnLayout(e)
+        End Sub
+
+        ''' <summary>Tall enough for the rows of buttons of the page that has most at this width.</summary>
+        Private Sub FitHeight()
+            Dim stripHeight = 0
+            For Each p In Pages
+                If p.Tab IsNot Nothing Then stripHeight = Math.Max(stripHeight, p.Tab.Controls(0).GetPreferredSize(New Size(_tabs.DisplayRectangle.Width, 0)).Height)
+            Next
+            If stripHeight > 0 Then Height = Font.Height + stripHeight + 24
         End Sub
     End Class
 

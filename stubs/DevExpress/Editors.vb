@@ -400,11 +400,44 @@ Namespace DevExpress.XtraEditors
         Public Property MenuManager As Object
     End Class
 
+    ''' <summary>Sized as DevExpress sizes it: to its text (AutoSizeMode Default, Horizontal), to its
+    ''' text wrapped at its width (Vertical), or as the designer set it (None).</summary>
     Public Class LabelControl
         Inherits Label
+
+        Private _autoSizeMode As LabelAutoSizeMode
+
+        Public Sub New()
+            AutoSize = True
+        End Sub
+
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject
-        Public Property AutoSizeMode As LabelAutoSizeMode
         Public Property ToolTip As String = ""
+
+        Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return _autoSizeMode
+            End Get
+            Set(value As LabelAutoSizeMode)
+                _autoSizeMode = value
+                AutoSize = value = LabelAutoSizeMode.Default OrElse value = LabelAutoSizeMode.Horizontal
+                FitHeight()
+            End Set
+        End Property
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            FitHeight()
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            FitHeight()
+        End Sub
+
+        Private Sub FitHeight()
+            If _autoSizeMode = LabelAutoSizeMode.Vertical Then Height = GetPreferredSize(New Size(Width, 0)).Height
+        End Sub
     End Class
 
     Public Class SimpleButton

@@ -321,6 +321,22 @@ Public Class MagazzinoTests
         Assert.Equal(3L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM strumenti WHERE matricola LIKE @p0 AND in_uso=1 AND data_scadenza='2030-12-31'", matricola & "-%")))
     End Sub
 
+    ''' <summary>The captions of the Strumenti editor are whole where the designer puts them: each
+    ''' label as big as its text, which no control in front of it covers.</summary>
+    <Fact>
+    Public Sub Strumenti_DidascalieLeggibili()
+        Ambiente.Avvia()
+        Dim f = Nuovo(Of frmStrumenti)(Function(m) m.btnStrumenti, "STR")
+        Dim coperte = Ambiente.Esegui(
+            Function() f.Controls.OfType(Of DevExpress.XtraEditors.LabelControl).Where(
+                Function(l)
+                    Dim testo As New Drawing.Rectangle(l.Location, New Drawing.Size(l.PreferredSize.Width, l.Font.Height))
+                    Return l.Width < testo.Width OrElse l.Height < testo.Height OrElse f.Controls.Cast(Of Control).Any(
+                        Function(c) c.Visible AndAlso f.Controls.GetChildIndex(c) < f.Controls.GetChildIndex(l) AndAlso c.Bounds.IntersectsWith(testo))
+                End Function).Select(Function(l) l.Text).ToList)
+        Assert.True(coperte.Count = 0, String.Join(", ", coperte))
+    End Sub
+
     ''' <summary>All controls inside a control.</summary>
     Private Shared Function Tutti(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Tutti(x)))
