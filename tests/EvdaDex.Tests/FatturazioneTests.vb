@@ -233,7 +233,7 @@ Public Class FatturazioneTests
     ''' its start-up (licence, states, list).</summary>
     Private Function ApriFatturaElettronica() As frmReportFatturePA
         Dim w As frmReportFatturePA = Nothing
-        ' the setting is read from the program's .config, which xunit's runner does not load
+        ' the .config the tests run with holds the service's own address (the start command rewrites it)
         Ambiente.Esegui(Sub() EvdaDex.My.MySettings.Default.Item("SdiWebService") = Gateway)
         Ambiente.Dialogo = Sub(f) w = DirectCast(f, frmReportFatturePA)
         Ambiente.Esegui(Sub() Ambiente.MDI.BeginInvoke(New MethodInvoker(AddressOf Ambiente.MDI.btnFatturaElettronica.PerformClick)))
