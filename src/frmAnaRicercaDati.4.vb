@@ -73,7 +73,7 @@ Partial Public Class frmAnaRicercaDati
                 lblTitle.Text = "Tabella Unità di Misura"
             Case "TDC" 'Tipologia Documenti Cliente
                 sql = "SELECT Id_sys, Descrizione FROM partnumber_documenti_tipologia WHERE Flag<>'D'"
-                lblTitle.Text = "Tabella Unità di Misura"
+                lblTitle.Text = "Tabella Tipologia Documenti"
             Case "CRL" 'Causali Ritardi di Lavorazione
                 sql = "SELECT Id_sys, Descrizione FROM causali_ritardo WHERE Flag<>'D' ORDER BY Descrizione"
                 lblTitle.Text = "Tabella Causali Ritardi di Lavorazione"

@@ -91,14 +91,19 @@ Namespace DevExpress.Utils
             File.WriteAllText(path, sb.ToString, Encoding.UTF8)
         End Sub
 
-        ''' <summary>A workbook (ClosedXML) of one sheet: the captions, then the rows.</summary>
-        Public Sub WriteXlsx(path As String, headers As IList(Of String), rows As IEnumerable(Of IList(Of String)))
+        ''' <summary>A workbook (ClosedXML) of one sheet: the captions, then the rows; a number or a
+        ''' date is written as such, in its column's Excel number format where it has one.</summary>
+        Public Sub WriteXlsx(path As String, headers As IList(Of String), rows As IEnumerable(Of IList(Of Object)), formats As IList(Of String))
             Using wb As New ClosedXML.Excel.XLWorkbook
                 Dim ws = wb.Worksheets.Add("Dati")
-                Dim r = 1
-                For Each riga In {headers}.Concat(rows)
+                For c = 0 To headers.Count - 1
+                    ws.Cell(1, c + 1).Value = If(headers(c), "")
+                Next
+                Dim r = 2
+                For Each riga In rows
                     For c = 0 To riga.Count - 1
-                        ws.Cell(r, c + 1).Value = If(riga(c), "")
+                        ws.Cell(r, c + 1).Value = ClosedXML.Excel.XLCellValue.FromObject(riga(c))
+                        If formats(c) <> "" AndAlso Not TypeOf riga(c) Is String Then ws.Cell(r, c + 1).Style.NumberFormat.Format = formats(c)
                     Next
                     r += 1
                 Next

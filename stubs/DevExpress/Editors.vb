@@ -446,6 +446,32 @@ Namespace DevExpress.XtraEditors
         Public Property ImageLocation As ImageLocation
         Public Property ButtonStyle As BorderStyles
         Public Property AutoWidthInLayoutControl As Boolean
+
+        Private _disegno As Boolean
+
+        ''' <summary>Empty while the base button paints: its caption is drawn by OnPaint.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return If(_disegno, "", MyBase.Text)
+            End Get
+            Set(value As String)
+                MyBase.Text = value
+            End Set
+        End Property
+
+        ''' <summary>Mono's Button draws no caption when the button is lower than 22 px (a form
+        ''' scaled down by AutoScaleMode Font): the base paints the button, the caption is drawn
+        ''' here, centred and not clipped, at any size.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            _disegno = True
+            Try
+                MyBase.OnPaint(e)
+            Finally
+                _disegno = False
+            End Try
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.NoClipping)
+        End Sub
     End Class
 
     Public Class GroupControl

@@ -122,10 +122,11 @@ Namespace DevExpress.XtraGrid
             StubExport.WriteTsv(filePath, View.ExportHeaders, View.ExportRows)
         End Sub
 
-        ''' <summary>A workbook (ClosedXML) of the visible columns as shown.</summary>
+        ''' <summary>A workbook (ClosedXML) of the visible columns: numbers and dates as values in
+        ''' their column's display format, the other cells as shown.</summary>
         Public Sub ExportToXlsx(filePath As String)
             If View Is Nothing Then Return
-            StubExport.WriteXlsx(filePath, View.ExportHeaders, View.ExportRows)
+            StubExport.WriteXlsx(filePath, View.ExportHeaders, View.ExportCells, View.ExportFormats)
         End Sub
 
         Public Sub ExportToPdf(filePath As String)
@@ -1143,6 +1144,48 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 rows.Add(cols.Select(Function(c) GetRowCellDisplayText(hh, c)).ToList)
             Next
             Return rows
+        End Function
+
+        ''' <summary>The rows for a workbook: a number or a date as its value, any other cell (or one
+        ''' whose text CustomColumnDisplayText changed) as shown.</summary>
+        Friend Function ExportCells() As List(Of IList(Of Object))
+            Dim cols = ExportColumns()
+            Dim rows As New List(Of IList(Of Object))
+            For h = 0 To DataCount - 1
+                Dim hh = h
+                rows.Add(cols.Select(Function(c)
+                                         Dim v = GetRowCellValue(hh, c)
+                                         Dim testo = GetRowCellDisplayText(hh, c)
+                                         If v Is Nothing OrElse testo <> FormatValue(c, v) Then Return testo
+                                         Dim tipo = Type.GetTypeCode(v.GetType)
+                                         Return If(tipo >= TypeCode.SByte AndAlso tipo <= TypeCode.DateTime, v, testo)
+                                     End Function).ToList)
+            Next
+            Return rows
+        End Function
+
+        ''' <summary>Each column's display format as an Excel number format: C and N with their
+        ''' decimals, d as the short date pattern, a custom pattern as it is; "" for none.</summary>
+        Friend Function ExportFormats() As List(Of String)
+            Return ExportColumns().Select(
+                Function(c)
+                    Dim fs = c.DisplayFormat.FormatString
+                    If c.DisplayFormat.FormatType = FormatType.None Then Return ""
+                    If fs.StartsWith("{0:") AndAlso fs.EndsWith("}") Then fs = fs.Substring(3, fs.Length - 4)
+                    If fs = "d" Then Return Globalization.DateTimeFormatInfo.CurrentInfo.ShortDatePattern
+                    If fs = "" OrElse "CcNn".IndexOf(fs(0)) < 0 OrElse Not fs.Substring(1).All(AddressOf Char.IsDigit) Then Return fs
+                    Dim nf = Globalization.NumberFormatInfo.CurrentInfo
+                    Dim cifre = If(fs.Length > 1, CInt(fs.Substring(1)), If(Char.ToUpper(fs(0)) = "C"c, nf.CurrencyDecimalDigits, nf.NumberDecimalDigits))
+                    Dim numero = "#,##0" & If(cifre > 0, "." & New String("0"c, cifre), "")
+                    If Char.ToUpper(fs(0)) = "N"c Then Return numero
+                    Dim simbolo = """" & nf.CurrencySymbol & """"
+                    Select Case nf.CurrencyPositivePattern
+                        Case 0 : Return simbolo & numero
+                        Case 1 : Return numero & simbolo
+                        Case 2 : Return simbolo & " " & numero
+                        Case Else : Return numero & " " & simbolo
+                    End Select
+                End Function).ToList
         End Function
 
 #End Region

@@ -253,6 +253,15 @@ Public Class ClientiTests
                         End Sub)
         Assert.Equal(5L, CLng(Ambiente.Valore("SELECT Quantita FROM ordini_partnumber WHERE id_ord=@p0 AND id_par=@p1", idOrd, idPar)))
 
+        ' Evadi shows its caption at the size the form gives it (dark pixels inside the border)
+        Dim scuri = Ambiente.Esegui(Function()
+                                        Dim b = f.btnEvadiOrdine
+                                        Dim bmp As New Drawing.Bitmap(b.Width, b.Height)
+                                        b.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, b.Width, b.Height))
+                                        Return (From x In Enumerable.Range(3, b.Width - 6) From y In Enumerable.Range(3, b.Height - 6)
+                                                Where bmp.GetPixel(x, y).GetBrightness < 0.4).Count
+                                    End Function)
+        Assert.True(scuri > 0, "'Evadi Ordine' senza testo")
         ' Evadi (twice: the second is refused), Stampa, Elimina (frees the acceptance)
         Ambiente.Esegui(Sub() f.btnEvadiOrdine.PerformClick())
         Ambiente.Esegui(Sub() f.btnEvadiOrdine.PerformClick())

@@ -56,6 +56,7 @@ Public Class ReportTests
         Dim bit = Id("bolle_item", "id_bol=@p0, id_acc=@p1, qnt_spedita=7, numero_cc=88", bol, acc)
         Dim off = Id("offerte", "Numero=3, Data=CURDATE(), Id_cli=@p0", cli)
         Id("offerte_partnumber", "id_off=@p0, id_par=@p1, Quantita=7", off, par)
+        Id("offerte_partnumber", "id_off=@p0, id_par=0, codice_par_new=@p1, desc_par_new=@p2, Quantita=2", off, "NEW" & u, "LIBERO " & u)
         Dim nFat = New Random().Next(100000, 999999)
         Dim fat = Id("fatture", "Anno=2099, Numero=@p0, Data=CURDATE(), id_cli=@p1", nFat, cli)
         Id("fatture_item", "id_fat=@p0, id_ddt=@p1, pn_codice=@p2, pn_descrizione=@p3, pn_qnt=7, prezzo=10", fat, bit, "PN" & u, "PEZZO " & u)
@@ -64,7 +65,9 @@ Public Class ReportTests
         Dim riga = "PN" & u & " | PEZZO " & u & " | 7"
 
         Ambiente.Esegui(Sub() ReportClientiOfferta(off, False))
-        Assert.Contains(riga, Anteprima("Report Offerta"))
+        Dim offerta = Anteprima("Report Offerta")
+        Assert.Contains(riga, offerta)
+        Assert.Contains("NEW" & u & " | LIBERO " & u, offerta) ' a free line: its typed code and description
         Ambiente.Esegui(Sub() ReportClientiOrdini(ord, False))
         Assert.Contains("IT" & u & " | " & riga, Anteprima("Report Ordine"))
         Ambiente.Esegui(Sub() ReportClientiDDT(bol, False))

@@ -164,7 +164,12 @@ Public Class StatisticheTests
 
         For Each s In stampe
             Assert.Contains(s.Item1, Pdf(Sub() s.Item2.PerformClick()))
-            If s.Item3 IsNot Nothing Then Assert.Contains(s.Item1, Xls(Sub() s.Item3.PerformClick()))
+            Dim tipi As New List(Of ClosedXML.Excel.XLDataType)
+            If s.Item3 IsNot Nothing Then Assert.Contains(s.Item1, Xls(Sub() s.Item3.PerformClick(), tipi))
+            If s.Item3 Is fs.btnEsporta Then ' J44's workbook: Quantita/Totale as numbers, DataDDT as a date
+                Assert.Contains(ClosedXML.Excel.XLDataType.Number, tipi)
+                Assert.Contains(ClosedXML.Excel.XLDataType.DateTime, tipi)
+            End If
         Next
     End Sub
 
@@ -493,7 +498,8 @@ Public Class StatisticheTests
     End Function
 
     ''' <summary>Esporta: the file saved where the save dialog is told.</summary>
-    Private Shared Function Xls(azione As Action) As String
+    ''' <summary>The exported file's text; for a workbook, its cells' types are added to tipi.</summary>
+    Private Shared Function Xls(azione As Action, Optional tipi As List(Of ClosedXML.Excel.XLDataType) = Nothing) As String
         Dim percorso = IO.Path.Combine(IO.Path.GetTempPath, Ambiente.Unico("statistica") & ".xls")
         EseguiApre(azione, Sub(d)
                                Dim nome = Controlli(d).OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
@@ -502,6 +508,7 @@ Public Class StatisticheTests
                            End Sub)
         If IO.File.ReadAllText(percorso).StartsWith("PK") Then ' a workbook (ExportToXlsx): its rows as tab-separated lines
             Using wb As New ClosedXML.Excel.XLWorkbook(IO.File.OpenRead(percorso))
+                tipi?.AddRange(wb.Worksheet(1).CellsUsed.Select(Function(c) c.DataType))
                 Return String.Join(vbLf, wb.Worksheet(1).RowsUsed.Select(Function(r) String.Join(vbTab, r.CellsUsed.Select(Function(c) c.GetString))))
             End Using
         End If

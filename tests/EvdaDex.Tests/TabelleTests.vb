@@ -252,7 +252,7 @@ Public Class TabelleTests
             ("btnTipoDoc", "partnumber_documenti_tipologia"), ("btnTabCausaliRitLav", "causali_ritardo"), ("btnTabCatPartnumber", "categorie_partnumber"),
             ("btnCategoriePartNumber", "categorie_partnumber"), ("btnTabCatMateriali", "materiali_categorie"), ("btnTabCausaliCarMag", "materiali_documenti_causali"),
             ("btnTabCausaliScaMag", "materiali_documenti_causali"), ("btnTabDepositiMag", "materiali_depositi"), ("btnTabRepartiLavorazione", "reparti_lavorazione")}
-        Dim errori As New List(Of String)
+        Dim errori As New List(Of String), titoli As New Dictionary(Of String, String)
         For Each t In tabelle
             Dim descr = Ambiente.Unico("D")
             Dim sg = DirectCast(Apri(t.Item1), frmAnaRicercaDati)
@@ -266,6 +266,9 @@ Public Class TabelleTests
                        End Sub)
             Dim tipo = If(sg.m_TipoRicerca = "CCA_MAG", "C", If(sg.m_TipoRicerca = "CSC_MAG", "S", ""))
             Dim riga = Ambiente.Valore("SELECT CONCAT(Flag, '|', " & If(tipo = "", "''", "Tipo") & ") FROM " & t.Item2 & " WHERE Descrizione=@p0", descr)
+            ' each table's list has its own heading
+            If titoli.ContainsKey(sg.lblTitle.Text) AndAlso titoli(sg.lblTitle.Text) <> t.Item2 Then errori.Add(t.Item1 & ": intitolata come " & titoli(sg.lblTitle.Text))
+            titoli(sg.lblTitle.Text) = t.Item2
             If Not messaggio.Contains("descrizione") Then errori.Add(t.Item1 & ": nessun avviso (" & messaggio & ")")
             If Convert.ToString(riga) <> "A|" & tipo Then errori.Add(t.Item1 & ": salvato " & Convert.ToString(riga))
             If Not InLista(sg, "Descrizione", descr) Then errori.Add(t.Item1 & ": non in lista")
