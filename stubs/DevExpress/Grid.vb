@@ -1155,7 +1155,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Dim hh = h
                 rows.Add(cols.Select(Function(c)
                                          Dim v = GetRowCellValue(hh, c)
-                                         Dim testo = GetRowCellDisplayText(hh, c)
+                                         Dim testo = DisplayText(hh, c, v)
                                          If v Is Nothing OrElse testo <> FormatValue(c, v) Then Return testo
                                          Dim tipo = Type.GetTypeCode(v.GetType)
                                          Return If(tipo >= TypeCode.SByte AndAlso tipo <= TypeCode.DateTime, v, testo)

@@ -497,8 +497,8 @@ Public Class StatisticheTests
         Return IO.File.ReadAllText(f.FullName, Text.Encoding.GetEncoding(1252))
     End Function
 
-    ''' <summary>Esporta: the file saved where the save dialog is told.</summary>
-    ''' <summary>The exported file's text; for a workbook, its cells' types are added to tipi.</summary>
+    ''' <summary>Esporta: the file saved where the save dialog is told; for a workbook, its cells'
+    ''' types are added to tipi.</summary>
     Private Shared Function Xls(azione As Action, Optional tipi As List(Of ClosedXML.Excel.XLDataType) = Nothing) As String
         Dim percorso = IO.Path.Combine(IO.Path.GetTempPath, Ambiente.Unico("statistica") & ".xls")
         EseguiApre(azione, Sub(d)
