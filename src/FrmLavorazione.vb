@@ -51,6 +51,7 @@ Public Class frmLavorazione
         strAnno = Val(Mid(txtBarcode.Text, 1, 4))
         strNumero = Val(Mid(txtBarcode.Text, 5, Microsoft.VisualBasic.Len(txtBarcode.Text) - 4))
 
+        Try
         With objCNDitta
             .ConnectionString = m_ConnectionString
             .Open()
@@ -84,9 +85,11 @@ Public Class frmLavorazione
             XtraMessageBox.Show("Attenzione, il Barcode " & txtBarcode.Text & " è inesistente.", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
 
-        objDTReader.Close()
-        objCMD.Dispose()
-        objCNDitta.Dispose()
+        Finally
+            If objDTReader IsNot Nothing Then objDTReader.Close()
+            objCMD.Dispose()
+            objCNDitta.Dispose()
+        End Try
 
 
     End Sub
