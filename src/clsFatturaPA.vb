@@ -81,7 +81,7 @@ Public Class clsFatturaPA
             ' credit note.
             If oTableFattura.Rows(0).Item("tipo").ToString.ToUpper = "D" Then bliNotaDebito = True
 
-            decTotaleFattura += CDec(CDec(oTableFattura.Rows(0).Item("imponibile")) + CDec(oTableFattura.Rows(0).Item("imposta")) + CDec(oTableFattura.Rows(0).Item("spese_incasso")) + CDec(oTableFattura.Rows(0).Item("spese_trasporto")) + CDec(oTableFattura.Rows(0).Item("spese_imposta")) - CDec(oTableFattura.Rows(0).Item("Bolli")))
+            decTotaleFattura += CDec(CDec(oTableFattura.Rows(0).Item("imponibile")) + CDec(oTableFattura.Rows(0).Item("imposta")) + CDec(oTableFattura.Rows(0).Item("spese_incasso")) + CDec(oTableFattura.Rows(0).Item("spese_trasporto")) + CDec(oTableFattura.Rows(0).Item("spese_imposta")) + If(bliNotaDebito, CDec(oTableFattura.Rows(0).Item("Bolli")), -CDec(oTableFattura.Rows(0).Item("Bolli"))))
 
             ' Every note line receives the note header's VAT code and rate. The column aliases
             ' (pn_qnt, pn_codice, pn_descrizione, the reference fields) match the invoice-item
@@ -254,7 +254,7 @@ Public Class clsFatturaPA
 
 
         'Ripeto Defenizione:Dati Trasmissione
-        Dim defFatturaElettronicaHeader = New XElement("FatturaElettronicaHeader", defDatiTrasmissione, defCedentePrest, defCessiComm, New XElement("SoggettoEmittente", "CC"))
+        Dim defFatturaElettronicaHeader = New XElement("FatturaElettronicaHeader", defDatiTrasmissione, defCedentePrest, defCessiComm)
 
         '##########################################
         'DatiGeneraliDocumento
@@ -725,6 +725,7 @@ Public Class clsFatturaPA
             End If
 
             defDatiBeniServizi.Add(defDettaggioLineeSpeseIncasso)
+            rowIndex += 1
 
         End If
 
@@ -760,6 +761,7 @@ Public Class clsFatturaPA
             End If
 
             defDatiBeniServizi.Add(defDettaggioLineeSpesetrasporto)
+            rowIndex += 1
 
         End If
 
@@ -794,6 +796,7 @@ Public Class clsFatturaPA
             End If
 
             defDatiBeniServizi.Add(defDettaggioLineeSpeseImposta)
+            rowIndex += 1
 
         End If
 
@@ -984,7 +987,7 @@ Public Class clsFatturaPA
 
         ' This only opens a folder when bolCreateFile is also True, because otherwise sFoldFatture
         ' is still empty.
-        If bolShowFile Then
+        If bolShowFile AndAlso bolCreateFile Then
             Dim prc As New Process()
             prc.StartInfo.FileName = sFoldFatture
             prc.StartInfo.Verb = "OPEN"

@@ -156,7 +156,7 @@ Public Class FatturazioneTests
         Dim x = FileXml(Ambiente.Valore("SELECT Numero FROM fatture WHERE id_sys=@p0", idFat))
         ' the FatturaPA 1.2 shape: root, version, header and body parts in the schema's order
         Assert.Equal("{http://ivaservizi.agenziaentrate.gov.it/docs/xsd/fatture/v1.2}FatturaElettronica FPR12", x.Root.Name.ToString & " " & x.Root.@versione)
-        Assert.Equal("DatiTrasmissione CedentePrestatore CessionarioCommittente SoggettoEmittente DatiGenerali DatiBeniServizi DatiPagamento",
+        Assert.Equal("DatiTrasmissione CedentePrestatore CessionarioCommittente DatiGenerali DatiBeniServizi DatiPagamento",
                      String.Join(" ", x.Root.Elements.Elements.Select(Function(e) e.Name.LocalName)))
         Assert.Equal("TD24", Voce(x, "TipoDocumento"))
         Assert.Equal(Ambiente.Valore("SELECT Ragione FROM clienti WHERE id_sys=@p0", idCli), x.Descendants("CessionarioCommittente").Descendants("Denominazione").Single.Value)
