@@ -104,7 +104,7 @@ Public Class clsSqlDB
         Select Case Val(IsStringa)
             Case sqlTipoDati.Testo
                 'la stringa
-                strValueCampo = Replace(strValueCampo, "’", "''")
+                strValueCampo = Replace(strValueCampo, "’", "'")
                 ' Every character above U+007F is removed before storage, so accented letters are
                 ' dropped.
                 strValueCampo = getEncodeUTF8(strValueCampo)
@@ -183,9 +183,8 @@ Public Class clsSqlDB
     End Function
     Public Sub sqlSetImage(ByVal strNomeCampoImage As String, ByVal strFileImage As String)
 
-        ' With Resume Next, a missing file or a failed update passes without raising and without
-        ' setting the error fields.
-        On Error Resume Next
+        ' A missing file or a failed update sets the error fields and shows the message.
+        On Error GoTo Errore
         Dim fs As New FileStream(strFileImage, FileMode.Open, FileAccess.Read)
         Dim br As New BinaryReader(fs)
         Dim imgBytes As Byte() = br.ReadBytes(CInt(fs.Length))
@@ -195,9 +194,15 @@ Public Class clsSqlDB
         ' Updates the row whose id_sys equals sql_id, so call this after sqlInsert or sqlSetWhere
         ' has set it.
         Dim cmd As New MySqlCommand("UPDATE " & Me.sql_table & " SET " & strNomeCampoImage & "=@Logo WHERE id_sys=@IdSys", Me.sql_connection)
-        cmd.Parameters.Add("@Logo", MySqlDbType.Timestamp, imgBytes.Length).Value = imgBytes
+        cmd.Parameters.Add("@Logo", MySqlDbType.Blob, imgBytes.Length).Value = imgBytes
         cmd.Parameters.AddWithValue("@IdSys", Me.sql_id)
         cmd.ExecuteNonQuery()
+        Exit Sub
+
+Errore:
+        sql_ErrorNumber = Err.Number
+        sql_ErrorDescription = Err.Description
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
     ''' <summary>
@@ -207,7 +212,7 @@ Public Class clsSqlDB
     Public Sub sqlSetWhere(ByVal strNomeCampo As String, ByVal strValueCampo As String, ByVal IsStringa As sqlTipoDati)
         '   funzione che compila il Where
 
-        strValueCampo = Replace(strValueCampo, "'", "’")
+        If IsStringa <> sqlTipoDati.Testo Then strValueCampo = Replace(strValueCampo, "'", "’")
         Me.sql_where = "WHERE " & strNomeCampo & "="
         Select Case IsStringa
             Case 1
@@ -217,12 +222,12 @@ Public Class clsSqlDB
 
             Case 2
 
-                Me.sql_where = Me.sql_where & (CDbl(strValueCampo))
+                Me.sql_where = Me.sql_where & CDbl(strValueCampo).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 sql_id = CDbl(strValueCampo)
 
             Case 3
 
-                Me.sql_where = Me.sql_where & "'#" & CDate(strValueCampo) & "'#"
+                Me.sql_where = Me.sql_where & sqlAddParam(CDate(strValueCampo))
                 sql_id = CDate(strValueCampo)
 
             Case 4
@@ -239,7 +244,7 @@ Public Class clsSqlDB
     Public Sub sqlSetAnd(ByVal strNomeCampo As String, ByVal strValueCampo As String, ByVal IsStringa As sqlTipoDati)
         '   funzione che compila il Where
 
-        strValueCampo = Replace(strValueCampo, "'", "’")
+        If IsStringa <> sqlTipoDati.Testo Then strValueCampo = Replace(strValueCampo, "'", "’")
 
         Me.sql_where = Me.sql_where & " AND " & strNomeCampo & "="
 
@@ -252,12 +257,12 @@ Public Class clsSqlDB
 
             Case 2
 
-                Me.sql_where = Me.sql_where & (CDbl(strValueCampo))
+                Me.sql_where = Me.sql_where & CDbl(strValueCampo).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 sql_id = CDbl(strValueCampo)
 
             Case 3
 
-                Me.sql_where = Me.sql_where & "'#" & CDate(strValueCampo) & "'#"
+                Me.sql_where = Me.sql_where & sqlAddParam(CDate(strValueCampo))
                 sql_id = CDate(strValueCampo)
 
             Case 4
