@@ -20,6 +20,7 @@ Partial Public Class frmAnaRicercaDati
 
         'connessione al Db
         cn.ConnectionString = m_ConnectionString
+        Try
         cn.Open()
 
         'query per lavorazioni con accettazioni attive
@@ -144,10 +145,15 @@ Partial Public Class frmAnaRicercaDati
             devGrid.DataSource = ds.Tables("Table")
         End If
 
-        da.Dispose()
-        ds.Dispose()
+        Catch
+            Me.Cursor = Cursors.Default
+            Throw
+        Finally
+            da.Dispose()
+            ds.Dispose()
 
-        cn.Dispose()
+            cn.Dispose()
+        End Try
 
         'formattazione griglia
         Call GridFormat()
@@ -219,7 +225,7 @@ Partial Public Class frmAnaRicercaDati
 
             If File.Exists(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv") Then File.Delete(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv")
 
-            Dim oFile As StreamWriter = File.CreateText(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv")
+            Using oFile As StreamWriter = File.CreateText(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv")
             Dim riga As String = ""
 
             ' The header and each row end with ';', so both have the same trailing empty field.
@@ -275,6 +281,7 @@ Partial Public Class frmAnaRicercaDati
 
             oFile.Flush()
             oFile.Close()
+            End Using
 
         Catch ex As Exception
 
