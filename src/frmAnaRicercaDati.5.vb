@@ -261,6 +261,7 @@ Partial Public Class frmAnaRicercaDati
                     ' shows a warning and leaves.
                     If frmNew.m_ID_Tipo <> "Applicazione Vernice" Then
                         MsgBox("Creazione report non disponibile!", MsgBoxStyle.Exclamation)
+                        frmNew.Dispose()
                         Exit Sub
                     End If
 
@@ -353,10 +354,10 @@ Partial Public Class frmAnaRicercaDati
 
         Do While nCount <= nFine
             ReportClientiFattura(CInt(CStr(devGridView.GetRowCellValue(devGridView.GetSelectedRows(nCount), "id_sys"))), False, False, True, False)
-            ' This runs once per selected invoice, not once per export.
-            Process.Start(m_Local_Dir_Temp, "open")
             nCount += 1
         Loop
+        ' This runs once per export, after the last selected invoice.
+        If nFine >= 0 Then Process.Start(m_Local_Dir_Temp, "open")
     End Sub
     ''' <summary>
     ''' Exports the whole grid as shown to PDF and opens it with the associated viewer.
