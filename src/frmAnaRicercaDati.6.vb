@@ -30,11 +30,10 @@ Partial Public Class frmAnaRicercaDati
         On Error Resume Next
         '
         myRow = devGridView.GetDataRow(devGridView.FocusedRowHandle)
-        ' GetDataRow gives Nothing when the focused handle is not a data row, such as an invalid
-        ' handle. In that case the row at handle 0 is used, which is the first row in the grid's
-        ' current sort and filter.
+        ' GetDataRow gives Nothing when the focused handle is not a data row, such as a group row
+        ' or an invalid handle. In that case no record is opened.
         If myRow Is Nothing Then
-            If devGridView.RowCount > 0 Then myRow = devGridView.GetDataRow(0)
+            Exit Sub
         End If
         ' An empty grid opens nothing.
         If myRow Is Nothing Then
