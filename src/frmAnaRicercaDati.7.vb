@@ -184,18 +184,24 @@ BIS:
 
         'RECUPERO LA LAVORAZIONE E CREO IL NUOVO CICLO DALLA POSIZIONE SELEZIONATA FINO ALLA FINE
         InizioSalvataggio(id_lav, n_QntAttivare, sODL)
+        If sODL = String.Empty Then
+            MsgBox("Attenzione, impossibile creare il ciclo di lavoro.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
 
         'Aggiorno il sys Ldi a lavorazione già iniziata, in modo tale da toglierla dal filtro
         cmd.Connection = connDB
         ' attivata='1' keeps this split row out of the list when the grid reloads.
         cmd.CommandText = "UPDATE lavorazioni_divise SET attivata='1' WHERE id_sys=@id_sys"
         cmd.Parameters.AddWithValue("@id_sys", id_sys)
-        ' A failed update is only reported, and the method still reloads the grid and shows the
-        ' success message.
+        ' A failed update is reported and the method stops, without reloading the grid or showing
+        ' the success message.
         Try
             cmd.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+            cmd.Dispose()
+            Exit Sub
         End Try
         cmd.Dispose()
 
@@ -248,7 +254,7 @@ BIS:
 
         id_acc_new = CreaAccettazione(id_acc, nQuantita, sODL)
 
-        CreaLavorazione(id_lav, id_acc, id_acc_new, nQuantita, nPosizioneNormativa)
+        If id_acc_new <> 0 Then CreaLavorazione(id_lav, id_acc, id_acc_new, nQuantita, nPosizioneNormativa)
 
         Me.Cursor = Cursors.Default
 
@@ -267,7 +273,7 @@ BIS:
         Dim sql As New clsSqlDB
         Dim id_sys As Long = 0
         Dim nNumeroAccettazione As Long = 0
-        On Error Resume Next
+        On Error GoTo ErrCrea
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -319,7 +325,7 @@ BIS:
                 sODL = qry.Item("anno") & "/" & nNumeroAccettazione
 
             Else
-                MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+                MsgBox(sql.sqlErrorDescription, MsgBoxStyle.Exclamation)
 
             End If
 
@@ -331,6 +337,13 @@ BIS:
         qry.Close()
 
         Return id_sys
+
+ErrCrea:
+        ' A NULL column (e.g. no data_rif) cannot be converted and is left out of the copy.
+        If id_sys <> 0 OrElse TypeOf Err.GetException() Is InvalidCastException Then Resume Next
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        conn.Dispose()
+        Return 0
 
     End Function
 
@@ -347,7 +360,7 @@ BIS:
         Dim sql As New clsSqlDB
         Dim nIdLavorazione As Long
 
-        On Error Resume Next
+        On Error GoTo ErrLav
         Me.Cursor = Cursors.WaitCursor
 
         conn.ConnectionString = m_ConnectionString
@@ -390,6 +403,7 @@ BIS:
                 sql.sqlSetField("note", qry.Item("note"), clsSqlDB.sqlTipoDati.Testo)
                 sql.sqlSetField("stato", qry.Item("stato"), clsSqlDB.sqlTipoDati.Testo)
                 sql.sqlInsert()
+                If sql.sqlErrorNumber <> 0 Then GoTo ErrLav
 
             Else
                 sql = New clsSqlDB
@@ -410,12 +424,20 @@ BIS:
                 End If
 
                 sql.sqlInsert()
+                If sql.sqlErrorNumber <> 0 Then GoTo ErrLav
 
             End If
 
         Loop
         qry.Close()
         cmd.Dispose()
+        conn.Dispose()
+        Exit Sub
+
+ErrLav:
+        ' A NULL or empty column (e.g. no ora) cannot be converted and is left out of the copy.
+        If TypeOf Err.GetException() Is InvalidCastException Then Resume Next
+        MsgBox("Attenzione, ciclo di lavoro salvato in modo incompleto." & vbNewLine & Err.Description & sql.sqlErrorDescription, MsgBoxStyle.Exclamation)
         conn.Dispose()
 
     End Sub
@@ -432,7 +454,7 @@ BIS:
         ElseIf m_TipoRicerca = "STR" Then
             ' Only dates strictly before today turn red, so an item due today keeps the normal
             ' colour.
-            If CDate(devGridView.GetRowCellValue(e.RowHandle, "DataScadenza")) < Today() Then e.Appearance.ForeColor = Color.Red
+            If e.RowHandle >= 0 AndAlso IsDate(devGridView.GetRowCellValue(e.RowHandle, "DataScadenza")) AndAlso CDate(devGridView.GetRowCellValue(e.RowHandle, "DataScadenza")) < Today() Then e.Appearance.ForeColor = Color.Red
 
         ElseIf m_TipoRicerca = "MAG" Then
             If Not IsDBNull(devGridView.GetRowCellDisplayText(e.RowHandle, "Id_sys").ToString) Then
