@@ -19,9 +19,6 @@ Partial Public Class frmClientiAccettazioni
     End Sub
 
     Private Sub frmGestioneAccettazioni_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        ' Defaults and the empty specification grid are set first, so that for an existing record
-        ' Compila and CompilaNormative can overwrite them.
-        ValoriDefault()
         ' The lookup is filled through a local variable, and the variable is written back to the
         ' field after the call.
         Dim oGrid As DevExpress.XtraEditors.LookUpEdit = cmbInfoRitardiLavorazione
@@ -30,6 +27,9 @@ Partial Public Class frmClientiAccettazioni
         oGrid = cmbRepartoLavorazione
         CompilaCombo(oGrid, "reparti_lavorazione", "id_sys", "descrizione", "WHERE flag='A'", True, "")
         cmbRepartoLavorazione = oGrid
+        ' Defaults and the empty specification grid are set after the lookups are filled, so that
+        ' for an existing record Compila and CompilaNormative can overwrite them.
+        ValoriDefault()
         ' A positive id opens an existing record; zero or less leaves the form on its defaults for
         ' a new entry.
         If m_ID_Select > 0 Then
@@ -130,9 +130,9 @@ Partial Public Class frmClientiAccettazioni
         ' reorder point of 30 gives 'SI'. Today is written as yyyy-MM-dd so it compares in date
         ' order against the stored dates.
         oTable = mdlReport.getDataTable("", "SELECT id_sys, CASE " & _
-                                " WHEN ((SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND magazzino_provenienza.flag='A') - (SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND (magazzino_provenienza.scadenza_base_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " & _
+                                " WHEN ((SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND magazzino_provenienza.flag='A') - COALESCE((SELECT SUM(magazzino_provenienza.Kit) FROM magazzino_provenienza WHERE Magtipo.id_sys = magazzino_provenienza.id_mag AND (magazzino_provenienza.scadenza_base_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " & _
                                 " magazzino_provenienza.scadenza_cat_new < '" & Today.ToString("yyyy-MM-dd") & "' OR " & _
-                                " magazzino_provenienza.scadenza_comp_new < '" & Today.ToString("yyyy-MM-dd") & "') AND magazzino_provenienza.flag='A')) < PuntoRiordino THEN 'SI' ELSE 'NO' END AS SottoScorta " & _
+                                " magazzino_provenienza.scadenza_comp_new < '" & Today.ToString("yyyy-MM-dd") & "') AND magazzino_provenienza.flag='A'), 0)) < PuntoRiordino THEN 'SI' ELSE 'NO' END AS SottoScorta " & _
                                 "FROM magazzino_tipo AS Magtipo WHERE Flag <>'D'  ORDER BY Prodotto, Descrizione ")
     End Sub
 
