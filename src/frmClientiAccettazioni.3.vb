@@ -95,7 +95,7 @@ Partial Public Class frmClientiAccettazioni
             ' sStatoBenestareQualita holds the approval index loaded by Compila, so this only
             ' applies to an existing receipt that was saved with index 1 and is now being switched
             ' to index 0.
-            If (CInt(txtId_sys.Text) <> 0) And (sStatoBenestareQualita = 1) Then
+            If (Val(txtId_sys.Text) <> 0) And (sStatoBenestareQualita = 1) Then
                 If cmbBenestareQualita.SelectedIndex = 0 Then
 
                     If m_Login_Controllo_Qualita = False Then
@@ -152,7 +152,7 @@ Partial Public Class frmClientiAccettazioni
         oSqlDB.sqlSetField("qnt_ddt2", txtQntRicevuta.Text, clsSqlDB.sqlTipoDati.Numerico)
         oSqlDB.sqlSetField("id_par", txtPartNumber.Tag, clsSqlDB.sqlTipoDati.Numerico)
         oSqlDB.sqlSetField("gestione_vernice", cmbGestioneVernice.SelectedIndex, clsSqlDB.sqlTipoDati.Numerico)
-        oSqlDB.sqlSetField("listino", CDec(txtListino.Text), clsSqlDB.sqlTipoDati.Numerico)
+        oSqlDB.sqlSetField("listino", txtListino.Text, clsSqlDB.sqlTipoDati.Numerico)
         oSqlDB.sqlSetField("quantita", txtQntLavorazione.Text, clsSqlDB.sqlTipoDati.Numerico)
         oSqlDB.sqlSetField("data_consegna", txtDataConsegna.Text, clsSqlDB.sqlTipoDati.DataOra)
         oSqlDB.sqlSetField("riferimento_ciclo", txtRifCicloCliente.Text, clsSqlDB.sqlTipoDati.Testo)
@@ -262,6 +262,11 @@ Partial Public Class frmClientiAccettazioni
 
         If cmbGestioneVernice.Text = String.Empty Then
             MsgBox("Attenzione, il campo 'Gestione Vernice' è vuoto. ", MsgBoxStyle.Exclamation)
+            Return False
+        End If
+
+        If txtListino.Text <> String.Empty AndAlso Not IsNumeric(txtListino.Text) Then
+            MsgBox("Attenzione, il campo 'Listino' non è valido. ", MsgBoxStyle.Exclamation)
             Return False
         End If
 
@@ -514,7 +519,7 @@ Partial Public Class frmClientiAccettazioni
         oSqlConn.Dispose()
 
         ' The customer reference is loaded only when an order id is set.
-        If (txtOrdine.Tag <> String.Empty) And (txtOrdine.Tag <> 0) Then
+        If (CStr(txtOrdine.Tag) <> String.Empty) AndAlso (Val(txtOrdine.Tag) <> 0) Then
             Call CompilaRiferimentoCliente()
         End If
 
