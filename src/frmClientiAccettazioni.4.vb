@@ -110,6 +110,7 @@ Partial Public Class frmClientiAccettazioni
 
         'definisco la stringa di connessione a Database
         cnDB.ConnectionString = m_ConnectionString
+        Try
         'apro la connessione
         cnDB.Open()
 
@@ -210,16 +211,18 @@ Partial Public Class frmClientiAccettazioni
         Loop
 
 
+        Finally
         'close e rindero il cursore user
         Me.Cursor = Cursors.Default
 
         'disconnetti dal server
-        rsGrid.Close()
+        If rsGrid IsNot Nothing Then rsGrid.Close()
 
         'rilascio risorse
         cmdDB.Dispose()
         ' Disposing the connection also closes it.
         cnDB.Dispose()
+        End Try
 
 
     End Sub
@@ -490,7 +493,7 @@ Partial Public Class frmClientiAccettazioni
         appoNum = devGridNormativeView.GetSelectedRows(0)
 
         'se ce solo 1 riga oppure se è l'ultima riga non sposto in basso 
-        If numeroRigheTotGrid = 1 Then
+        If numeroRigheTotGrid = 1 OrElse devGridNormativeView.GetSelectedRows().Length = 0 Then
             Exit Sub
         End If
 
@@ -601,6 +604,7 @@ Partial Public Class frmClientiAccettazioni
 
         On Error Resume Next
 
+        If devGridNormativeView.GetSelectedRows().Length = 0 Then Exit Sub
         numRiga = devGridNormativeView.GetSelectedRows()(0)
         If numRiga < 0 Then
             Exit Sub
@@ -634,6 +638,9 @@ Partial Public Class frmClientiAccettazioni
 
         frmSceltaDati.Dispose()
 
+        Dim objOldMag As Object = devGridNormativeView.GetDataRow(numRiga)("ID_MAG")
+        Dim objOldMagDescr As Object = devGridNormativeView.GetDataRow(numRiga)("MAGAZZINO")
+
         'aggiorno datarow sulla griglia
         devGridNormativeView.GetDataRow(numRiga)("ID_MAG") = numIdMateriale
         ' Shown as "Specifica - color".
@@ -655,6 +662,13 @@ Partial Public Class frmClientiAccettazioni
         objDB.sqlSetWhere("id_sys", numIdRiga, clsSqlDB.sqlTipoDati.Numerico)
         objDB.sqlUpdate()
 
+        'gestione errori
+        If objDB.sqlErrorNumber <> 0 Then
+            MsgBox(objDB.sqlErrorDescription, MsgBoxStyle.Critical)
+            devGridNormativeView.GetDataRow(numRiga)("ID_MAG") = objOldMag
+            devGridNormativeView.GetDataRow(numRiga)("MAGAZZINO") = objOldMagDescr
+        End If
+
         objDB = Nothing
 
 
@@ -671,6 +685,7 @@ Partial Public Class frmClientiAccettazioni
 
         On Error Resume Next
 
+        If devGridNormativeView.GetSelectedRows().Length = 0 Then Exit Sub
         numRiga = devGridNormativeView.GetSelectedRows()(0)
         If numRiga < 0 Then
             Exit Sub
@@ -682,6 +697,9 @@ Partial Public Class frmClientiAccettazioni
             Exit Sub
         End If
 
+
+        Dim objOldMag As Object = devGridNormativeView.GetDataRow(numRiga)("ID_MAG")
+        Dim objOldMagDescr As Object = devGridNormativeView.GetDataRow(numRiga)("MAGAZZINO")
 
         'aggiorno datarow sulla griglia
         devGridNormativeView.GetDataRow(numRiga)("ID_MAG") = "0"
@@ -702,6 +720,13 @@ Partial Public Class frmClientiAccettazioni
             objDB.sqlSetField("id_mag", "0", clsSqlDB.sqlTipoDati.Numerico)
             objDB.sqlSetWhere("id_sys", numIdRiga, clsSqlDB.sqlTipoDati.Numerico)
             objDB.sqlUpdate()
+
+            'gestione errori
+            If objDB.sqlErrorNumber <> 0 Then
+                MsgBox(objDB.sqlErrorDescription, MsgBoxStyle.Critical)
+                devGridNormativeView.GetDataRow(numRiga)("ID_MAG") = objOldMag
+                devGridNormativeView.GetDataRow(numRiga)("MAGAZZINO") = objOldMagDescr
+            End If
 
             objDB = Nothing
 
