@@ -25,6 +25,7 @@ Partial Public Class frmClientiAccettazioni
         End If
 
 
+        If Me.devGridNormativeView.GetSelectedRows().Length = 0 Then Exit Sub
         bRow = Me.devGridNormativeView.GetSelectedRows()(0)
         If bRow < 0 Then Exit Sub
 
@@ -53,6 +54,10 @@ Partial Public Class frmClientiAccettazioni
                     sql.sqlSetWhere("id_sys", CStr(lId_sys), clsSqlDB.sqlTipoDati.Numerico)
 
                     sql.sqlUpdate()
+                    If sql.sqlErrorNumber <> 0 Then
+                        MsgBox(sql.sqlErrorDescription, MsgBoxStyle.Exclamation)
+                        Exit Sub
+                    End If
 
                     sql = Nothing
 
@@ -84,6 +89,7 @@ Partial Public Class frmClientiAccettazioni
         End If
 
 
+        If Me.devGridNormativeView.GetSelectedRows().Length = 0 Then Exit Sub
         bRow = Me.devGridNormativeView.GetSelectedRows()(0)
         If bRow < 0 Then Exit Sub
 
@@ -112,6 +118,10 @@ Partial Public Class frmClientiAccettazioni
                     sql.sqlSetWhere("id_sys", CStr(lId_sys), clsSqlDB.sqlTipoDati.Numerico)
 
                     sql.sqlUpdate()
+                    If sql.sqlErrorNumber <> 0 Then
+                        MsgBox(sql.sqlErrorDescription, MsgBoxStyle.Exclamation)
+                        Exit Sub
+                    End If
 
                     sql = Nothing
 
@@ -285,7 +295,7 @@ Partial Public Class frmClientiAccettazioni
         cnMyConnection.Open()
         cmdMyCommand.Connection = cnMyConnection
         cmdMyCommand.CommandText = "SELECT id_sys, posizione FROM lavorazioni " & _
-                                    " WHERE id_acc=@id_acc AND stato<>'F'"
+                                    " WHERE id_acc=@id_acc AND stato<>'F' ORDER BY posizione"
         cmdMyCommand.Parameters.AddWithValue("@id_acc", txtId_sys.Text)
         sdrMyData = cmdMyCommand.ExecuteReader()
 
@@ -341,6 +351,7 @@ Partial Public Class frmClientiAccettazioni
         Dim bRow As Long = 0
         Dim lId_nor As Long = 0
 
+        If Me.devGridNormativeView.GetSelectedRows().Length = 0 Then Exit Sub
         bRow = Me.devGridNormativeView.GetSelectedRows()(0)
         If bRow < 0 Then Exit Sub
 
