@@ -153,7 +153,9 @@ Partial Public Class frmClientiAccettazioni
 
     Private Sub txtData_Validated(sender As Object, e As System.EventArgs) Handles txtData.Validated
         ' Keeps the year in step with the intake date after every change.
-        txtAnno.Text = Year(txtData.Text)
+        If IsDate(txtData.Text) Then
+            txtAnno.Text = Year(txtData.Text)
+        End If
     End Sub
 
     Private Sub btnRemoveRifOrdine_Click(sender As Object, e As EventArgs) Handles btnRemoveRifOrdine.Click
@@ -228,10 +230,14 @@ Partial Public Class frmClientiAccettazioni
                         End If
                         If Val(nGroupTypeCommessa) = 0 Then
                             MsgBox("Attenzione, selezionare un listino.", MsgBoxStyle.Exclamation)
+                            datareader.Close()
+                            sqlCmd.Dispose()
                             Exit Sub
                         End If
                     Else
-                        txtListino.Text = FormatNumber(datareader("listino").ToString, 2)
+                        If IsNumeric(datareader("listino").ToString) Then
+                            txtListino.Text = FormatNumber(datareader("listino").ToString, 2)
+                        End If
                     End If
                 End If
                 MsgBox("Prezzo partnumber aggiornato a " & txtListino.Text, MsgBoxStyle.Information)
