@@ -10,11 +10,16 @@ Public Class frmClientiAnagrafica
     ''' </summary>
     Public m_ID_Select As Long = 0
 
+    Private m_DefaultsSet As Boolean = False
+
     Private Sub frmAnaClienti_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
-        cmbNazione.SelectedIndex = 0
-        cmbDisattivo.SelectedIndex = 1
-        cmbOrdineObbligatorio.SelectedIndex = 1
-        cmbDisattivaSpedizione.SelectedIndex = 1
+        If Not m_DefaultsSet Then
+            cmbNazione.SelectedIndex = 0
+            cmbDisattivo.SelectedIndex = 1
+            cmbOrdineObbligatorio.SelectedIndex = 1
+            cmbDisattivaSpedizione.SelectedIndex = 1
+            m_DefaultsSet = True
+        End If
 
         ' The defaults above are set first, so the values of a loaded record overwrite them.
         If m_ID_Select > 0 Then
@@ -33,6 +38,7 @@ Public Class frmClientiAnagrafica
     ''' </summary>
     Private Sub frmClientiAnagrafica_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F2 Then
+            txtCodice.Focus()
             Call Salva()
         End If
 
@@ -308,6 +314,7 @@ Public Class frmClientiAnagrafica
 
         connDataset = connCommand.ExecuteReader
 
+        Try
         If connDataset.Read Then
             ' The form is cleared before it is filled, so fields missing from the row do not keep
             ' values from the previous customer.
@@ -365,11 +372,10 @@ Public Class frmClientiAnagrafica
             txtDicituraCodice.Tag = connDataset.Item("Id_Dic").ToString
             If getRecord("diciture", "id_sys", txtDicituraCodice.Tag, "Descrizione", txtDicituraDescrizione.Text) = True Then txtDicituraCodice.Text = connDataset.Item("Id_Dic").ToString
 
+            txtSedeSociale.Text = connDataset.Item("sede_sociale").ToString
+            txtLuogoDestinazione.Text = connDataset.Item("luogo_destinazione").ToString
+            If IsDBNull(connDataset.Item("TipoFattura")) = False Then cmbTipologiaFattura.SelectedIndex = connDataset.Item("TipoFattura").ToString
         End If
-
-        txtSedeSociale.Text = connDataset.Item("sede_sociale").ToString
-        txtLuogoDestinazione.Text = connDataset.Item("luogo_destinazione").ToString
-        If IsDBNull(connDataset.Item("TipoFattura")) = False Then cmbTipologiaFattura.SelectedIndex = connDataset.Item("TipoFattura").ToString
 
         Call CompilaGridPartnumber()
 
@@ -378,7 +384,9 @@ Public Class frmClientiAnagrafica
         ' The reader stays open until after CompilaGridPartnumber, which is why the grid uses its
         ' own connection instead of connDB: a MySQL connection cannot run a second command while a
         ' reader on it is still open.
-        connDataset.Close()
+        Finally
+            connDataset.Close()
+        End Try
         connCommand.Dispose()
     End Sub
 
