@@ -9,7 +9,11 @@ Partial Public Class frmClientiFatture
 		End If
 
 		If e.KeyCode = Keys.F2 Then
-			Salva()
+			If BoolSincronizzata Then
+				MsgBox("Attenzione, Fattura già sincronizzata col sistema SDI. Impossibile modificarla!")
+			Else
+				Salva()
+			End If
 		End If
 	End Sub
 
@@ -158,7 +162,7 @@ Partial Public Class frmClientiFatture
 	End Sub
 
 	Private Sub btnSalva_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSalva.ItemClick
-		' Only this button checks the SDI flag. Once an invoice is synchronized with SDI, it
+		' The SDI flag is checked before saving. Once an invoice is synchronized with SDI, it
 		' cannot be saved from here.
 		If BoolSincronizzata Then
 			MsgBox("Attenzione, Fattura già sincronizzata col sistema SDI. Impossibile modificarla!")
