@@ -11,6 +11,8 @@ Imports DevExpress.XtraGrid
 Partial Public Class frmClientiFatture
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private m_boolErroreLegami As Boolean = False
+
     Private Sub Salva()
         Dim cn As New clsSqlDB
         Dim db As New clsSqlDB
@@ -119,6 +121,7 @@ Partial Public Class frmClientiFatture
 
         If cn.sqlErrorNumber <> 0 Then
             MsgBox(cn.sqlErrorDescription, MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
         Else
 
             ' With the id in txtId_sys, a later save takes the update branch and skips the date
@@ -130,6 +133,10 @@ Partial Public Class frmClientiFatture
 
             ' The header id must be set first, because every line stores it as id_fat.
             SalvaLegami()
+            If m_boolErroreLegami Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             AggiornaCliente()
 
             ' The electronic invoice is built only after the header, lines and customer data are
@@ -255,6 +262,8 @@ Partial Public Class frmClientiFatture
         Dim db As New clsSqlDB
         Dim strIdSysFatturaItem As String = String.Empty
 
+        m_boolErroreLegami = False
+
         On Error Resume Next
 
         ' Commits pending grid edits again, because this method reads every cell directly.
@@ -298,6 +307,7 @@ Partial Public Class frmClientiFatture
             ' their delivery notes stay linked.
             If db.sqlErrorNumber <> 0 Then
                 MsgBox(db.sqlErrorDescription, MsgBoxStyle.Critical)
+                m_boolErroreLegami = True
                 Exit Sub
             End If
 
@@ -313,12 +323,13 @@ Partial Public Class frmClientiFatture
 
         Dim cn As New MySqlConnection
         Dim cmd As New MySqlCommand
-        Dim rd As MySqlDataReader
+        Dim rd As MySqlDataReader = Nothing
 
         Dim strSql As String = String.Empty
 
 
         cn.ConnectionString = m_ConnectionString
+        Try
         cn.Open()
 
         cmd.Connection = cn
@@ -389,9 +400,11 @@ Partial Public Class frmClientiFatture
 
         End If
 
-        rd.Close()
-        cmd.Dispose()
-        cn.Dispose()
+        Finally
+            If rd IsNot Nothing Then rd.Close()
+            cmd.Dispose()
+            cn.Dispose()
+        End Try
 
 
         ' These run even when no invoice was found, using whatever customer Tag the form already
