@@ -7,9 +7,10 @@ Partial Public Class frmClientiFatture
         ' connDB.
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         Dim sqlComm As New MySql.Data.MySqlClient.MySqlCommand
-        Dim sqlReader As MySql.Data.MySqlClient.MySqlDataReader
+        Dim sqlReader As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Dim iRow As Integer = 0
 
+        Try
         conn.ConnectionString = m_ConnectionString
         conn.Open()
 
@@ -66,9 +67,11 @@ Partial Public Class frmClientiFatture
                 devGridListaDDTView.RefreshData()
             End If
         End While
-        sqlReader.Close()
+        Finally
+        If sqlReader IsNot Nothing Then sqlReader.Close()
         sqlComm.Dispose()
         conn.Dispose()
+        End Try
     End Sub
     Public Sub CalcolaTotali()
         Dim iRow As Integer = 0
@@ -95,6 +98,7 @@ Partial Public Class frmClientiFatture
             Else
                 ' These "0,00" literals assume a comma as the decimal separator.
                 txtBolli.Text = "0,00"
+                nBolliIva = 0
             End If
         Else
             txtBolli.Text = "0,00"
