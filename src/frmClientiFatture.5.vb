@@ -186,7 +186,7 @@ Partial Public Class frmClientiFatture
             '--- Fine Verifica ---
             If MsgBox("Attenzione, vuoi eliminare la riga selezionata?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
-            deleteRowItem(devGridListaDDTView.GetRowCellValue(nRowHandle, "id_sys").ToString())
+            If deleteRowItem(devGridListaDDTView.GetRowCellValue(nRowHandle, "id_sys").ToString()) = False Then Exit Sub
             ' Row values are read before DeleteRow, because after deletion the handle no longer
             ' points to this row.
             updateDDTFattura("0", (devGridListaDDTView.GetRowCellValue(nRowHandle, "id_ddt")))
@@ -243,7 +243,7 @@ Partial Public Class frmClientiFatture
         Dim rPrezzo As Decimal = 0
         Dim rPrezzoTarget As Decimal = 0
 
-        On Error Resume Next
+        On Error GoTo ErrSelezionaDDT
 
         ' With no selected rows the query would end with a lone ")", so the sub leaves before
         ' building it.
@@ -326,6 +326,13 @@ Partial Public Class frmClientiFatture
         Loop
         myReader.Close()
         SQLcommand.Dispose()
+        Exit Sub
+
+ErrSelezionaDDT:
+        MsgBox(Err.Description)
+        devGridListaDDTView.CancelUpdateCurrentRow()
+        If myReader IsNot Nothing Then myReader.Close()
+        SQLcommand.Dispose()
 
     End Sub
 
@@ -380,6 +387,8 @@ Partial Public Class frmClientiFatture
             sqlCMD.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(Err.Description)
+            sqlCMD.Dispose()
+            conDB.Dispose()
             Return False
         End Try
 

@@ -687,6 +687,15 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return True
         End Function
 
+        ''' <summary>Drops the pending new row started by AddNewRow, uncommitted.</summary>
+        Public Sub CancelUpdateCurrentRow()
+            If Dgv IsNot Nothing AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit()
+            If _newRow Is Nothing Then Return
+            _newRow = Nothing
+            _rowModified = False
+            SyncRows()
+        End Sub
+
         Public Sub DeleteRow(rowHandle As Integer)
             If _newRow IsNot Nothing AndAlso RowOf(rowHandle) Is _newRow Then
                 _newRow = Nothing
