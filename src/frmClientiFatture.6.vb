@@ -37,7 +37,9 @@ Partial Public Class frmClientiFatture
 
     Private Sub txtData_Validated(sender As Object, e As EventArgs) Handles txtData.Validated
         'assegno l'anno della fattura
-        txtAnno.Text = Year(txtData.Text)
+        If txtData.DateTime <> Date.MinValue Then
+            txtAnno.Text = txtData.DateTime.Year
+        End If
     End Sub
 
     Private Sub txtCodiceDestinatario_Validating(sender As Object, e As CancelEventArgs) Handles txtCodiceDestinatario.Validating
