@@ -198,6 +198,8 @@ EndSub:
         Else
             txtCig.Text = String.Empty
             txtCup.Text = String.Empty
+            txtCig.Enabled = False
+            txtCup.Enabled = False
         End If
 
         ' The reader is closed before connDB is used again; a MySQL connection allows one open
@@ -384,7 +386,7 @@ EndSub:
             End If
             ' The stored line is removed from note_cd_item first, then from the grid, and the
             ' totals are recomputed.
-            deleteRowItem(devGridListaFattureItemView.GetRowCellValue(row, "id_sys").ToString)
+            If deleteRowItem(devGridListaFattureItemView.GetRowCellValue(row, "id_sys").ToString) = False Then Exit Sub
             devGridListaFattureItemView.DeleteRow(row)
             CalcolaTotali()
         Else
@@ -414,9 +416,10 @@ EndSub:
         Dim cmdSQL As New MySqlCommand
         Dim myReader As MySqlDataReader
 
-        ' Under On Error Resume Next a failing statement is skipped and the method continues with
-        ' the next one.
-        On Error Resume Next
+        If drSelectMulti Is Nothing OrElse drSelectMulti.Count = 0 Then Exit Sub
+
+        ' A failing statement jumps to the handler at the end, which reports the error.
+        On Error GoTo ErrSelezione
         cmdSQL.Connection = connDB
         cmdSQL.CommandText = "SELECT fatture_item.id_sys, fatture_item.id_fat, fatture.anno ,fatture.numero, fatture.data, partnumber.id_sys as id_par,  partnumber.codice, partnumber.descrizione, bolle_item.qnt_spedita, fatture_item.prezzo FROM accettazioni, partnumber, bolle_item, fatture_item, fatture WHERE fatture.id_sys=fatture_item.id_fat AND bolle_item.id_sys=fatture_item.id_ddt AND accettazioni.id_sys=bolle_item.id_acc AND partnumber.id_sys=accettazioni.id_par"
 
@@ -463,6 +466,12 @@ EndSub:
         myReader.Close()
 
         cmdSQL.Dispose()
+        Exit Sub
+
+ErrSelezione:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        If myReader IsNot Nothing AndAlso Not myReader.IsClosed Then myReader.Close()
+        cmdSQL.Dispose()
 
     End Sub
     Private Sub devGridListaFattureItemView_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles devGridListaFattureItemView.CellValueChanged
@@ -490,6 +499,8 @@ EndSub:
             cmdSQL.ExecuteNonQuery()
         Catch ex As Exception
             MsgBox(Err.Description)
+            cmdSQL.Dispose()
+            cnDelete.Dispose()
             Return False
         End Try
         cmdSQL.Dispose()
