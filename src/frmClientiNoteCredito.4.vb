@@ -11,7 +11,7 @@ Partial Public Class frmClientiNoteCredito
 
     Private Sub txtData_Validated(sender As Object, e As EventArgs) Handles txtData.Validated
         ' The masked text is converted to a Date to take its year.
-        txtAnno.Text = Year(txtData.Text)
+        If IsDate(txtData.Text) Then txtAnno.Text = Year(txtData.Text)
     End Sub
     Private Sub txtCodiceDestinatario_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtCodiceDestinatario.Validating
         ' Tender and project codes apply only to a recipient code of exactly six characters.
@@ -33,9 +33,11 @@ Partial Public Class frmClientiNoteCredito
 
     Private Sub barRigaDescrittiva_ItemClick(sender As Object, e As ItemClickEventArgs) Handles barRigaDescrittiva.ItemClick
         Dim rowtext As String = String.Empty
-        frmClientiNoteCreditoAddRow.ShowDialog()
-        ' The text is taken after ShowDialog returns, so it holds whatever the dialog left,
-        ' whichever button closed it.
+        If frmClientiNoteCreditoAddRow.ShowDialog() <> DialogResult.OK Then
+            frmClientiNoteCreditoAddRow.Dispose()
+            Exit Sub
+        End If
+        ' The text is taken after ShowDialog returns, only when the dialog was confirmed with OK.
         rowtext = frmClientiNoteCreditoAddRow.m_row_text
         devGridListaFattureItemView.AddNewRow()
         ' get the new row's handle
