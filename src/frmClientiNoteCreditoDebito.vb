@@ -28,6 +28,8 @@ Partial Public Class frmClientiNoteCredito
             MsgBox("Attenzione, il campo 'Pagamento' è vuoto.", MsgBoxStyle.Exclamation)
         ElseIf txtIva.Text = String.Empty Then
             MsgBox("Attenzione, il campo 'Iva' è vuoto.", MsgBoxStyle.Exclamation)
+        ElseIf txtNotePrezzo.Text <> String.Empty And Not IsNumeric(txtNotePrezzo.Text) Then
+            MsgBox("Attenzione, il campo 'Prezzo' non è numerico.", MsgBoxStyle.Exclamation)
         ElseIf devGridListaFattureItemView.RowCount = 0 Then
             MsgBox("Attenzione, non ci sono Righe selezionate.", MsgBoxStyle.Exclamation)
         Else
@@ -61,7 +63,7 @@ Partial Public Class frmClientiNoteCredito
             cnNota.sqlSetField("imponibile", txtTotaleImponibile.Text, clsSqlDB.sqlTipoDati.Numerico)
             cnNota.sqlSetField("imposta", txtTotaleImposta.Text, clsSqlDB.sqlTipoDati.Numerico)
             cnNota.sqlSetField("note_qnt", txtNoteQnt.Text, clsSqlDB.sqlTipoDati.Numerico)
-            cnNota.sqlSetField("note_prezzo", CDec(txtNotePrezzo.Text), clsSqlDB.sqlTipoDati.Numerico)
+            cnNota.sqlSetField("note_prezzo", txtNotePrezzo.Text, clsSqlDB.sqlTipoDati.Numerico)
             cnNota.sqlSetField("Cig", txtCig.Text, clsSqlDB.sqlTipoDati.Testo)
             cnNota.sqlSetField("Cup", txtCup.Text, clsSqlDB.sqlTipoDati.Testo)
             cnNota.sqlSetField("Note", txtNote.Text, clsSqlDB.sqlTipoDati.Testo)
@@ -89,9 +91,9 @@ Partial Public Class frmClientiNoteCredito
             End If
 
             ' SalvaLegami reads txtId_sys as id_not, so it runs only after the note row has been
-            ' written and its id copied into the form. An SQL error inside SalvaLegami leaves only
-            ' that method, and Salva still goes on to update the customer and create the invoice.
-            SalvaLegami()
+            ' written and its id copied into the form. An SQL error inside SalvaLegami stops the
+            ' save before the customer is updated and the invoice is created.
+            If SalvaLegami() = False Then Exit Sub
             AggiornaCliente()
             nodoFattura.CreaFattura(txtId_sys.Text, txtCup.Text, txtCig.Text, True, False, True)
 
@@ -168,7 +170,7 @@ Partial Public Class frmClientiNoteCredito
 
     End Sub
 
-    Private Sub SalvaLegami()
+    Private Function SalvaLegami() As Boolean
         Dim riga As Integer = 0
         Dim legameCD As New clsSqlDB
         Dim idCDItem As String = String.Empty
@@ -214,19 +216,21 @@ Partial Public Class frmClientiNoteCredito
             'CONTROLLO ERRORE SQL
             If legameCD.sqlErrorNumber <> 0 Then
                 MsgBox(legameCD.sqlErrorDescription, MsgBoxStyle.Critical)
-                Exit Sub
+                Return False
             End If
 
         Next
 
-    End Sub
+        Return True
+    End Function
 
     Public Sub Compila()
         Dim cmdDB As New MySqlCommand
         Dim cnDB As New MySqlConnection
         Dim tmpSQL As String = String.Empty
-        Dim rsDB As MySqlDataReader
+        Dim rsDB As MySqlDataReader = Nothing
 
+        Try
         cnDB.ConnectionString = m_ConnectionString
         cnDB.Open()
 
@@ -290,10 +294,12 @@ Partial Public Class frmClientiNoteCredito
 
         End If
 
-        rsDB.Close()
+        Finally
+            If rsDB IsNot Nothing Then rsDB.Close()
 
-        cmdDB.Dispose()
-        cnDB.Dispose()
+            cmdDB.Dispose()
+            cnDB.Dispose()
+        End Try
 
         CompilaCliente(txtCliente.Tag)
         CompilaItem()
@@ -304,9 +310,10 @@ Partial Public Class frmClientiNoteCredito
     Public Sub CompilaItem()
         Dim cmdDB As New MySqlCommand
         Dim cnDB As New MySqlConnection
-        Dim rsDB As MySqlDataReader
+        Dim rsDB As MySqlDataReader = Nothing
         Dim riga As Integer = 0
 
+        Try
         cnDB.ConnectionString = m_ConnectionString
         cnDB.Open()
 
@@ -351,10 +358,12 @@ Partial Public Class frmClientiNoteCredito
 
         Loop
 
-        rsDB.Close()
+        Finally
+            If rsDB IsNot Nothing Then rsDB.Close()
 
-        cmdDB.Dispose()
-        cnDB.Dispose()
+            cmdDB.Dispose()
+            cnDB.Dispose()
+        End Try
 
     End Sub
 
