@@ -26,6 +26,7 @@ Public Class frmClientiOfferte
         End If
 
         If e.KeyCode = Keys.F2 Then
+            txtAnno.Focus()
             Salva()
         End If
     End Sub
@@ -134,7 +135,7 @@ Public Class frmClientiOfferte
     Private Sub btnSalva_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSalva.ItemClick
         ' Moving focus first makes the control being edited fire its Leave and Validated events.
         ' That settles the customer and payment tags and the year taken from txtData before Salva
-        ' reads them. The F2 shortcut calls Salva without this step.
+        ' reads them. The F2 shortcut takes the same step.
         txtAnno.Focus()
         Salva()
     End Sub
@@ -145,9 +146,8 @@ Public Class frmClientiOfferte
         Dim newIDTemp As String = String.Empty
         Dim sDataInserimento As String = String.Empty
 
-        ' From here on, any runtime error is skipped and execution continues with the next
-        ' statement.
-        On Error Resume Next
+        ' From here on, a runtime error stops the save and is reported.
+        On Error GoTo ErroreSalva
 
         If txtCliente.Text = String.Empty Then
             MsgBox("Attenzione, il campo 'Cliente' è vuoto. ", MsgBoxStyle.Exclamation)
@@ -220,7 +220,10 @@ Public Class frmClientiOfferte
             End If
 
         End With
+        Exit Sub
 
+ErroreSalva:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub AggiornaListiniClienti()
@@ -309,6 +312,7 @@ Public Class frmClientiOfferte
 
         objConn.ConnectionString = m_ConnectionString
 
+        Try
         objConn.Open()
 
         ' The condition id comes back twice, as the hidden id_sys and the visible Codice. The link
@@ -343,7 +347,10 @@ Public Class frmClientiOfferte
         ds.Dispose()
         objConn.Dispose()
 
-        Me.Cursor = Cursors.Default
+        Finally
+            objConn.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
     Public Sub CompilaGridPartNumber()
@@ -359,6 +366,7 @@ Public Class frmClientiOfferte
         Me.Cursor = Cursors.WaitCursor
 
         objConn.ConnectionString = m_ConnectionString
+        Try
         objConn.Open()
 
         ' non leggo piu i partnumber dalla tabella condizioni_offerta ma da Offerte_Partnumber
@@ -472,7 +480,10 @@ Public Class frmClientiOfferte
 
         End With
 
-        Me.Cursor = Cursors.Default
+        Finally
+            objConn.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
 
@@ -484,10 +495,13 @@ Public Class frmClientiOfferte
 
         ' Any answer other than No goes ahead.
         If MsgBox("Attenzione, eliminare il record selezionato con il codice=" & txtCodice.Text & "?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.No Then
-            ' The offer is deactivated, not deleted. Clearing then goes through
-            ' btnNuovo_ItemClick, so its empty-list check and its own confirmation run too.
+            ' The offer is deactivated, not deleted. The form is then cleared for a new offer.
             recordDeactivate(connDB, "Offerte", "id_sys", txtId_sys.Text, False)
-            btnNuovo_ItemClick(Nothing, Nothing)
+            PulisciForm()
+            Me.Text = "Offerta Cliente"
+            txtAnno.Text = Today.Year
+            txtData.Text = Today
+            txtCliente.Focus()
         End If
     End Sub
 
@@ -627,6 +641,11 @@ Public Class frmClientiOfferte
         Dim tempCodice As String = String.Empty
         Dim tempDescrizione As String = String.Empty
 
+        If txtId_sys.Text = String.Empty Then
+            MsgBox("Attenzione, effettuare prima il Salvataggio della Nuova Offerta", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
         tempCodice = InputBox("Inserire Codice Partnumber", "Inserimento Nuovo Partnumber")
         ' An empty code, which is also what InputBox returns on Cancel, adds nothing. The
         ' description may be left empty.
@@ -692,6 +711,10 @@ Public Class frmClientiOfferte
         End If
 
         'controllo righe 
+        If devGridListaPartnumberView.GetSelectedRows().Length = 0 Then
+            MsgBox("Attenzione, Id della riga selezionata non presente in Tabella", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         id_sys_off_par = devGridListaPartnumberView.GetRowCellValue(devGridListaPartnumberView.GetSelectedRows(0), "id_sys")
         If id_sys_off_par = 0 Then
             MsgBox("Attenzione, Id della riga selezionata non presente in Tabella", MsgBoxStyle.Exclamation)
@@ -936,7 +959,9 @@ Public Class frmClientiOfferte
     ''' The year always follows the date. On a saved offer this changes Anno but not Numero.
     ''' </summary>
     Private Sub txtData_Validated(sender As Object, e As System.EventArgs) Handles txtData.Validated
-        txtAnno.Text = Year(CDate(txtData.Text))
+        If IsDate(txtData.Text) Then
+            txtAnno.Text = Year(CDate(txtData.Text))
+        End If
     End Sub
 
     
