@@ -179,9 +179,8 @@ Public Class frmClientiOrdini
 
         Dim sqlQuery As clsSqlDB = New clsSqlDB, vDataOk As String = String.Empty, vDataRiferimentoOk As String = String.Empty
 
-        ' From here on, a failing statement is skipped and the next one runs, so a failed save
-        ' step does not stop the procedure.
-        On Error Resume Next
+        ' From here on, a failing statement stops the save and its error is shown.
+        On Error GoTo ErroreSalva
 
         ' An order in state F cannot be saved. Every other state can be saved and is written back
         ' as L below.
@@ -271,6 +270,11 @@ Public Class frmClientiOrdini
         End With
         '***
 
+        Exit Sub
+
+ErroreSalva:
+        MsgBox(Err.Description, vbCritical)
+
     End Sub
 
     ''' <summary>
@@ -345,6 +349,7 @@ Public Class frmClientiOrdini
         Me.Cursor = Cursors.WaitCursor          'ATTENDERE
 
         mySqlConn.ConnectionString = m_ConnectionString
+        Try
         mySqlConn.Open()
 
         '***Lista Partnumber associati
@@ -418,7 +423,10 @@ Public Class frmClientiOrdini
         mySqlConn.Close()
         mySqlConn.Dispose()
 
-        Me.Cursor = Cursors.Default             'PREDEFINITO
+        Finally
+            mySqlConn.Dispose()
+            Me.Cursor = Cursors.Default             'PREDEFINITO
+        End Try
     End Sub
 
     ''' <summary>
@@ -633,13 +641,13 @@ Public Class frmClientiOrdini
                 vStop = False
                 '***Controllo se il Partnumber è già presente
                 For contb = 0 To devGridPartNumberClientiView.RowCount - 1
-                    ' A row already in the grid ends the whole procedure at once. Rows from
-                    ' earlier in the selection stay inserted, and the grid is not reloaded.
+                    ' A row already in the grid is skipped. The other selected rows are still
+                    ' inserted, and the grid is reloaded at the end.
                     If devGridPartNumberClientiView.GetDataRow(contb).Item("id_acc") = selArrivo.Item("id_sys") Then
                         MsgBox("Attenzione, partnumber già inserito nella lista.", vbExclamation)
                         selArrivo = Nothing
                         vStop = True
-                        Exit Sub
+                        Exit For
                     End If
                 Next
 
@@ -682,7 +690,7 @@ Public Class frmClientiOrdini
                         .sqlSetField("Stato", "C", clsSqlDB.sqlTipoDati.Testo)
                         .sqlSetField("Flag", "A", clsSqlDB.sqlTipoDati.Testo)
                         .sqlSetField("id_ord", txtId_sys.Text, clsSqlDB.sqlTipoDati.Numerico)
-                        .sqlSetField("posizione", (devGridPartNumberClientiView.RowCount + 1), clsSqlDB.sqlTipoDati.Numerico)
+                        .sqlSetField("posizione", (devGridPartNumberClientiView.RowCount + conta + 1), clsSqlDB.sqlTipoDati.Numerico)
                         .sqlSetField("note", "", clsSqlDB.sqlTipoDati.Testo)
 
                         .sqlInsert()
@@ -939,13 +947,12 @@ Public Class frmClientiOrdini
             .sqlSetWhere("Id_sys", txtId_sys.Text, clsSqlDB.sqlTipoDati.Numerico)
             .sqlUpdate()
 
-            MsgBox("Ordine evaso con successo.", vbInformation)
-            txtStato.Text = "E"
-
             If .sqlErrorNumber <> 0 Then
                 MsgBox(.sqlErrorDescription, vbCritical)
                 Exit Sub
             Else
+                MsgBox("Ordine evaso con successo.", vbInformation)
+                txtStato.Text = "E"
                 sqlQuery = Nothing
             End If
         End With
