@@ -58,6 +58,7 @@ Public Class frmClientiPN
         ' Repaints so the wait cursor shows before the blocking query.
         Refresh()
         ' Indica il database al quale collegarsi
+        Try
         connGrid.ConnectionString = m_ConnectionString
         connGrid.Open()
         ' Crea la stringa di ricerca
@@ -84,11 +85,13 @@ Public Class frmClientiPN
         devGridView.Columns(1).ColumnEdit = New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
         devGridView.Columns(1).ColumnEdit.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         devGridView.OptionsView.RowAutoHeight = True
+        Finally
         ' Cancella gli oggetti dalla memoria
         rsData.Dispose()
         dsData.Dispose()
         connGrid.Dispose()
         Cursor = Cursors.Default
+        End Try
     End Sub
 
 End Class
