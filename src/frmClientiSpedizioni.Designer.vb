@@ -708,9 +708,9 @@ Partial Class frmClientiSpedizioni
         Me.txtDataTrasporto.Properties.Appearance.Options.UseFont = True
         Me.txtDataTrasporto.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.txtDataTrasporto.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.txtDataTrasporto.Properties.DisplayFormat.FormatString = "dd/MM/yyyy hh:mm:ss"
+        Me.txtDataTrasporto.Properties.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
         Me.txtDataTrasporto.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
-        Me.txtDataTrasporto.Properties.EditFormat.FormatString = "dd/MM/yyyy hh:mm"
+        Me.txtDataTrasporto.Properties.EditFormat.FormatString = "dd/MM/yyyy HH:mm"
         Me.txtDataTrasporto.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.DateTime
         Me.txtDataTrasporto.Properties.Mask.EditMask = ""
         Me.txtDataTrasporto.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.None
