@@ -183,6 +183,7 @@ Public Class frmClientiSpedizioni
 
         'Label Tag
         lblCodice.Tag = 0
+        lblCount.Tag = 0
 
         lblCount.Text = String.Empty
 
@@ -290,7 +291,7 @@ Public Class frmClientiSpedizioni
         ' Compila reads any non-zero value back as checked.
         sql.sqlSetField("Conto_visione", CInt(chkContoVisione.Checked), clsSqlDB.sqlTipoDati.Numerico)
         sql.sqlSetField("Porto", cmbPorto.Text, clsSqlDB.sqlTipoDati.Testo)
-        ' Stored as the control's display text, in the "dd/MM/yyyy hh:mm:ss" display format, not
+        ' Stored as the control's display text, in the "dd/MM/yyyy HH:mm:ss" display format, not
         ' as a date value.
         sql.sqlSetField("Data_ora", txtDataTrasporto.Text, clsSqlDB.sqlTipoDati.Testo)
         sql.sqlSetField("flag", "A", clsSqlDB.sqlTipoDati.Testo)
@@ -307,6 +308,7 @@ Public Class frmClientiSpedizioni
         '--- Controllo errori ---
         If sql.sqlErrorNumber <> 0 Then
             MsgBox(sql.sqlErrorDescription, MsgBoxStyle.Critical)
+            Call cn.Dispose()
             Exit Sub
         End If
 
@@ -382,7 +384,7 @@ Public Class frmClientiSpedizioni
                     SpedizioneAggiornaQnt(devGridView.GetRowCellValue(intRow, "id_acc"))
                 End If
 
-            Else
+            ElseIf GrigliaDaBolla() Then
                 sql = New clsSqlDB
                 sql.MySqlConnection = cn
                 sql.sqlTable = "bolle_item"
@@ -398,6 +400,11 @@ Public Class frmClientiSpedizioni
 
     End Sub
 
+    Private Function GrigliaDaBolla() As Boolean
+        Dim dt As DataTable = TryCast(devGrid.DataSource, DataTable)
+        Return dt IsNot Nothing AndAlso dt.Columns.Contains("id_fat")
+    End Function
+
     '-----------------------------------------------------------------------
     ' Compilazione del Form
     '-----------------------------------------------------------------------
@@ -407,7 +414,7 @@ Public Class frmClientiSpedizioni
         Dim data_ordine As String = String.Empty
 
         '--- Forzo uscita in caso di errore ----
-        On Error Resume Next
+        On Error GoTo ErroreCompila
 
         '--- Set della Connection ---
         cm.Connection = connDB
@@ -462,6 +469,13 @@ Public Class frmClientiSpedizioni
         Call CompilaGrid()
 
         Call txtCliente.Focus()
+        Exit Sub
+
+ErroreCompila:
+        Me.Cursor = Cursors.Default
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+        Call cm.Dispose()
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
 
@@ -927,6 +941,8 @@ Public Class frmClientiSpedizioni
         ' Reloads the customer's open items without clearing the header. The grid is replaced
         ' while txtId_sys stays set, so a later save adds the selected items as new lines to the
         ' same note.
+        lblCount.Tag = 0
+        lblCount.Text = String.Empty
         CompilaGrid_fromCLiente(False)
     End Sub
 
@@ -941,7 +957,7 @@ Public Class frmClientiSpedizioni
         End If
 
         ' Uses the first selected row. The same value is written to the received item and, below,
-        ' to the note line.
+        ' to the note line when the grid holds the note's lines.
         lngID = devGridView.GetRowCellValue(devGridView.GetSelectedRows(0), "id_acc")
         If lngID >= 0 Then
             ' An empty answer, including Cancel, changes nothing.
@@ -969,7 +985,7 @@ Public Class frmClientiSpedizioni
                 'Aggiorno le Quantita spedite vengono salvate in bolle_item 
                 '---------------------------------------------------------------------
                 lngID = devGridView.GetRowCellValue(devGridView.GetSelectedRows(0), "id_sys")
-                If lngID >= 0 Then
+                If lngID >= 0 And GrigliaDaBolla() Then
                     sql.sqlTable = "bolle_item"
                     sql.sqlSetField("Qnt_spedita", strQntSpedita, clsSqlDB.sqlTipoDati.Numerico)
                     sql.sqlSetWhere("Id_sys", lngID, clsSqlDB.sqlTipoDati.Numerico)
@@ -1301,7 +1317,7 @@ ControllaNote:
     Private Sub txtData_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtData.Validated
         ' The year follows the document date and drives the numbering sequence used at the first
         ' save.
-        txtAnno.Text = Year(txtData.Text)
+        If txtData.DateTime <> Date.MinValue Then txtAnno.Text = txtData.DateTime.Year
     End Sub
 
     '-----------------------------------------------------
@@ -1321,9 +1337,9 @@ ControllaNote:
 
             If MsgBox("Attenzione, vuoi eliminare la seguente riga selezionata?" & vbCrLf & vbCrLf & "Riga: " & devGridView.GetRowCellValue(lngRow, "ricezione"), MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-                ' Only rows with id_sys > 0 touch the database. The grid row is removed in every
-                ' case.
-                If Val(devGridView.GetRowCellValue(lngRow, "id_sys")) > 0 Then
+                ' Only saved note lines with id_sys > 0 touch the database. The grid row is removed
+                ' in every case.
+                If Val(devGridView.GetRowCellValue(lngRow, "id_sys")) > 0 AndAlso GrigliaDaBolla() Then
                     '--- Elimino la riga solamente se ha l' id > 0 (E' stata salvata precedentemente)---
                     Call recordDelete(connDB, "Bolle_Item", "id_sys", devGridView.GetRowCellValue(lngRow, "id_sys"), False)
 
