@@ -104,6 +104,7 @@ Public Class frmExportFatture
         Dim dsMysql As New DataSet
         Dim sSql As String = String.Empty
         Me.Cursor = Cursors.WaitCursor
+        Try
         cnMySql.ConnectionString = m_ConnectionString
         cnMySql.Open()
         ' This UNIONs three SELECTs: invoices with flag 'A', credit notes (tipo 'C') with
@@ -170,6 +171,10 @@ Public Class frmExportFatture
 
         Me.Cursor = Cursors.Default
 
+        Finally
+            cnMySql.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
     Private Sub GridFormat()
         devGridView.OptionsBehavior.Editable = False
@@ -343,6 +348,7 @@ Public Class frmExportFatture
         dtTableCodiciIva.Columns.Add("IdMSnet")
 
         Dim objApp As Object = CreateObject("Excel.Application")
+        Try
         Dim objBook As Object = objApp.Workbooks.Open(sPathFile, , False)
 
 
@@ -404,12 +410,16 @@ Public Class frmExportFatture
             dtTableCodiciIva.Rows.Add(New String() {A, B, C})
         Next
 
+        objBook.Close()
         objApp.Quit()
         objApp = Nothing
         objBook = Nothing
         objSheet = Nothing
         objSheetPagamenti = Nothing
         objSheetIva = Nothing
+        Finally
+            If objApp IsNot Nothing Then objApp.Quit()
+        End Try
 
     End Sub
     Private Sub ExportaFileExcel()
@@ -429,12 +439,13 @@ Public Class frmExportFatture
                 System.IO.File.Copy(sPathFile, sPathFileCopia, True)
             End If
         Catch ex As Exception
-            System.IO.File.Delete(sPathFileCopia)
-            System.IO.File.Copy(sPathFile, sPathFileCopia, True)
+            MsgBox("Attenzione, impossibile sostituire il file " & sPathFileCopia & ": chiuderlo e riprovare!", MsgBoxStyle.Exclamation)
+            Exit Sub
         End Try
 
 
         Dim objApp As Object = CreateObject("Excel.Application")
+        Try
         Dim objBook As Object = objApp.Workbooks.Open(sPathFileCopia, , False)
 
         Dim objSheet As Object = objBook.Worksheets("Data") 'Tabella Fatture.
@@ -454,6 +465,7 @@ Public Class frmExportFatture
 
             sCliente = String.Empty
             sTipoDoc = String.Empty
+            sBanca = String.Empty
 
             ' FAT and NTD share document class 1, and only NTC uses 2.
             If row("Tipo").ToString = "FAT" Then nTipoDoc = 1
@@ -726,6 +738,13 @@ Public Class frmExportFatture
         objBook.Save()
         objBook.Close()
         objApp.Quit()
+        objApp = Nothing
+        Finally
+            If objApp IsNot Nothing Then
+                objApp.DisplayAlerts = False
+                objApp.Quit()
+            End If
+        End Try
         Threading.Thread.Sleep(500)
         System.Diagnostics.Process.Start(sPathFileCopia)
 

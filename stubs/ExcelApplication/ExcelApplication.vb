@@ -2,13 +2,16 @@
 ' CreateObject("Excel.Application") finds the class below by its ProgId (Mono's VB runtime looks
 ' for it in the assemblies beside the program). Only the members the program calls are here:
 ' Workbooks.Open, Worksheets by index or name, UsedRange.Rows.Count, Range("A1").Value get/set,
-' Save, Close, Quit. The .xlsx files are read and written with ClosedXML.
+' Save, Close, Quit, DisplayAlerts. The .xlsx files are read and written with ClosedXML.
 Imports System.Runtime.InteropServices
 Imports ClosedXML.Excel
 
 <ProgId("Excel.Application")>
 Public Class Application
     Public ReadOnly Property Workbooks As New Workbooks
+
+    ''' <summary>Stored only: Quit here never asks to save.</summary>
+    Public Property DisplayAlerts As Boolean = True
 
     ''' <summary>Closes the workbooks still open (without saving them).</summary>
     Public Sub Quit()
