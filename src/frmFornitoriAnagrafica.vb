@@ -8,7 +8,7 @@ Public Class frmFornitoriAnagrafica
     ''' so that a loaded Nazione replaces the default.
     ''' </summary>
     Private Sub frmAnaFornitori_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
-        cmbNazione.SelectedIndex = 0
+        If cmbNazione.Text = String.Empty Then cmbNazione.SelectedIndex = 0
 
         If m_ID_Select > 0 Then
             txtId_sys.Text = m_ID_Select
@@ -90,7 +90,7 @@ Public Class frmFornitoriAnagrafica
         sql.sqlSetField("CFiscale", txtCodiceFiscale.Text, clsSqlDB.sqlTipoDati.Testo)
         sql.sqlSetField("PIva", txtPartitaIva.Text, clsSqlDB.sqlTipoDati.Testo)
         sql.sqlSetField("Indirizzo", txtIndirizzo.Text, clsSqlDB.sqlTipoDati.Testo)
-        sql.sqlSetField("Cap", txtCap.Text, clsSqlDB.sqlTipoDati.Numerico)
+        sql.sqlSetField("Cap", txtCap.Text, clsSqlDB.sqlTipoDati.Testo)
         sql.sqlSetField("Località", txtCitta.Text, clsSqlDB.sqlTipoDati.Testo)
         sql.sqlSetField("Provincia", txtProvincia.Text, clsSqlDB.sqlTipoDati.Testo)
         sql.sqlSetField("Nazione", cmbNazione.Text, clsSqlDB.sqlTipoDati.Testo)
@@ -130,14 +130,14 @@ Public Class frmFornitoriAnagrafica
 
     Public Sub Compila()
         Dim myCmd As New MySqlCommand
-        On Error Resume Next
+        On Error GoTo ErroreCompila
 
         myCmd.Connection = connDB
         ' Val turns the id into a number, and empty text becomes 0. The alias exposes Località
         ' under the accent-free name read below.
         myCmd.CommandText = "SELECT *, Località AS Localita FROM fornitori " &
                             " WHERE Id_sys='" & Val(txtId_sys.Text) & "'"
-        Dim myReader As MySqlDataReader
+        Dim myReader As MySqlDataReader = Nothing
 
         myReader = myCmd.ExecuteReader()
         If myReader.Read Then
@@ -163,6 +163,13 @@ Public Class frmFornitoriAnagrafica
         txtRagioneSociale.Focus()
 
         myReader.Close()
+        myCmd.Dispose()
+        Exit Sub
+
+ErroreCompila:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        On Error Resume Next
+        If myReader IsNot Nothing Then myReader.Close()
         myCmd.Dispose()
     End Sub
 
