@@ -120,7 +120,7 @@ Public Class frmFornitoriOrdini
     Private Sub Salva()
         Dim sqlDB As New clsSqlDB
 
-        On Error Resume Next
+        On Error GoTo ErrSalva
 
         ' Tag, not Text, holds the confirmed id. It is set only by the search dialog or by a
         ' successful lookup on Leave, so typed text alone cannot be saved.
@@ -188,6 +188,9 @@ Public Class frmFornitoriOrdini
 
         End If
 
+        Exit Sub
+ErrSalva:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Public Sub Compila()
@@ -255,6 +258,7 @@ Public Class frmFornitoriOrdini
         Cursor = Cursors.WaitCursor
 
         conn.ConnectionString = m_ConnectionString
+        Try
         conn.Open()
 
         ' The LEFT JOIN keeps descriptive rows that have no material. Rows with id_mat > 0 show
@@ -296,7 +300,10 @@ Public Class frmFornitoriOrdini
         conn.Close()
         conn.Dispose()
 
-        Cursor = Cursors.Default
+        Finally
+            conn.Dispose()
+            Cursor = Cursors.Default
+        End Try
 
 
     End Sub
@@ -561,7 +568,7 @@ Public Class frmFornitoriOrdini
     ''' delivery date recomputes Anno from the order date, not from the delivery date.
     ''' </summary>
     Private Sub txtData_Validated(sender As Object, e As System.EventArgs) Handles txtData.Validated, txtDataConsegna.Validated
-        txtAnno.Text = Year(CDate(txtData.Text))
+        If IsDate(txtData.Text) Then txtAnno.Text = Year(CDate(txtData.Text))
     End Sub
 
     Private Sub btnCreaCaricoMagazzino_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCreaCaricoMagazzino.ItemClick
@@ -589,6 +596,7 @@ Public Class frmFornitoriOrdini
             txtCodice.Text = String.Empty
             txtNumero.Text = String.Empty
             Call CompilaGridMateriali()
+            Call CalcolaTotale()
 
             MsgBox("Ordine fornitore duplicato con successo!" & vbCrLf & vbCrLf & "Confermare con il comando salva.", MsgBoxStyle.Information)
         End If
