@@ -146,8 +146,9 @@ Public Class frmFornitoriRicezioni
 
     Private Sub Salva()
         Dim db As New clsSqlDB
+        Dim bSalvato As Boolean = False
 
-        On Error Resume Next
+        On Error GoTo ErrSalva
 
         ' A non-empty id means the form shows a saved reception, and saved receptions cannot be
         ' edited. After a save, the id holds the last inserted reception, so pressing save again
@@ -208,15 +209,17 @@ Public Class frmFornitoriRicezioni
                 db.sqlSetField("data_ddt", txtDataDDT.Text, clsSqlDB.sqlTipoDati.DataOra)
                 db.sqlSetField("coc", txtCertificatoConformita.Text, clsSqlDB.sqlTipoDati.Testo)
                 db.sqlSetField("ciclo", txtCiclo.Text, clsSqlDB.sqlTipoDati.Testo)
-                ' The supplier code is taken from the text box, not from the confirmed value in
-                ' Tag.
-                db.sqlSetField("id_for", txtFornitore.Text, clsSqlDB.sqlTipoDati.Numerico)
+                ' The supplier code is taken from the confirmed value in Tag, not from the text
+                ' box.
+                db.sqlSetField("id_for", CStr(txtFornitore.Tag), clsSqlDB.sqlTipoDati.Numerico)
                 db.sqlSetField("id_lav", devGridView.GetRowCellValue(i, devGridView.Columns("id_lav")), clsSqlDB.sqlTipoDati.Numerico)
                 ' Stores only this reception's quantity. The running total is written to
                 ' lavorazioni and bolle_item below.
                 db.sqlSetField("qnt_ricevuta", devGridView.GetRowCellValue(i, devGridView.Columns("Qnt. entrata")), clsSqlDB.sqlTipoDati.Numerico)
                 db.sqlSetField("note", devGridView.GetRowCellValue(i, devGridView.Columns("Note")), clsSqlDB.sqlTipoDati.Testo)
                 db.sqlInsert()
+                ' clsSqlDB has already shown a failed write; the save stops there.
+                If db.sqlErrorNumber <> 0 Then Exit Sub
 
                 ' Salvo i dati del main form
                 txtId_sys.Text = CStr(db.sqlID) : txtCodice.Text = db.sqlID
@@ -239,6 +242,7 @@ Public Class frmFornitoriRicezioni
                 db.sqlSetField("stato", "F", clsSqlDB.sqlTipoDati.Testo)
                 db.sqlSetWhere("id_sys", devGridView.GetRowCellValue(i, devGridView.Columns("id_lav")), clsSqlDB.sqlTipoDati.Numerico)
                 db.sqlUpdate()
+                If db.sqlErrorNumber <> 0 Then Exit Sub
 
                 ' Salvo la ricezione nella BOLLA
                 db = New clsSqlDB
@@ -249,21 +253,39 @@ Public Class frmFornitoriRicezioni
                 db.sqlSetField("qnt_ricevuta", CStr(Val(devGridView.GetRowCellValue(i, devGridView.Columns("Qnt. entrata"))) + Val(devGridView.GetRowCellValue(i, devGridView.Columns("Qnt. ricevuta")))), clsSqlDB.sqlTipoDati.Numerico)
                 db.sqlSetWhere("id_sys", devGridView.GetRowCellValue(i, devGridView.Columns("id_bol")), clsSqlDB.sqlTipoDati.Numerico)
                 db.sqlUpdate()
+                If db.sqlErrorNumber <> 0 Then Exit Sub
 
                 ' The default checks are inserted each time a row is saved, keyed to that row's
                 ' job.
                 Call SalvaLegami(getControlliDefault(devGridView.GetRowCellValue(i, devGridView.Columns("id_lav"))), i)
                 Call ControllaUltimaNormativa(devGridView.GetRowCellValue(i, devGridView.Columns("id_acc")), CStr(Val(devGridView.GetRowCellValue(i, devGridView.Columns("Qnt. entrata"))) + Val(devGridView.GetRowCellValue(i, devGridView.Columns("Qnt. ricevuta")))))
+                bSalvato = True
             End If
         Next
 
         db = Nothing
 
+        If bSalvato = False Then
+            MsgBox("Attenzione, non ci sono quantità da ricevere.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
         If MsgBox("Ricezione Conto Terzi  N° " & txtDDT.Text & " del " & txtData.Text & " salvata con successo." & vbCrLf & vbCrLf & _
                   "Vuoi rimanere su questa registrazione?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Call PulisciForm()
         End If
+        Exit Sub
+
+ErrSalva:
+        MsgBox("Errore durante il salvataggio: " & Err.Description, MsgBoxStyle.Critical)
     End Sub
+
+    Private Function BollaGiaPresente(id_bol As Object) As Boolean
+        For r As Integer = 0 To devGridView.DataRowCount - 1
+            If Convert.ToString(devGridView.GetRowCellValue(r, devGridView.Columns("id_bol"))) = Convert.ToString(id_bol) Then Return True
+        Next
+        Return False
+    End Function
 
     ''' <summary>
     ''' Reads through its own connection because the reader stays open while inserts go through
@@ -624,7 +646,7 @@ Public Class frmFornitoriRicezioni
         Dim mComm As New MySqlCommand
         Dim mRead As MySqlDataReader
 
-        On Error Resume Next
+        On Error GoTo ErrSeleziona
         mComm.Connection = connDB
 
         ' compongo la query
@@ -654,6 +676,7 @@ Public Class frmFornitoriRicezioni
         mRead = mComm.ExecuteReader
 
         Do While mRead.Read()
+            If BollaGiaPresente(mRead.Item("id_sys")) Then Continue Do
             devGridView.AddNewRow()
             nRows = devGridView.GetRowHandle(devGridView.DataRowCount)
 
@@ -666,11 +689,11 @@ Public Class frmFornitoriRicezioni
                 devGridView.SetRowCellValue(nRows, devGridView.Columns("PartNumber"), mRead.Item("codice") & "-" & mRead.Item("descrizione"))
                 devGridView.SetRowCellValue(nRows, devGridView.Columns("Rif. Ciclo Cliente"), mRead.Item("riferimento_ciclo"))
                 devGridView.SetRowCellValue(nRows, devGridView.Columns("Qnt. accettata"), mRead.Item("quantita"))
-                devGridView.SetRowCellValue(nRows, devGridView.Columns("Qnt. spedita"), mRead.Item("qnt_spedita"))
-                devGridView.SetRowCellValue(nRows, devGridView.Columns("Qnt. ricevuta"), mRead.Item("qnt_ricevuta"))
+                devGridView.SetRowCellValue(nRows, devGridView.Columns("Qnt. spedita"), Val(mRead.Item("qnt_spedita").ToString()))
+                devGridView.SetRowCellValue(nRows, devGridView.Columns("Qnt. ricevuta"), Val(mRead.Item("qnt_ricevuta").ToString()))
                 ' The quantity to receive is pre-filled with what is still outstanding. For
                 ' example, 100 shipped and 60 already received gives 40.
-                devGridView.SetRowCellValue(nRows, devGridView.Columns("Qnt. entrata"), mRead.Item("qnt_spedita") - mRead.Item("qnt_ricevuta"))
+                devGridView.SetRowCellValue(nRows, devGridView.Columns("Qnt. entrata"), Val(mRead.Item("qnt_spedita").ToString()) - Val(mRead.Item("qnt_ricevuta").ToString()))
                 devGridView.SetRowCellValue(nRows, devGridView.Columns("Note"), "")
 
 
@@ -682,6 +705,12 @@ Public Class frmFornitoriRicezioni
         mRead.Close()
 
         mComm.Dispose()
+        Exit Sub
+
+ErrSeleziona:
+        If mRead IsNot Nothing AndAlso Not mRead.IsClosed Then mRead.Close()
+        mComm.Dispose()
+        MsgBox("Errore durante il caricamento dei PartNumber: " & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub devGridView_ValidatingEditor(sender As Object, e As DevExpress.XtraEditors.Controls.BaseContainerValidateEditorEventArgs) Handles devGridView.ValidatingEditor
