@@ -11,6 +11,7 @@ Imports System.Drawing
 ''' </summary>
 Public Class frmFornitoriSpedizioni
     Public m_ID_Select As Long = 0
+    Private m_LegamiSalvati As Boolean = False
 
     Private Sub frmFornitoriSpedizioni_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves to the next field like Tab. KeyPreview lets the form see the key before the
@@ -243,6 +244,7 @@ Public Class frmFornitoriSpedizioni
 
         'Salvo il legame tra la spedizione e accettazione tramite bolle_item
         Call SalvaLegami()
+        If Not m_LegamiSalvati Then Exit Sub
 
         ' Printing is offered only after both the header and the rows are written, so the report
         ' reads the saved rows.
@@ -261,6 +263,8 @@ Public Class frmFornitoriSpedizioni
         Dim xRow As Integer = 0
         Dim dRecord As New clsSqlDB
         Dim storeID As String = String.Empty
+
+        m_LegamiSalvati = False
 
         On Error Resume Next
 
@@ -282,7 +286,9 @@ Public Class frmFornitoriSpedizioni
             dRecord.sqlSetField("id_acc", devGridView.GetRowCellValue(xRow, devGridView.Columns("id_acc")).ToString, clsSqlDB.sqlTipoDati.Numerico)
             dRecord.sqlSetField("id_lav", devGridView.GetRowCellValue(xRow, devGridView.Columns("id_lav")).ToString, clsSqlDB.sqlTipoDati.Numerico)
             ' The quantity the user typed in "Qnt. da spedire" is stored as qnt_spedita.
-            dRecord.sqlSetField("qnt_spedita", devGridView.GetRowCellValue(xRow, devGridView.Columns("Qnt. da spedire")).ToString, clsSqlDB.sqlTipoDati.Numerico)
+            If Convert.ToString(devGridView.GetRowCellValue(xRow, devGridView.Columns("Qnt. da spedire"))) <> String.Empty Then
+                dRecord.sqlSetField("qnt_spedita", devGridView.GetRowCellValue(xRow, devGridView.Columns("Qnt. da spedire")).ToString, clsSqlDB.sqlTipoDati.Numerico)
+            End If
             dRecord.sqlSetField("note", devGridView.GetRowCellValue(xRow, devGridView.Columns("Note")).ToString, clsSqlDB.sqlTipoDati.Testo)
             dRecord.sqlSetField("flag", "A", clsSqlDB.sqlTipoDati.Testo)
 
@@ -307,6 +313,8 @@ Public Class frmFornitoriSpedizioni
                 Exit Sub
             End If
         Next
+
+        m_LegamiSalvati = True
     End Sub
 
     ''' <summary>
@@ -394,7 +402,7 @@ Public Class frmFornitoriSpedizioni
 
         MySQLCmd.Connection = MySQLDB
 
-        MySQLCmd.CommandText = "SELECT bolle_item.id_sys, bolle_item.id_lav, bolle_item.id_acc, bolle.anno, bolle.numero, " _
+        MySQLCmd.CommandText = "SELECT bolle_item.id_sys, bolle_item.id_lav, bolle_item.id_acc, accettazioni.anno, accettazioni.numero, " _
                 & "accettazioni.id_par, accettazioni.riferimento_ciclo,  accettazioni.quantita, bolle_item.qnt_spedita, " _
                 & "bolle_item.note, partnumber.pallinatura_euro, partnumber.pallinatura_euro_1, partnumber.pallinatura_euro AS PrezzoFornitore, bolle.id_for " _
                 & " FROM accettazioni, bolle_item, bolle, partnumber " _
@@ -476,6 +484,9 @@ Public Class frmFornitoriSpedizioni
             ' Rows are deleted before the quantities are recomputed, so the removed amounts count
             ' as no longer shipped.
             MySQLRd = MySQLCmd.ExecuteReader
+            MySQLRd.Close()
+            MySQLCmd.Dispose()
+            MySQLDB.Dispose()
 
             'Gestisco il magazzino
             For xRow = 0 To devGridView.RowCount - 1
@@ -723,12 +734,12 @@ Public Class frmFornitoriSpedizioni
                 'Qnt. da spedire
                 devGridView.SetRowCellValue(xR, devGridView.Columns("Qnt. da spedire"), qntSpedita - qSpedita)
 
-                Dim pFor As Long = getPrezzoFornitore(CLng(MySqlRs("id_acc")), CLng(MySqlRs("id_sys")))
+                Dim pFor As Decimal = getPrezzoFornitore(CLng(MySqlRs("id_acc")), CLng(MySqlRs("id_sys")))
 
                 devGridView.SetRowCellValue(xR, devGridView.Columns("PrezzoFornitore"), pFor)
 
                 'Totale
-                devGridView.SetRowCellValue(xR, devGridView.Columns("Totale"), pFor * qSpedita)
+                devGridView.SetRowCellValue(xR, devGridView.Columns("Totale"), pFor * (qntSpedita - qSpedita))
 
                 devGridView.SetRowCellValue(xR, devGridView.Columns("Note"), "")
 
@@ -810,7 +821,7 @@ Public Class frmFornitoriSpedizioni
         End If
 
         'Eseguo l'eliminazione su per db
-        Call deleteRowItem(devGridView.GetRowCellValue(iRow, "id_sys").ToString)
+        If deleteRowItem(devGridView.GetRowCellValue(iRow, "id_sys").ToString) = False Then Exit Sub
 
         'Ripristino la quantità nella lavorazione
         Call SpedizioneAggiornaQnt(devGridView.GetRowCellValue(iRow, "id_acc"))
@@ -837,6 +848,8 @@ Public Class frmFornitoriSpedizioni
             MySqlCmd.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description)
+            MySqlCmd.Dispose()
+            MySqlConn.Dispose()
             Return False
         End Try
 
@@ -864,7 +877,7 @@ Public Class frmFornitoriSpedizioni
             Dim rowHandle As Integer = info.RowHandle
 
             'Controllo che sia stata selezionata la colonna qnt spedita
-            If info.Column.FieldName = "Qnt. spedita" Then
+            If info.Column IsNot Nothing AndAlso info.Column.FieldName = "Qnt. spedita" Then
                 Dim dRrecord As New clsSqlDB
                 Dim nuovoValore As String
 
@@ -954,6 +967,8 @@ Public Class frmFornitoriSpedizioni
     ''' record is saved.
     ''' </summary>
     Private Sub txtData_Validated(sender As Object, e As System.EventArgs) Handles txtData.Validated
-        txtAnno.Text = Year(txtData.Text)
+        If IsDate(txtData.Text) Then
+            txtAnno.Text = Year(txtData.Text)
+        End If
     End Sub
 End Class
