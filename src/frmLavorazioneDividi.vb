@@ -64,7 +64,8 @@ Public Class frmLavorazioneDividi
             If .sqlErrorDescription = Nothing Then
                 MsgBox("La nuova quantità è stata impostata correttamente. ", MsgBoxStyle.Information)
             Else
-                MsgBox(Err.Description, MsgBoxStyle.Information)
+                MsgBox(.sqlErrorDescription, MsgBoxStyle.Exclamation)
+                Exit Sub
             End If
 
         End With
