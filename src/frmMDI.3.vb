@@ -648,6 +648,7 @@ Partial Public Class frmMDI
                 ' numbers stay in the database.
                 If sqlDB.sqlErrorNumber <> 0 Then
                     MsgBox(sqlDB.sqlErrorDescription, MsgBoxStyle.Critical)
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 Else
                     lastId = sqlDB.sqlID
@@ -669,6 +670,11 @@ Partial Public Class frmMDI
                         sqlDB.sqlSetField("posizione", rowNor("posizione"), clsSqlDB.sqlTipoDati.Numerico)
                         sqlDB.sqlSetField("id_mag", rowNor("id_mag"), clsSqlDB.sqlTipoDati.Numerico)
                         sqlDB.sqlInsert()
+                        If sqlDB.sqlErrorNumber <> 0 Then
+                            MsgBox(sqlDB.sqlErrorDescription, MsgBoxStyle.Critical)
+                            Me.Cursor = Cursors.Default
+                            Exit Sub
+                        End If
                     Next
                 End If
             Next
