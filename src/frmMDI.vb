@@ -49,7 +49,9 @@ Partial Public Class frmMDI
         ' check.
         On Error Resume Next
         sFileVersion = FileVersionInfo.GetVersionInfo(getSoftwareOpzioni("update_software")).FileVersion
-        If sFileVersion > Application.ProductVersion Then
+        Dim oFileVer As Version = Nothing
+        Dim oAppVer As Version = Nothing
+        If Version.TryParse(sFileVersion, oFileVer) AndAlso Version.TryParse(Application.ProductVersion.Split("+"c)(0), oAppVer) AndAlso oFileVer > oAppVer Then
             If MsgBox("Attenzione, è disponibile il seguente aggiornamento: Versione " & sFileVersion & vbNewLine & vbNewLine & "Si vuole procedere con il Teleaggiornamento?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Dim oFile As New frmWebFileDownloader
                 oFile.m_AutoDownload = True
@@ -106,7 +108,7 @@ Partial Public Class frmMDI
     Public Sub CreateFileToSendEmail(ByVal oTableVernici As DataTable, ByVal oTableAccettazioniAttive As DataTable)
         Try
             If File.Exists(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv") = True Then File.Delete(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv")
-            Dim objWriterNormale As System.IO.StreamWriter = File.CreateText(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv")
+            Using objWriterNormale As System.IO.StreamWriter = File.CreateText(m_Local_Dir_Download & "ReportVerniciSottoscorta.csv")
             Dim sRow As String = ""
             sRow = "Prodotto;Specifica;Descrizione;Color;PuntoRiordino;KitTot;KitScad;KitNonScaduti;Sottoscorta;AccettazioniAttive;"
             objWriterNormale.WriteLine(sRow)
@@ -139,6 +141,7 @@ Partial Public Class frmMDI
             Next
             objWriterNormale.Flush()
             objWriterNormale.Close()
+            End Using
         Catch ex As Exception
             ' Errors are shown to the user and not rethrown.
             MessageBox.Show(ex.Message)
