@@ -104,7 +104,7 @@ Public Class frmMagazzinoAllineamento
         Dim sIF As String = String.Empty
 
         'End Edit
-        On Error Resume Next
+        On Error GoTo ErrSalva
         ' Commits the cell being edited so the last typed value reaches the data table before it
         ' is read.
         Me.devGridMaterialiView.CloseEditor()
@@ -152,6 +152,7 @@ Public Class frmMagazzinoAllineamento
         ' On a database error the save stops before any rows are written.
         If sqlRegistry.sqlErrorNumber <> 0 Then
             MsgBox(sqlRegistry.sqlErrorDescription, vbCritical)
+            Me.Cursor = Cursors.Default
             Exit Sub
         Else
             txtId_sys.Text = sqlRegistry.sqlID
@@ -166,6 +167,10 @@ Public Class frmMagazzinoAllineamento
         End If
 
         Me.Cursor = Cursors.Default
+        Exit Sub
+ErrSalva:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description, vbCritical)
     End Sub
 
     ''' <summary>
@@ -182,7 +187,7 @@ Public Class frmMagazzinoAllineamento
         Dim id_disp As Long = 0
 
         'End Edit
-        On Error Resume Next
+        On Error GoTo 0
         Me.devGridMaterialiView.CloseEditor()
         Me.devGridMaterialiView.UpdateCurrentRow()
 
@@ -202,6 +207,7 @@ Public Class frmMagazzinoAllineamento
             Else
                 id = SalvaMovimentiArticoli("S", CLng(cmbDepositi.EditValue), CDate(txtData.Text), txtId_sys.Text, "ALLMAG", CLng(Me.devGridMaterialiView.GetRowCellValue(iRow, "id_mat").ToString), Me.devGridMaterialiView.GetRowCellValue(iRow, "Annotazioni").ToString, 0, CType(Me.devGridMaterialiView.GetRowCellValue(iRow, "PrezzoV").ToString, Decimal), nCount, id)
             End If
+            If Val(id) = 0 Then Exit For
 
             ' The returned row id is written back into the grid, so the next save updates this
             ' movement instead of inserting another one.
@@ -295,7 +301,6 @@ Public Class frmMagazzinoAllineamento
             nCount = CDec(rsm_dr("nCount"))
         End If
         rsm_dr.Close()
-        rsm_cmd.Dispose()
 
         rsm_cmd.ExecuteNonQuery()
         rsm_cmd.Connection = connDB
@@ -303,6 +308,7 @@ Public Class frmMagazzinoAllineamento
         ' swapped for a dot that MySQL reads as the decimal point. For example, 12,5 becomes 12.5.
         rsm_cmd.CommandText = "UPDATE materiali SET quantita='" & Replace(nCount, ",", ".") & "' WHERE id_sys='" & id_mat & "'"
         rsm_cmd.ExecuteNonQuery()
+        rsm_cmd.Dispose()
 
         Return nCount
 
@@ -374,12 +380,12 @@ Public Class frmMagazzinoAllineamento
             Call Me.devGridMaterialiView.SetRowCellValue(iRow, Me.devGridMaterialiView.Columns("PrezzoV"), rs1_dr("PrezzoV"))
 
             ' Availability is recomputed from current stock for the depot already in cmbDepositi,
-            ' so Compila must set the depot before calling this. The Quantità column below gets
-            ' the stored signed movement quantity.
+            ' so Compila must set the depot before calling this. Disponibilità leaves out the
+            ' stored movement and Quantità gets the resulting count.
             nDisponibilita = getDisponibilitaMaterialeDeposito(rs1_dr("id_mat"), cmbDepositi.EditValue)
 
-            Call Me.devGridMaterialiView.SetRowCellValue(iRow, Me.devGridMaterialiView.Columns("Disponibilità"), nDisponibilita)
-            Call Me.devGridMaterialiView.SetRowCellValue(iRow, Me.devGridMaterialiView.Columns("Quantità"), rs1_dr("quantita"))
+            Call Me.devGridMaterialiView.SetRowCellValue(iRow, Me.devGridMaterialiView.Columns("Disponibilità"), nDisponibilita - CDec(rs1_dr("quantita")))
+            Call Me.devGridMaterialiView.SetRowCellValue(iRow, Me.devGridMaterialiView.Columns("Quantità"), nDisponibilita)
 
             Call Me.devGridMaterialiView.UpdateCurrentRow()
             Call Me.devGridMaterialiView.RefreshData()
@@ -413,6 +419,10 @@ Public Class frmMagazzinoAllineamento
         rs.ExecuteNonQuery()
         rs.Dispose()
         rs = Nothing
+
+        For iRow As Integer = 0 To Me.devGridMaterialiView.RowCount - 1
+            Call AggiornaQntMateriale(CInt(Val(Me.devGridMaterialiView.GetRowCellValue(iRow, "id_mat").ToString)))
+        Next
 
         Call PulisciForm()
 
@@ -570,6 +580,8 @@ Public Class frmMagazzinoAllineamento
             rs1_cmd.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description)
+            rs1_cmd.Dispose()
+            rs1.Dispose()
             Return False
         End Try
         rs1_cmd.Dispose()
@@ -585,7 +597,7 @@ Public Class frmMagazzinoAllineamento
     ''' The year follows the date, and the year is what the document number is numbered within.
     ''' </summary>
     Private Sub txtData_Validated(sender As Object, e As EventArgs) Handles txtData.Validated
-        txtAnno.Text = Year(txtData.Text)
+        If IsDate(txtData.Text) Then txtAnno.Text = Year(txtData.Text)
     End Sub
 
     ''' <summary>
