@@ -110,7 +110,7 @@ Public Class frmMagazzinoAnagrafica
     Private Sub Salva()
         Dim dbc As New clsSqlDB
 
-        On Error Resume Next
+        On Error GoTo ErrSalva
 
         ' Only Codice, Descrizione and Categoria are required. IVA and unit of measure may be
         ' saved with an empty Tag.
@@ -170,7 +170,10 @@ Public Class frmMagazzinoAnagrafica
             End If
             dbc = Nothing
         End If
+        Exit Sub
 
+ErrSalva:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub btnNuovo_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNuovo.ItemClick
@@ -365,6 +368,7 @@ Public Class frmMagazzinoAnagrafica
         Cursor = Cursors.WaitCursor
 
         sqlConnection.ConnectionString = m_ConnectionString
+        Try
         sqlConnection.Open()
 
         sqlSelect = "SELECT materiali_listino_clienti.id_sys, materiali_listino_clienti.id_cli ,Clienti.id_sys AS Codice, " & _
@@ -399,7 +403,10 @@ Public Class frmMagazzinoAnagrafica
         devGridClientiListinoView.Columns("Listino").DisplayFormat.FormatString = "C2"
         devGridClientiListinoView.BestFitColumns()
 
-        Cursor = Cursors.Default
+        Finally
+            sqlConnection.Dispose()
+            Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -509,6 +516,7 @@ Public Class frmMagazzinoAnagrafica
         Cursor = Cursors.WaitCursor
 
         sqlConnection.ConnectionString = m_ConnectionString
+        Try
         sqlConnection.Open()
 
         sqlSelect = "SELECT materiali_listino_fornitori.id_sys, materiali_listino_fornitori.id_for, " & _
@@ -537,7 +545,10 @@ Public Class frmMagazzinoAnagrafica
         devGridFornitoriListinoView.Columns("Listino").DisplayFormat.FormatType = FormatType.Numeric
         devGridFornitoriListinoView.Columns("Listino").DisplayFormat.FormatString = "C2"
         devGridFornitoriListinoView.BestFitColumns()
-        Cursor = Cursors.Default
+        Finally
+            sqlConnection.Dispose()
+            Cursor = Cursors.Default
+        End Try
     End Sub
 
     Private Sub devGridFornitoriListino_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles devGridFornitoriListino.MouseClick
@@ -593,12 +604,14 @@ Public Class frmMagazzinoAnagrafica
     End Sub
 
     ''' <summary>
-    ''' Duplicating only clears the id. The fields stay, so the next Salva inserts a new material
-    ''' with the same data. Price lists are not copied, and rows cannot be added until the copy is
-    ''' saved.
+    ''' Duplicating clears the id and empties both price list grids. The fields stay, so the next
+    ''' Salva inserts a new material with the same data. Price lists are not copied, and rows cannot
+    ''' be added until the copy is saved.
     ''' </summary>
     Private Sub btnDuplica_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDuplica.ItemClick
         txtId_sys.Text = String.Empty
+        devGridClientiListino.DataSource = Nothing
+        devGridFornitoriListino.DataSource = Nothing
 
         MsgBox("Materiale duplicato con successo! Confermate con il comando salva.", MsgBoxStyle.Information)
 
