@@ -69,6 +69,7 @@ Public Class frmMagazzinoInventario
 
         Me.Cursor = Cursors.WaitCursor
         Cn.ConnectionString = m_ConnectionString
+        Try
         Cn.Open()
 
         StrSQL = StrSQL + "SELECT materiali.id_sys, materiali_categorie.descrizione AS Categoria, materiali.Codice, materiali.Descrizione, unita_misura.Descrizione AS UM, "
@@ -102,7 +103,10 @@ Public Class frmMagazzinoInventario
         ' set.
         GridFormat()
 
-        Me.Cursor = Cursors.Default
+        Finally
+            Cn.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -148,6 +152,8 @@ Public Class frmMagazzinoInventario
         devGridView.Columns("PrezzoV").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "", "Tot. {0:C2}")
         devGridView.Columns("Quantita").Summary.Clear()
         devGridView.Columns("Quantita").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "", "Tot. {0:N0}")
+
+        devGridView.GroupSummary.Clear()
 
         devGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PrezzoA", devGridView.Columns("PrezzoA"), "{0:C2}")})
         devGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PrezzoV", devGridView.Columns("PrezzoV"), "{0:C2}")})
