@@ -65,6 +65,7 @@ Public Class frmMagazzinoMovimenti
 
         Cursor = Cursors.WaitCursor
 
+        Try
         MConn.ConnectionString = m_ConnectionString
         MConn.Open()
 
@@ -91,7 +92,10 @@ Public Class frmMagazzinoMovimenti
         ' Columns exist only once DataSource is set, so the formatting must run after the bind.
         GridFormat()
 
-        Cursor = Cursors.Default
+        Finally
+            MConn.Dispose()
+            Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -145,6 +149,7 @@ Public Class frmMagazzinoMovimenti
         devGridView.Columns("Quantita").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "", "Tot. Qnt {0:N0}")
 
         'Riga di TOTALE del Nome che viene inserito sulla destra
+        devGridView.GroupSummary.Clear()
         devGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantita", devGridView.Columns("Quantita"), "{0:N0}")})
 
     End Sub
