@@ -89,6 +89,7 @@ Public Class frmNormativaControlli
         Me.Refresh()
 
         devConn.ConnectionString = m_ConnectionString
+        Try
         devConn.Open()
 
         ' N is a running counter kept in a session variable. It is reset to 0 in the same batch so
@@ -115,11 +116,13 @@ Public Class frmNormativaControlli
         ' Without auto height, the wrapped memo text would be cut off at one line.
         devGridView.OptionsView.RowAutoHeight = True
 
+        Finally
         devAdapter.Dispose()
         DS.Dispose()
 
         devConn.Dispose()
 
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 End Class
