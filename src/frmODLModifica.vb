@@ -23,10 +23,12 @@ Public Class frmODLModifica
         Dim MySqlConnection As New MySql.Data.MySqlClient.MySqlConnection
         Dim ds As New DataSet
         Dim sSql As String = String.Empty
+        Dim SQLAdapter As MySqlDataAdapter = Nothing
 
         Me.Cursor = Cursors.WaitCursor
         Me.Refresh()
 
+        Try
         lbltitolo.Text = "Info Lavorazione " & getODL(m_ID_ACC)
 
         MySqlConnection.ConnectionString = m_ConnectionString
@@ -38,7 +40,7 @@ Public Class frmODLModifica
 
         ' Data is cast to text, so the grid edits it as a string and ValidateRow sends back
         ' exactly what was typed.
-        Dim SQLAdapter As New MySqlDataAdapter(sSql, MySqlConnection)
+        SQLAdapter = New MySqlDataAdapter(sSql, MySqlConnection)
         SQLAdapter.SelectCommand.Parameters.AddWithValue("@id_acc", m_ID_ACC)
         SQLAdapter.Fill(ds, "Table")
         devGridNormative.DataSource = ds.Tables("Table")
@@ -59,11 +61,13 @@ Public Class frmODLModifica
         devGridNormativeView.Columns("Normativa").OptionsColumn.AllowEdit = False
         devGridNormativeView.Columns("Stato").OptionsColumn.AllowEdit = False
 
-        SQLAdapter.Dispose()
-        ds.Dispose()
-        MySqlConnection.Dispose()
+        Finally
+            If SQLAdapter IsNot Nothing Then SQLAdapter.Dispose()
+            ds.Dispose()
+            MySqlConnection.Dispose()
 
-        Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.Default
+        End Try
 
         ' Only the checks of the focused row are loaded, the same as a double-click does.
         If devGridNormativeView.RowCount > 0 Then
@@ -84,10 +88,12 @@ Public Class frmODLModifica
         Dim MySqlConnection As New MySql.Data.MySqlClient.MySqlConnection
         Dim ds As New DataSet
         Dim sSql As String = String.Empty
+        Dim SQLAdapter As MySqlDataAdapter = Nothing
 
         Me.Cursor = Cursors.WaitCursor
         Me.Refresh()
 
+        Try
         MySqlConnection.ConnectionString = m_ConnectionString
         MySqlConnection.Open()
 
@@ -104,7 +110,7 @@ Public Class frmODLModifica
                            " lavorazione_controlli.id_con=controlli_normativa.id_sys AND lavorazione_controlli.id_lav=@id_lav"
 
 
-        Dim SQLAdapter As New MySqlDataAdapter(sSql, MySqlConnection)
+        SQLAdapter = New MySqlDataAdapter(sSql, MySqlConnection)
         SQLAdapter.SelectCommand.Parameters.AddWithValue("@id_lav", id_lav)
         SQLAdapter.Fill(ds, "Table")
 
@@ -132,11 +138,13 @@ Public Class frmODLModifica
         devGridControlliView.Columns("ora").OptionsColumn.AllowEdit = True
 
 
-        SQLAdapter.Dispose()
-        ds.Dispose()
-        MySqlConnection.Dispose()
+        Finally
+            If SQLAdapter IsNot Nothing Then SQLAdapter.Dispose()
+            ds.Dispose()
+            MySqlConnection.Dispose()
 
-        Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
     ''' <summary>
