@@ -184,6 +184,7 @@ Partial Public Class frmPartnumberAnagrafica
         txtDescrizione.Text = String.Empty
         txtDataCreazione.Text = String.Empty
         txtCatPartNumber.Text = String.Empty
+        txtCatPartNumber.Tag = Nothing
         txtCatPartNumberDescrizione.Text = String.Empty
 
         txtUmt.Text = String.Empty
@@ -215,14 +216,17 @@ Partial Public Class frmPartnumberAnagrafica
         txtLeadTime.Text = String.Empty
 
         txtTipoParte.Text = String.Empty
+        txtTipoParte.Tag = Nothing
         txtTipoParteDescrizione.Text = String.Empty
         txtProgramma.Text = String.Empty
+        txtProgramma.Tag = Nothing
         txtProgrammaDescrizione.Text = String.Empty
 
         txtMateriale.Text = String.Empty
         txtSpecifica.Text = String.Empty
         txtDurezza.Text = String.Empty
         txtClientePrincipale.Text = String.Empty
+        txtClientePrincipale.Tag = Nothing
         txtClientePrincipaleDerscrizione.Text = String.Empty
         txtTargetVelnetra.Text = String.Empty
 
