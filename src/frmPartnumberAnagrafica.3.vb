@@ -15,7 +15,14 @@ Partial Public Class frmPartnumberAnagrafica
         ' part 12.
         sqlCmd.CommandText = "SELECT * FROM Partnumber  WHERE Id_sys=" & Val(txtId_sys.Text)
         sqlRd = sqlCmd.ExecuteReader()
-        If sqlRd.Read() Then
+        Dim bTrovato As Boolean = sqlRd.Read()
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If sqlRd IsNot Nothing Then sqlRd.Close()
+            sqlCmd.Dispose()
+            Exit Sub
+        End If
+        If bTrovato Then
 
 
             ' This is called only when a row was found, so an unknown id leaves the controls as
