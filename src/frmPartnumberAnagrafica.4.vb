@@ -19,6 +19,11 @@ Partial Public Class frmPartnumberAnagrafica
         ' is skipped, so row stays Nothing and lId_pac stays 0.
         row = devGridNormativeView.GetDataRow(devGridNormativeView.GetSelectedRows(0))
         lId_pac = devGridClientiListinoView.GetRowCellValue(devGridClientiListinoView.GetSelectedRows(0), "id_sys")
+        If lId_pac = 0 Then
+            MsgBox("Attenzione, selezionare un Cliente.", MsgBoxStyle.Exclamation)
+            oFrm.Dispose()
+            Exit Sub
+        End If
         If row Is Nothing Then
             If devGridNormativeView.RowCount > 0 Then
                 row = devGridNormativeView.GetDataRow(0)
@@ -44,6 +49,7 @@ Partial Public Class frmPartnumberAnagrafica
             oSQL.sqlInsert()
             If oSQL.sqlErrorNumber <> 0 Then
                 MsgBox(oSQL.sqlErrorDescription, MsgBoxStyle.Critical)
+                oFrm.Dispose()
                 Exit Sub
             End If
             oSQL = Nothing
@@ -180,6 +186,8 @@ Partial Public Class frmPartnumberAnagrafica
         If Id_Cli <> "" And m_sysID <> 0 And m_cliente <> "" Then
 
             If MsgBox("Vuoi copiare le normative dal Cliente " & m_cliente & " al Cliente " & Ragione, MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            ' Source and target are the same row, so there is nothing to copy.
+            If sqlId_pac = m_sysID.ToString Then Exit Sub
 
             ' All standards of the target row are deleted before copying, so the paste replaces
             ' them and does not merge.
@@ -313,6 +321,10 @@ Partial Public Class frmPartnumberAnagrafica
                 oSQL.sqlSetField("id_mag", id_mag, clsSqlDB.sqlTipoDati.Numerico)
                 oSQL.sqlSetWhere("id_sys", devGridNormativeView.GetRowCellValue(recId, "id_sys").ToString, clsSqlDB.sqlTipoDati.Numerico)
                 oSQL.sqlUpdate()
+                If oSQL.sqlErrorNumber <> 0 Then
+                    MsgBox(oSQL.sqlErrorDescription, MsgBoxStyle.Critical)
+                    CompilaGridPartnumber(0)
+                End If
 
             End If
             oSQL = Nothing
@@ -340,6 +352,10 @@ Partial Public Class frmPartnumberAnagrafica
             oSQL.sqlSetField("id_mag", 0, clsSqlDB.sqlTipoDati.Numerico)
             oSQL.sqlSetWhere("id_sys", devGridNormativeView.GetRowCellValue(recId, "id_sys").ToString, clsSqlDB.sqlTipoDati.Numerico)
             oSQL.sqlUpdate()
+            If oSQL.sqlErrorNumber <> 0 Then
+                MsgBox(oSQL.sqlErrorDescription, MsgBoxStyle.Critical)
+                CompilaGridPartnumber(0)
+            End If
         End If
     End Sub
 
@@ -352,7 +368,7 @@ Partial Public Class frmPartnumberAnagrafica
             Exit Sub
         End If
 
-        lCliente = devGridClientiListinoView.GetRowCellValue(devGridClientiListinoView.FocusedRowHandle, "id_cli").ToString
+        lCliente = Convert.ToString(devGridClientiListinoView.GetRowCellValue(devGridClientiListinoView.FocusedRowHandle, "id_cli"))
         ' Val gives 0 for text that is not numeric.
         ReportStampaLavorazionePN(Val(txtId_sys.Text), Val(lCliente), False)
     End Sub
