@@ -164,9 +164,9 @@ Public Class frmReportFatturePA
 
 
             If cmbStato.SelectedIndex = 0 Then
-                ' This has no IS NULL alternative, so notes whose sdi_stato is NULL do not match
-                ' under MySQL comparison rules.
-                sSQL += " AND (note_cd.sdi_stato<>'FA')"
+                ' The IS NULL alternative is needed because notes whose sdi_stato is NULL do not
+                ' match the comparison under MySQL rules.
+                sSQL += " AND (note_cd.sdi_stato<>'FA' OR note_cd.sdi_stato is null)"
             End If
 
             If cmbStato.SelectedIndex = 1 Then
@@ -226,6 +226,8 @@ Public Class frmReportFatturePA
                                 If CheckCodiceFiscale(Riga("CodFiscale").ToString) Then
                                     sIntestazione = Riga("CodFiscale").ToString
                                     sIntestazione = Riga("PartitaIva").ToString
+                                Else
+                                    sIntestazione = "***DATI MANCANTI***"
                                 End If
                             Else
                                 sIntestazione = Riga("Email").ToString
@@ -266,6 +268,8 @@ Public Class frmReportFatturePA
                                 If CheckCodiceFiscale(Riga("CodFiscale").ToString) Then
                                     sIntestazione = Riga("CodFiscale").ToString
                                     sIntestazione = Riga("PartitaIva").ToString
+                                Else
+                                    sIntestazione = "***DATI MANCANTI***"
                                 End If
                             Else
                                 sIntestazione = Riga("Email").ToString
@@ -638,9 +642,10 @@ Public Class frmReportFatturePA
 
         Dim responseFromServer As String
 
+        Try
         If Body <> String.Empty Then
-            ' The XML path reparses Body before sending. Malformed XML throws here, outside the
-            ' Try, before any request is made.
+            ' The XML path reparses Body before sending. Malformed XML throws here, before any
+            ' request is made, and is not caught below.
             If BoolXml Then
                 Dim doc As New XmlDocument()
                 doc.LoadXml(Body)
@@ -660,7 +665,6 @@ Public Class frmReportFatturePA
 
         ' HTTP error statuses raise WebException from GetResponse. Their body is therefore dropped
         ' and replaced by "FALSE". Other exception types propagate to the caller.
-        Try
             Using response As WebResponse = request.GetResponse()
                 Using reader As New StreamReader(response.GetResponseStream())
                     responseFromServer = reader.ReadToEnd()
@@ -669,6 +673,7 @@ Public Class frmReportFatturePA
             End Using
         Catch ex As WebException
             Dim wr = ex.Response
+            If wr IsNot Nothing Then wr.Close()
             responseFromServer = "FALSE"
         End Try
 
@@ -760,6 +765,7 @@ Public Class frmReportFatturePA
         jsonResponseStati = SendComunication(m_ws_fattura_notifiche, jsonRequesting)
 
         If jsonResponseStati = "FALSE" Then
+            Me.Cursor = Cursors.Default
             Return String.Empty
         End If
 
@@ -1134,7 +1140,9 @@ Public Class frmReportFatturePA
             Dim xmlListRiepilogo As XmlNodeList
             Dim j As Integer = 0
 
-            xmlListRiepilogo = xmlDoc.GetElementsByTagName("DatiRiepilogo")
+            ivaImportoTotale = 0
+            imponibileTotale = 0
+            xmlListRiepilogo = DirectCast(xmlList.Item(i), XmlElement).GetElementsByTagName("DatiRiepilogo")
 
             For j = 0 To xmlListRiepilogo.Count - 1
 
@@ -1221,7 +1229,7 @@ Public Class frmReportFatturePA
 
             'RECORD DESCRIZIONI
 
-            xmlList = xmlDoc.GetElementsByTagName("DettaglioLinee")
+            xmlList = DirectCast(xmlList.Item(i), XmlElement).GetElementsByTagName("DettaglioLinee")
 
             For nItem = 0 To xmlList.Count - 1
 
@@ -1267,7 +1275,7 @@ Public Class frmReportFatturePA
                 ' positive, it is derived as PrezzoTotale divided by PrezzoUnitario, and the
                 ' positive check avoids division by zero.
                 If sQuanitia = "" AndAlso Val(sPrezzoUnitario) > 0 Then
-                    sQuanitia = CDec(CDbl(sImpiantoPartire) / CDbl(sPrezzoUnitario))
+                    sQuanitia = CDec(CDbl(sImpiantoPartire.Replace(".", ",")) / CDbl(sPrezzoUnitario.Replace(".", ",")))
                 End If
 
                 Dim sId_iva As String = String.Empty
@@ -1275,6 +1283,7 @@ Public Class frmReportFatturePA
 
                 ' Val("22.00") gives 22. An unmatched rate leaves sId_iva empty.
                 getRecord("Tab_Iva", "Aliquota", Val(ivaPerc), "id_sys", sId_iva)
+                ni_iva = CDec(sImpiantoPartire.Replace(".", ",")) * CDec(Val(ivaPerc)) / 100
 
                 ConnSql = New clsSqlDB
                 ConnSql.MySqlConnection = connDB
@@ -1290,6 +1299,8 @@ Public Class frmReportFatturePA
                 ConnSql.sqlInsert()
 
             Next
+
+            xmlList = xmlDoc.GetElementsByTagName("FatturaElettronicaBody")
 
         Next
 
