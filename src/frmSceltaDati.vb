@@ -140,6 +140,7 @@ Public Class frmSceltaDati
         ' method.
         frmMdi.Cursor = Cursors.WaitCursor
 
+        Try
         DbConn.ConnectionString = m_ConnectionString
         DbConn.Open()
 
@@ -169,14 +170,15 @@ Public Class frmSceltaDati
             DevGrid.DataSource = DbData.Tables("Table")
         End If
 
-        DbAdap.Dispose()
-        DbData.Dispose()
-        DbConn.Dispose()
-
         ' Shows the row count in the title, for example "DDT da Fatturare (12)".
         Me.Text = m_FormTitle & " (" & DevGridView.DataRowCount.ToString & ")"
-        Me.Cursor = Cursors.Default
-        frmMdi.Cursor = Cursors.Default
+        Finally
+            DbAdap.Dispose()
+            DbData.Dispose()
+            DbConn.Dispose()
+            Me.Cursor = Cursors.Default
+            frmMdi.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -369,9 +371,9 @@ Public Class frmSceltaDati
 
     Private Sub devGridView_ColumnFilterChanged(sender As Object, e As System.EventArgs) Handles DevGridView.ColumnFilterChanged
         Me.Text = m_FormTitle & " (" & DevGridView.DataRowCount.ToString & ")"
-        ' Selects the first row that matches the new filter, and the title count is updated to
-        ' match.
-        If DevGridView.RowCount > 0 Then
+        ' Outside checkbox mode, selects the first row that matches the new filter, and the title
+        ' count is updated to match.
+        If DevGridView.RowCount > 0 AndAlso Not m_SelectionModeCheckBox Then
             DevGridView.SelectRow(0)
         End If
 
