@@ -138,6 +138,7 @@ Public Class frmSegnalazioneAnomalia
 
             If .sqlErrorNumber <> 0 Then
                 MsgBox(.sqlErrorDescription, MsgBoxStyle.Exclamation)
+                Return False
             Else
 
                 ' Only filled when empty, so saving again keeps the existing number. Only reached
@@ -171,6 +172,8 @@ Public Class frmSegnalazioneAnomalia
             objDBcmd.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+            objDBcmd.Dispose()
+            Exit Sub
         End Try
         objDBcmd.Dispose()
 
@@ -194,6 +197,8 @@ Public Class frmSegnalazioneAnomalia
             objDBcmd.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+            objDBcmd.Dispose()
+            Exit Sub
         End Try
         objDBcmd.Dispose()
 
