@@ -175,9 +175,9 @@ Public Class frmStatisticaDelta
                 "FROM accettazioni, partnumber" & _
                 " WHERE partnumber.id_sys=accettazioni.id_par" & _
                 " AND accettazioni.data_ricezione Between '" & Format(mData1, "yyyy-MM-dd") & "' AND '" & Format(mData2, "yyyy-MM-dd") & "'" & _
-                " AND accettazioni.data_consegna<accettazioni.data_fine_lavorazione AND accettazioni.stato='F'"
+                " AND accettazioni.data_fine_lavorazione<accettazioni.data_consegna AND accettazioni.stato='F'"
 
-        ' Anticipo covers receptions in the range whose delivery date is before the processing end
+        ' Anticipo covers receptions in the range whose processing end date is before the delivery
         ' date, with state F. The delay-cause filter and the flag test are not applied to it.
         If mClientePrincipale <> Nothing Then
             sWhere = sWhere & " AND partnumber.id_clp='" & Val(mClientePrincipale) & "'"
@@ -271,7 +271,7 @@ Public Class frmStatisticaDelta
     Sub CompilaGrid()
         Dim mySqlConn As New MySql.Data.MySqlClient.MySqlConnection
         Dim mySqlCmd As New MySql.Data.MySqlClient.MySqlCommand
-        Dim myReader As MySql.Data.MySqlClient.MySqlDataReader
+        Dim myReader As MySql.Data.MySqlClient.MySqlDataReader = Nothing
         Dim mySql As String = String.Empty
         Dim dblRegresso As Decimal = 0
         Dim DrSelect() As DataRow
@@ -279,6 +279,7 @@ Public Class frmStatisticaDelta
         Me.Cursor = Cursors.WaitCursor
 
         mySqlConn.ConnectionString = m_ConnectionString
+        Try
         mySqlConn.Open()
 
         mySql = "SELECT *" & _
@@ -367,13 +368,15 @@ Public Class frmStatisticaDelta
 
         Loop
 
-        mySqlCmd.Dispose()
-        myReader.Close()
-        mySqlConn.Close()
-
         Call GridFormat()
 
+        Finally
+        mySqlCmd.Dispose()
+        If myReader IsNot Nothing Then myReader.Close()
+        mySqlConn.Close()
+
         Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
     Private Sub GridFormat()

@@ -249,12 +249,12 @@ Public Class StatisticheTests
         Dim r = Riga(Vista(f), "Codice", d.Cliente)
         Assert.Equal({2D, 14D, 10D, 6D, 10D, 4D, 10D}, {"Regresso", "Entrata", "Lavorazione", "Uscita", "Residuo", "ContoTerzi", "RitardoAnticipo"}.Select(Function(c) CDec(r(c))))
         Assert.Equal(1, Ambiente.Esegui(Function() Vista(f).DataRowCount))
-        ' early: A2, finished (4/3) after its due date (3/3)
+        ' early: none, A2 finished (4/3) after its due date (3/3)
         Ambiente.Esegui(Sub()
                             f.cmbTipo.SelectedIndex = 1
                             f.btnFiltra.PerformClick()
                         End Sub)
-        Assert.Equal(4D, CDec(Riga(Vista(f), "Codice", d.Cliente)("RitardoAnticipo")))
+        Assert.Equal(0D, CDec(Riga(Vista(f), "Codice", d.Cliente)("RitardoAnticipo")))
 
         Dim stampa = Function(azione As Action, dialogo As Action(Of Form)) As String
                          Ambiente.EseguiConDialogo(azione, dialogo)
@@ -274,7 +274,7 @@ Public Class StatisticheTests
                         End Sub)
         Dim testo = stampa(Sub() f.btnStampaSelect.PerformClick(), Nothing)
         Assert.Contains("Titolo = Statistiche Delta - Anticipi", testo)
-        Assert.Contains(d.Cliente & " | " & d.Ragione & " | 2 | 14 | 10 | 6 | 10 | 4 | 4", testo)
+        Assert.Contains(d.Cliente & " | " & d.Ragione & " | 2 | 14 | 10 | 6 | 10 | 4 | 0", testo)
 
         Dim ultimo = CLng(Ambiente.Valore("SELECT IFNULL(MAX(id_sys), 0) FROM statistica_convalida"))
         testo = stampa(Sub() f.btnStampaConvalida.PerformClick(), Sub(x) DirectCast(x, frmStatisticaDeltaConvalida).btnConvalida.PerformClick())
