@@ -48,6 +48,7 @@ Public Class frmStatiticaAccettazioni
         Dim m_strSql As String = String.Empty
         Me.Cursor = Cursors.WaitCursor
         ConnectionString.ConnectionString = m_ConnectionString
+        Try
         ConnectionString.Open()
 
         ' Column aliases here are the names GridFormat and the filter button look up, so renaming
@@ -61,13 +62,15 @@ Public Class frmStatiticaAccettazioni
         m_dataadapter = New MySqlDataAdapter(m_strSql, ConnectionString)
         m_dataadapter.Fill(m_dataset, "Table")
         Me.devGrid.DataSource = m_dataset.Tables("Table")
+
+        Call Me.GridFormat()
+        Finally
         m_dataadapter.Dispose()
         m_dataset.Dispose()
         ConnectionString.Dispose()
 
-        Call Me.GridFormat()
-
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
     
     Private Sub GridFormat()
@@ -108,6 +111,7 @@ Public Class frmStatiticaAccettazioni
         Me.devGridView.Columns("Quantita").Summary.Clear()
         Me.devGridView.Columns("Quantita").Summary.Add(DevExpress.Data.SummaryItemType.Sum, String.Empty, "{0:N0}")
 
+        Me.devGridView.GroupSummary.Clear()
         Me.devGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantita", Me.devGridView.Columns("Quantita"), "{0:N0}")})
 
         ' Groups by customer; Descending orders the groups Z to A, while rows inside keep the
