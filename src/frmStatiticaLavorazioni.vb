@@ -82,6 +82,7 @@ Public Class frmStatiticaLavorazioni
         '
         cnMySQLCorrente.ConnectionString = m_ConnectionString
 
+        Try
         ' Apro la connessione
         '
         cnMySQLCorrente.Open()
@@ -132,13 +133,12 @@ Public Class frmStatiticaLavorazioni
         ' Filtro per Normativa
         '
         If nFilterNormativa > 0 Then
-            ' Walks backwards because a deleted row leaves the view and the handles after it
-            ' shift, so going down keeps the handles still to visit valid. Only rows the view
-            ' currently shows are tested. Rows are only marked deleted in memory, as the adapter
+            ' Walks the loaded table backwards, so every row is tested, including rows hidden
+            ' by the auto-filter. Rows are only marked deleted in memory, as the adapter
             ' is never asked to update.
-            For i = devGridView.RowCount - 1 To 0 Step -1
-                If mdlDatabase.getAccettazioneNormativa(((devGridView.GetRowCellValue(i, "id_sys")).ToString), nFilterNormativa) = False Then
-                    devGridView.GetDataRow(i).Delete()
+            For i = dtTable.Rows.Count - 1 To 0 Step -1
+                If dtTable.Rows(i).RowState <> DataRowState.Deleted AndAlso mdlDatabase.getAccettazioneNormativa(dtTable.Rows(i)("id_sys").ToString, nFilterNormativa) = False Then
+                    dtTable.Rows(i).Delete()
                 End If
             Next
         End If
@@ -147,26 +147,28 @@ Public Class frmStatiticaLavorazioni
         '
         If sIdGrupps <> String.Empty Then
             ' Same backward walk. It runs after the standard filter, so both filters combine.
-            For i = devGridView.RowCount - 1 To 0 Step -1
-                If mdlDatabase.getAccettazioneGruppiNormativa(((devGridView.GetRowCellValue(i, "id_sys")).ToString), sIdGrupps) = False Then
-                    devGridView.GetDataRow(i).Delete()
+            For i = dtTable.Rows.Count - 1 To 0 Step -1
+                If dtTable.Rows(i).RowState <> DataRowState.Deleted AndAlso mdlDatabase.getAccettazioneGruppiNormativa(dtTable.Rows(i)("id_sys").ToString, sIdGrupps) = False Then
+                    dtTable.Rows(i).Delete()
                 End If
             Next
         End If
 
+        ' GridFormat
+        '
+        GridFormat()
+
+        Finally
         ' Chiusura dei collegamenti al database
         '
         adpCorrente.Dispose()
         ds.Dispose()
         cnMySQLCorrente.Dispose()
 
-        ' GridFormat
-        '
-        GridFormat()
-
         ' Cursore
         '
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
     ''' <summary>
@@ -219,6 +221,8 @@ Public Class frmStatiticaLavorazioni
 
         Me.devGridView.Columns("Totale").Summary.Clear()
         Me.devGridView.Columns("Totale").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "", "{0:C2}")
+
+        Me.devGridView.GroupSummary.Clear()
 
         Me.devGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() { _
        New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantita", Me.devGridView.Columns("Quantita"), "{0:N0}")})
@@ -331,10 +335,10 @@ Public Class frmStatiticaLavorazioni
 
         ' Se colonna = Prezzo, modifico il prezzo
         '
-        If devGridView.FocusedColumn.FieldName.ToString().ToUpper() = "PREZZO" Then
-            ' Cell values are converted implicitly from text, so Prezzo must hold a number.
+        If devGridView.FocusedColumn.FieldName.ToString().ToUpper() = "PREZZO" AndAlso devGridView.IsDataRow(devGridView.FocusedRowHandle) Then
+            ' Cell values are converted implicitly from text, and a null Prezzo counts as zero.
             nSysAccettazione = (devGridView.GetRowCellValue(devGridView.FocusedRowHandle, "id_sys").ToString())
-            nPrezzo = (devGridView.GetRowCellValue(devGridView.FocusedRowHandle, "Prezzo").ToString())
+            If Not IsDBNull(devGridView.GetRowCellValue(devGridView.FocusedRowHandle, "Prezzo")) Then nPrezzo = (devGridView.GetRowCellValue(devGridView.FocusedRowHandle, "Prezzo").ToString())
             ' Only zero or negative prices can be entered here, and existing prices are left
             ' alone.
             If nPrezzo <= 0 Then

@@ -482,6 +482,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return rowHandle = GridControl.NewItemRowHandle
         End Function
 
+        Public Function IsDataRow(rowHandle As Integer) As Boolean
+            Return rowHandle >= 0 AndAlso rowHandle < RowCount
+        End Function
+
         Friend Sub Bind(source As Object)
             If Dgv IsNot Nothing AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit()
             If _dv IsNot Nothing Then RemoveHandler _dv.ListChanged, AddressOf OnListChanged
