@@ -62,6 +62,8 @@ Public Class frmStatiticaLavorazioniEsterne
 
         Me.Cursor = Cursors.WaitCursor
 
+        Dim m_da As MySqlDataAdapter = Nothing
+        Try
         m_Conn.ConnectionString = m_ConnectionString
         m_Conn.Open()
 
@@ -94,20 +96,23 @@ Public Class frmStatiticaLavorazioniEsterne
 
         ' Newest shipments first, then by supplier name within the same date.
         sSQL = sSQL & " ORDER BY bolle.data DESC, fornitori.ragione"
-        Dim m_da As MySqlDataAdapter = New MySqlDataAdapter(sSQL, m_Conn)
+        m_da = New MySqlDataAdapter(sSQL, m_Conn)
 
         Call m_da.Fill(m_Ds, "Table")
         devGrid.DataSource = m_Ds.Tables("Table")
-
-        m_da.Dispose()
-        m_Ds.Dispose()
-        m_Conn.Dispose()
 
         ' Must run after the DataSource is set, because the grid builds its columns from the bound
         ' table.
         GridFormat()
 
-        Me.Cursor = Cursors.Default
+        Finally
+            If m_da IsNot Nothing Then m_da.Dispose()
+            m_Cmd.Dispose()
+            m_Ds.Dispose()
+            m_Conn.Dispose()
+
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
     Private Sub GridFormat()
@@ -145,6 +150,7 @@ Public Class frmStatiticaLavorazioniEsterne
         devGridView.Columns.Item("Accettazione").Summary.Add(DevExpress.Data.SummaryItemType.Count, String.Empty, "N° Record {0:N0}")
 
 
+        devGridView.GroupSummary.Clear()
         devGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "Accettazione", devGridView.Columns.Item("Accettazione"), "{0:N0}")})
 
     End Sub
