@@ -52,6 +52,7 @@ Public Class frmStatiticaNonConformita
         Cursor = Cursors.WaitCursor
 
         m_Connection.ConnectionString = m_ConnectionString
+        Try
         m_Connection.Open()
 
         ' The implicit inner joins drop any check lacking a matching processing, standard,
@@ -84,9 +85,12 @@ Public Class frmStatiticaNonConformita
         m_DataAdapter.Fill(m_datSet, "Table")
         devGrid.DataSource = m_datSet.Tables("Table")
 
-        m_DataAdapter.Dispose()
-        m_datSet.Dispose()
-        m_Connection.Dispose()
+        Finally
+            m_DataAdapter.Dispose()
+            m_datSet.Dispose()
+            m_Connection.Dispose()
+            Cursor = Cursors.Default
+        End Try
 
         ' Columns exist only after binding, and the names below must match the aliases in the SQL.
         GridFormat()
