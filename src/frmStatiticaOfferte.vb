@@ -71,6 +71,7 @@ Public Class frmStatiticaOfferte
 
         Me.Cursor = Cursors.WaitCursor
 
+        Try
         cConnessione.ConnectionString = m_ConnectionString
         cConnessione.Open()
 
@@ -116,7 +117,10 @@ Public Class frmStatiticaOfferte
         ' Grouping, sorting and summaries are set here, after the Partnumber values are filled.
         GridFormat()
 
-        Me.Cursor = Cursors.Default
+        Finally
+            cConnessione.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
