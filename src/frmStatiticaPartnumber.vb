@@ -61,6 +61,7 @@ Public Class frmStatiticaPartnumber
 
         Me.Cursor = Cursors.WaitCursor
 
+        Try
         sqlConnection1.ConnectionString = m_ConnectionString
         sqlConnection1.Open()
 
@@ -90,13 +91,15 @@ Public Class frmStatiticaPartnumber
         devGridView.Columns.Clear()
         devGrid.DataSource = DbDataSet.Tables("Table")
 
+        GridFormat()
+
+        Finally
         dbCommand.Dispose()
         DbDataSet.Dispose()
         sqlConnection1.Dispose()
 
-        GridFormat()
-
         Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
