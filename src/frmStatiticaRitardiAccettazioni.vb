@@ -78,6 +78,7 @@ Public Class frmStatiticaRitardiAccettazioni
 
         ' Apro connessione
         Conn.ConnectionString = m_ConnectionString
+        Try
         Conn.Open()
 
         ' GiorniRitardo is the delivery date minus today in whole days: a delivery due in 10 days
@@ -106,7 +107,10 @@ Public Class frmStatiticaRitardiAccettazioni
         ' bound. They must match the query aliases, or the lookups fail.
         GridFormat()
 
-        Me.Cursor = Cursors.Default
+        Finally
+            Conn.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -158,6 +162,7 @@ Public Class frmStatiticaRitardiAccettazioni
 
         ' Group footers show, per group, the row count on Partnumber and the quantity sum on
         ' Quantita.
+        devGridView.GroupSummary.Clear()
         devGridView.GroupSummary.AddRange(New GridGroupSummaryItem() {New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "Partnumber", devGridView.Columns.Item("Partnumber"), "{0:N0}")})
         devGridView.GroupSummary.AddRange(New GridGroupSummaryItem() {New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantita", devGridView.Columns.Item("Quantita"), "{0:N0}")})
 
