@@ -73,7 +73,7 @@ Public Class frmStatiticaRitardiBelralio
     Private Sub CompilaGridStatoTerminato()
         Dim cntMysql As New MySqlConnection
         Dim cmdMysql As New MySqlCommand
-        Dim drMysql As MySqlDataReader
+        Dim drMysql As MySqlDataReader = Nothing
         Dim dtDati As New DataTable
         Dim sSQLSelect As String = String.Empty
         Dim nDataFine As DateTime
@@ -94,6 +94,7 @@ Public Class frmStatiticaRitardiBelralio
         dtDati.Columns.Add("Qnt", Type.GetType("System.Int32"))
 
         cntMysql.ConnectionString = m_ConnectionString
+        Try
         cntMysql.Open()
 
         cmdMysql.Connection = cntMysql
@@ -151,7 +152,7 @@ Public Class frmStatiticaRitardiBelralio
             dtDati.Rows.Add(FormatDateTime(drMysql.Item("data_ricezione"), DateFormat.ShortDate), FormatDateTime(nDataFine, DateFormat.ShortDate), drMysql.Item("lead_time"), drMysql.Item("qnt_lavorata"))
         End While
 
-        Me.getSettimana(txtAnno.Text, dtDati)
+        Me.getSettimana(Val(txtAnno.Text), dtDati)
 
         ' Grid columns come from dtGrid. GridFormat refers to Anno, Date and Settimana by name and
         ' fails if those columns are renamed.
@@ -160,11 +161,13 @@ Public Class frmStatiticaRitardiBelralio
 
         Me.GridFormat()
 
+        Finally
         cmdMysql.Dispose()
-        drMysql.Close()
+        If drMysql IsNot Nothing Then drMysql.Close()
         cntMysql.Dispose()
 
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
     ''' <summary>
     ''' Covers lines still in progress (stato 'L'). Today stands as their end date, so their delay
@@ -173,7 +176,7 @@ Public Class frmStatiticaRitardiBelralio
     Private Sub CompilaGridStatoAttivo()
         Dim cntMysql As New MySqlConnection
         Dim cmdMysql As New MySqlCommand
-        Dim drMysql As MySqlDataReader
+        Dim drMysql As MySqlDataReader = Nothing
         Dim sSQLSelect As String
         Dim nOggi As DateTime
         Dim dtDati As New DataTable
@@ -191,6 +194,7 @@ Public Class frmStatiticaRitardiBelralio
         dtDati.Columns.Add("Qnt", Type.GetType("System.Int32"))
 
         cntMysql.ConnectionString = m_ConnectionString
+        Try
         cntMysql.Open()
         cmdMysql.Connection = cntMysql
 
@@ -237,11 +241,13 @@ Public Class frmStatiticaRitardiBelralio
 
         Me.GridFormat()
 
+        Finally
         cmdMysql.Dispose()
-        drMysql.Close()
+        If drMysql IsNot Nothing Then drMysql.Close()
         cntMysql.Dispose()
 
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
     ''' <summary>
     ''' Counts the Monday-to-Friday days from nData1 to nData2, both ends included, and subtracts
