@@ -10,7 +10,11 @@ Public Class frmStatiticaSpedizioni
 
     Private Sub btnAggiorna_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAggiorna.ItemClick
 
-        CompilaGrid()
+        If btnDettaglio.Checked Then
+            CompilaGridArticoli()
+        Else
+            CompilaGrid()
+        End If
 
     End Sub
 
@@ -69,6 +73,7 @@ Public Class frmStatiticaSpedizioni
 
         Me.Cursor = Cursors.WaitCursor
 
+        Try
         MySQLConn.ConnectionString = m_ConnectionString
         MySQLConn.Open()
 
@@ -97,13 +102,15 @@ Public Class frmStatiticaSpedizioni
         devGridView.Columns.Clear()
         devGrid.DataSource = MySQLDs.Tables("Table")
 
+        GridFormat()
+
+        Finally
         MySQLDa.Dispose()
         MySQLDs.Dispose()
         MySQLConn.Dispose()
 
-        GridFormat()
-
         Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -120,6 +127,7 @@ Public Class frmStatiticaSpedizioni
 
         Me.Cursor = Cursors.WaitCursor
 
+        Try
         MySQLConn.ConnectionString = m_ConnectionString
         MySQLConn.Open()
 
@@ -145,13 +153,15 @@ Public Class frmStatiticaSpedizioni
         devGridView.Columns.Clear()
         devGrid.DataSource = MySQLDs.Tables("Table")
 
+        GridFormatArticoli()
+
+        Finally
         MySQLDa.Dispose()
         MySQLDs.Dispose()
         MySQLConn.Dispose()
 
-        GridFormatArticoli()
-
         Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
