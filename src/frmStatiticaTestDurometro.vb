@@ -64,13 +64,15 @@ Public Class frmStatiticaTestDurometro
         '
         Me.Cursor = Cursors.WaitCursor
         '
+        Dim WDadapter As MySqlDataAdapter = Nothing
+        Try
         WCn.ConnectionString = mdlDatabase.m_ConnectionString
         WCn.Open()
         '
         Dim WDataDa As Date = CDate("01/01/2000")
-        ' Between is inclusive, so only readings dated from 1 Jan 2000 through 1 Jan 2025 are
+        ' Between is inclusive, so only readings dated from 1 Jan 2000 onward are
         ' loaded.
-        Dim WDataA As Date = CDate("01/01/2025")
+        Dim WDataA As Date = Date.MaxValue
         '
         WSQL = "SELECT registrazioni_durometro.id_sys, " & _
                       "registrazioni_durometro.Scala, " & _
@@ -88,21 +90,23 @@ Public Class frmStatiticaTestDurometro
                "ORDER BY registrazioni_durometro.data, registrazioni_durometro.id_sys "
 
         '
-        Dim WDadapter As New MySqlDataAdapter(WSQL, WCn)
+        WDadapter = New MySqlDataAdapter(WSQL, WCn)
         WDadapter.SelectCommand.Parameters.AddWithValue("@DataDa", WDataDa.Date)
         WDadapter.SelectCommand.Parameters.AddWithValue("@DataA", WDataA.Date)
         ' The table name must match the one read on the next line.
         WDadapter.Fill(WDS, "Table")
         Me.devGrid.DataSource = WDS.Tables("Table")
         '
-        WDadapter.Dispose()
-        WDS.Dispose()
-        WCn.Dispose()
         ' Formatting must follow the binding, because columns are looked up by the SQL aliases
         ' (id_sys, Note, Collaudatore, Scala, Data); renaming one in the query breaks these
         ' lookups.
         GridFormat()
+        Finally
+        If WDadapter IsNot Nothing Then WDadapter.Dispose()
+        WDS.Dispose()
+        WCn.Dispose()
         Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
     '
