@@ -68,6 +68,7 @@ Public Class frmStatiticaVernici
 
         Me.Cursor = Cursors.WaitCursor
 
+        Try
         mMyConnection.ConnectionString = m_ConnectionString
         mMyConnection.Open()
 
@@ -101,15 +102,16 @@ Public Class frmStatiticaVernici
 
         devGrid.DataSource = myDataSet.Tables("Table")
 
-        MyData.Dispose()
-        myDataSet.Dispose()
-        mMyConnection.Dispose()
-
         ' Columns are created from the bound table, so formatting must run after DataSource is
         ' set. Every column name used there must match an alias in the query.
         GridFormat()
 
-        Me.Cursor = Cursors.Default
+        Finally
+            MyData.Dispose()
+            myDataSet.Dispose()
+            mMyConnection.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -151,6 +153,7 @@ Public Class frmStatiticaVernici
         devGridView.Columns("Quantita").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "", "{0:N0}")
         ' The Quantita group total shows the sum for each group when the grid is grouped,
         ' formatted without decimals.
+        devGridView.GroupSummary.Clear()
         devGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Quantita", devGridView.Columns("Quantita"), "{0:N0}")})
     End Sub
 
