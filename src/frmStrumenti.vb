@@ -173,6 +173,8 @@ Public Class frmStrumenti
         Exit Sub
 
 errorHandler:
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+        Cmd.Dispose()
         MsgBox(Err.Description, vbExclamation)
     End Sub
 
@@ -280,11 +282,16 @@ errorHandler:
                         ' Every data row becomes a new record and is never matched to an existing
                         ' one.
                         sql.sqlInsert()
+                        If sql.sqlErrorNumber <> 0 Then
+                            MsgBox("Line " & riga & ": " & sql.sqlErrorDescription, vbCritical)
+                        End If
 
                     End If
 
                 Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                     MsgBox("Line " & ex.Message & "is not valid and will be skipped.")
+                Catch ex As IndexOutOfRangeException
+                    MsgBox("Line " & riga & " has too few fields and will be skipped.")
                 End Try
             End While
         End Using
