@@ -82,6 +82,11 @@ Public Class frmTabCollaudatori
 
         Dim dr As MySqlDataReader
         dr = cmd.ExecuteReader()
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            cmd.Dispose()
+            Exit Sub
+        End If
         If dr.Read() Then
             btnNuovo_ItemClick(Nothing, Nothing)
 
@@ -114,27 +119,29 @@ Public Class frmTabCollaudatori
 
         Me.Cursor = Cursors.WaitCursor
 
-        cn.ConnectionString = m_ConnectionString
-        cn.Open()
+        Try
+            cn.ConnectionString = m_ConnectionString
+            cn.Open()
 
-        strSQL = " SELECT autorizzazioni_collaudatori.id_sys, autorizzazioni_collaudatori.id_nor, normative.Codice, normative.Descrizione FROM autorizzazioni_collaudatori, normative " & _
-                    " WHERE autorizzazioni_collaudatori.id_nor=normative.id_sys AND autorizzazioni_collaudatori.id_usr=" & Val(txtId_sys.Text) & _
-                    " ORDER BY  normative.Codice"
+            strSQL = " SELECT autorizzazioni_collaudatori.id_sys, autorizzazioni_collaudatori.id_nor, normative.Codice, normative.Descrizione FROM autorizzazioni_collaudatori, normative " & _
+                        " WHERE autorizzazioni_collaudatori.id_nor=normative.id_sys AND autorizzazioni_collaudatori.id_usr=" & Val(txtId_sys.Text) & _
+                        " ORDER BY  normative.Codice"
 
-        da = New MySqlDataAdapter(strSQL, cn)
-        da.Fill(ds, "Table")
+            da = New MySqlDataAdapter(strSQL, cn)
+            da.Fill(ds, "Table")
 
-        Me.devGrid.DataSource = ds.Tables("Table")
-        Me.devGridView.Columns("id_sys").Visible = False
-        Me.devGridView.Columns("id_nor").Visible = False
+            Me.devGrid.DataSource = ds.Tables("Table")
+            Me.devGridView.Columns("id_sys").Visible = False
+            Me.devGridView.Columns("id_nor").Visible = False
 
-        Me.devGridView.Columns("Codice").Width = 120
-        Me.devGridView.Columns("Codice").OptionsColumn.FixedWidth = True
-
-        da.Dispose()
-        ds.Dispose()
-        cn.Dispose()
-        Me.Cursor = Cursors.Default
+            Me.devGridView.Columns("Codice").Width = 120
+            Me.devGridView.Columns("Codice").OptionsColumn.FixedWidth = True
+        Finally
+            da.Dispose()
+            ds.Dispose()
+            cn.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
     Private Sub btnElimina_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnElimina.ItemClick
         If txtUser.Text.ToUpper = "ADMIN" Then
@@ -189,6 +196,7 @@ Public Class frmTabCollaudatori
 
         If Me.txtId_sys.Text = String.Empty Then
             MsgBox("Attenzione, effettuare prima il salvataggio del collaudatore.", MsgBoxStyle.Exclamation)
+            frm.Dispose()
             Exit Sub
         End If
 
@@ -201,6 +209,7 @@ Public Class frmTabCollaudatori
                 If Me.devGridView.GetDataRow(i)("id_nor").ToString = r("id_sys").ToString Then
                     MsgBox("Attenzione, Normativa già inserita nella lista.", MsgBoxStyle.Exclamation)
                     Me.devGridView.Focus()
+                    frm.Dispose()
                     Exit Sub
                 End If
             Next
@@ -213,6 +222,7 @@ Public Class frmTabCollaudatori
             sqlDb.sqlInsert()
             If sqlDb.sqlErrorNumber <> 0 Then
                 MsgBox(sqlDb.sqlErrorDescription, MsgBoxStyle.Critical)
+                frm.Dispose()
                 Exit Sub
             End If
             sqlDb = Nothing
