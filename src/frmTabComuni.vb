@@ -44,7 +44,7 @@ Public Class frmTabComuni
     sqlDB.sqlTable = "Tab_Comuni"
     sqlDB.sqlSetField("Istat", txtIstat.Text, clsSqlDB.sqlTipoDati.Testo)
     sqlDB.sqlSetField("Comune", txtComune.Text, clsSqlDB.sqlTipoDati.Testo)
-    sqlDB.sqlSetField("Cap", txtCap.Text, clsSqlDB.sqlTipoDati.Numerico)
+    sqlDB.sqlSetField("Cap", txtCap.Text, clsSqlDB.sqlTipoDati.Testo)
     sqlDB.sqlSetField("Provincia", txtProvincia.Text, clsSqlDB.sqlTipoDati.Testo)
 
     ' An empty id means the fields are not tied to a stored row, so saving inserts; otherwise it
@@ -77,6 +77,12 @@ Public Class frmTabComuni
     myCmm.CommandText = "SELECT * FROM Tab_Comuni  WHERE Id_sys='" & Val(txtId_sys.Text) & "'"
 
     Dim myRd As MySqlDataReader = myCmm.ExecuteReader
+
+    If Err.Number <> 0 Then
+      MsgBox(Err.Description, MsgBoxStyle.Critical)
+      myCmm.Dispose()
+      Exit Sub
+    End If
 
     If myRd.Read Then
 
