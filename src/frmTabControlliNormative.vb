@@ -63,16 +63,22 @@ Public Class frmTabControlliNormative
         txtDefautlVal1.Text = String.Empty
 
 
+        txtDescrizioneVal2.Text = String.Empty
+        cmbDefTipo2.SelectedIndex = -1
         txtRangeA2.Text = String.Empty
         txtRangeB2.Text = String.Empty
         txtDefautlVal2.Text = String.Empty
 
 
+        txtDescrizioneVal3.Text = String.Empty
+        cmbDefTipo3.SelectedIndex = -1
         txtRangeA3.Text = String.Empty
         txtRangeB3.Text = String.Empty
         txtDefautlVal3.Text = String.Empty
 
 
+        txtDescrizioneVal4.Text = String.Empty
+        cmbDefTipo4.SelectedIndex = -1
         txtRangeA4.Text = String.Empty
         txtRangeB4.Text = String.Empty
         txtDefautlVal4.Text = String.Empty
@@ -203,9 +209,17 @@ Public Class frmTabControlliNormative
         java_SQL.CommandText = "SELECT * FROM Controlli_Normativa  WHERE Id_sys='" & Val(txtId_sys.Text) & "' AND Flag='A'"
 
         java_Read = java_SQL.ExecuteReader
+        Dim bTrovato As Boolean = java_Read.Read
+
+        If (Err.Number <> 0) Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If (java_Read IsNot Nothing) Then java_Read.Close()
+            java_SQL.Dispose()
+            Exit Sub
+        End If
 
         ' When no active row matches, the fields keep their previous contents.
-        If (java_Read.Read = True) Then
+        If (bTrovato = True) Then
 
             '-- PULISCE EVENTUALI CAMPI PRIMA DI CARICARE IL RECORD:
             btnNuovo_ItemClick(Nothing, Nothing)
