@@ -187,6 +187,11 @@ Public Class frmTabDati
         dr.Close()
         cmd.Dispose()
 
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            btnNuovo_ItemClick(Nothing, Nothing)
+        End If
+
     End Sub
 
 
