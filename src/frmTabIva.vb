@@ -38,7 +38,7 @@ Public Class frmTabIva
     Private Sub Salva()
         Dim oDB As New clsSqlDB
 
-        On Error Resume Next
+        On Error GoTo ErrSalva
         ' An empty code gets the next "IVA" progressive before the fields are set, so it is saved
         ' with the record.
         If Me.txtCodice.Text = String.Empty Then txtCodice.Text = setProgressivo(connDB, "IVA")
@@ -70,13 +70,16 @@ Public Class frmTabIva
                 MsgBox(.sqlErrorDescription, MsgBoxStyle.Critical)
             End If
         End With
+        Exit Sub
+ErrSalva:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Public Sub Compila()
         Dim comm As New MySql.Data.MySqlClient.MySqlCommand
         Dim rdr As MySqlDataReader
 
-        On Error Resume Next
+        On Error GoTo ErrCompila
         'Popolo i controlli della maschera
 
         With comm
@@ -101,6 +104,11 @@ Public Class frmTabIva
             rdr.Close()
             .Dispose()
         End With
+        Exit Sub
+ErrCompila:
+        If rdr IsNot Nothing AndAlso Not rdr.IsClosed Then rdr.Close()
+        comm.Dispose()
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub btnStampa_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnStampa.ItemClick
