@@ -139,9 +139,9 @@ Public Class frmTabMagazzino
 
     Public Sub Compila()
         Dim Cmd As New MySqlCommand
-        Dim dbRead As MySqlDataReader
+        Dim dbRead As MySqlDataReader = Nothing
 
-        On Error Resume Next
+        Try
 
         Cmd.Connection = connDB
         ' Val turns a non-numeric Id_sys into 0.
@@ -174,9 +174,15 @@ Public Class frmTabMagazzino
             txtLitriKit.Text = dbRead("LitriKit").ToString
         End If
 
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            btnNuovo_ItemClick(Nothing, Nothing)
+        Finally
+            If dbRead IsNot Nothing Then dbRead.Close()
+            Cmd.Dispose()
+        End Try
+
         txtProdotto.Focus()
-        dbRead.Close()
-        Cmd.Dispose()
 
         'CARICA GRID PROVENIENZA
         CompilaGridProvenienza()
@@ -193,6 +199,7 @@ Public Class frmTabMagazzino
         Dim objTable As DataTable
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Try
         connMagazzino.ConnectionString = m_ConnectionString
         connMagazzino.Open()
 
@@ -271,10 +278,12 @@ Public Class frmTabMagazzino
         ' expired 2 and valid 9.
         txtKitNonScaduti.Text = nKitTotali - nKitScaduti
 
+        Finally
         daFilteredMAG.Dispose()
         dsProvenienza.Dispose()
         connMagazzino.Dispose()
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        End Try
     End Sub
 
     Private Sub btnElimina_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnElimina.ItemClick
