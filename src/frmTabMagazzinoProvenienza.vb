@@ -166,7 +166,7 @@ Public Class frmTabMagazzinoProvenienza
 
         '-- Stampa barcode
         If nVolte = 0 Then nVolte = 2 Else nVolte = nVolte * 2
-        For nCopy = 1 To 1
+        For nCopy = 1 To nVolte
             stBarcode = txtBarcode.Text
             ' The port is opened and closed for each label, so it is not held between prints. The
             ' pause gives the printer time before the next open.
@@ -214,6 +214,11 @@ Public Class frmTabMagazzinoProvenienza
         sqlComm.Connection = mdlDatabase.connDB
         sqlComm.CommandText = "SELECT * FROM magazzino_provenienza WHERE Id_sys='" & Val(txtId_sys.Text) & "'"
         MyReader = sqlComm.ExecuteReader()
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), Nothing)
+            sqlComm.Dispose()
+            Exit Sub
+        End If
         If MyReader.Read = True Then
             '-- Compilo il form
             btnNuovo_ItemClick(Nothing, Nothing)
