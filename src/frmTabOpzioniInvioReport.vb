@@ -33,8 +33,13 @@ Public Class frmTabOpzioniInvioReport
         Dim lId As Long = 0
         Dim dt As DataTable = getDataTable("", "SELECT max(id_sys) AS MaxId FROM tab_opzioni_invio_report")
 
-        If dt.Rows.Count > 0 Then
+        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)("MaxId")) Then
             lId = CLng(dt.Rows(0)("MaxId"))
+        End If
+
+        If Err.Number <> 0 Then
+            Call MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End If
 
         objDati.MySqlConnection = connDB
