@@ -76,6 +76,7 @@ Public Class frmTabTipoPagamento
 
         Dim dbComm As New MySqlCommand
         Dim dbRead As MySqlDataReader
+        Dim hasRow As Boolean = False
 
         On Error Resume Next
 
@@ -84,7 +85,8 @@ Public Class frmTabTipoPagamento
                                  " WHERE Id_sys='" & Val(txtId_sys.Text) & "'"
 
         dbRead = dbComm.ExecuteReader
-        If dbRead.Read Then
+        hasRow = dbRead.Read
+        If hasRow Then
             ' Clearing every field first means a column that fails to read is left empty, not
             ' holding the previous record's value.
             btnNuovo_ItemClick(Nothing, Nothing)
