@@ -90,7 +90,7 @@ Public Class frmTabUtenti
         Dim cmdSQL As New MySql.Data.MySqlClient.MySqlCommand
         Dim rs As MySql.Data.MySqlClient.MySqlDataReader
 
-        On Error Resume Next
+        On Error GoTo ErrCompila
         cmdSQL.Connection = mdlDatabase.connDB
         cmdSQL.CommandText = "SELECT * FROM Utenti  WHERE Id_sys='" & Val(txtId_sys.Text) & "'"
         rs = cmdSQL.ExecuteReader
@@ -127,6 +127,12 @@ Public Class frmTabUtenti
         End If
 
         rs.Close()
+        cmdSQL.Dispose()
+        Exit Sub
+
+ErrCompila:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        If rs IsNot Nothing Then rs.Close()
         cmdSQL.Dispose()
     End Sub
 
