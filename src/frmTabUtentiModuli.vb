@@ -157,9 +157,8 @@ Public Class frmTabUtentiModuli
     End Sub
 
     Private Sub DefaultAutorizzazioni()
-        Dim r As Integer = 0
-        For r = 0 To devGridView.RowCount - 1
-            devGridView.SetRowCellValue(r, "Check", False)
+        For Each row As DataRow In CType(Me.devGrid.DataSource, DataTable).Rows
+            row("Check") = False
         Next
     End Sub
 
@@ -201,24 +200,25 @@ Public Class frmTabUtentiModuli
                 cmd.CommandText = "SELECT * FROM utenti_moduli  WHERE id_usr=@id_usr"
                 cmd.Parameters.AddWithValue("@id_usr", id)
                 dtr = cmd.ExecuteReader
-
-                Dim r As Integer = 0
+                Try
 
                 While dtr.Read
 
-                    For r = 0 To devGridView.RowCount - 1
+                    For Each row As DataRow In CType(Me.devGrid.DataSource, DataTable).Rows
 
                         ' Stored codes that match no grid row are ignored. The search stops at the
                         ' first match.
-                        If dtr("Modulo").ToString = devGridView.GetRowCellValue(r, "ID").ToString Then
-                            devGridView.SetRowCellValue(r, "Check", True)
+                        If dtr("Modulo").ToString = row("ID").ToString Then
+                            row("Check") = True
                             Exit For
                         End If
 
                     Next
                 End While
 
+                Finally
                 dtr.Close()
+                End Try
                 cmd.Dispose()
 
             End If
@@ -282,16 +282,17 @@ Public Class frmTabUtentiModuli
             cmd.Dispose()
 
             'ATTRIBUISCO LE AUTORIZZAZIONI CHE HANNO "CHECK
-            For r = 0 To devGridView.RowCount - 1
+            Dim tab As DataTable = CType(Me.devGrid.DataSource, DataTable)
+            For Each row As DataRow In tab.Rows
                 ' The inserts run as separate commands with no transaction. If one fails, the rows
                 ' inserted before it stay in the table.
-                If devGridView.GetRowCellValue(r, "Check") = True Then
+                If row("Check") = True Then
 
                     cmd = New MySqlCommand()
                     cmd.Connection = connDB
                     cmd.CommandText = "INSERT INTO utenti_moduli (id_usr, modulo) VALUES  (@id_usr, @modulo)"
                     cmd.Parameters.AddWithValue("@id_usr", id)
-                    cmd.Parameters.AddWithValue("@modulo", devGridView.GetRowCellValue(r, "ID"))
+                    cmd.Parameters.AddWithValue("@modulo", row("ID"))
                     cmd.ExecuteNonQuery()
 
                 End If
