@@ -241,8 +241,8 @@ Partial Class frmTabVettori
         Me.txtCap.Name = "txtCap"
         Me.txtCap.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCap.Properties.Appearance.Options.UseFont = True
-        Me.txtCap.Properties.Mask.EditMask = "d"
-        Me.txtCap.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.txtCap.Properties.Mask.EditMask = "\d*"
+        Me.txtCap.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
         Me.txtCap.Size = New System.Drawing.Size(79, 22)
         Me.txtCap.TabIndex = 8
         '
@@ -314,8 +314,8 @@ Partial Class frmTabVettori
         Me.txtTelefono.Name = "txtTelefono"
         Me.txtTelefono.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtTelefono.Properties.Appearance.Options.UseFont = True
-        Me.txtTelefono.Properties.Mask.EditMask = "d"
-        Me.txtTelefono.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.txtTelefono.Properties.Mask.EditMask = "\d*"
+        Me.txtTelefono.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
         Me.txtTelefono.Size = New System.Drawing.Size(255, 22)
         Me.txtTelefono.TabIndex = 17
         '
@@ -346,8 +346,8 @@ Partial Class frmTabVettori
         Me.txtFax.Name = "txtFax"
         Me.txtFax.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtFax.Properties.Appearance.Options.UseFont = True
-        Me.txtFax.Properties.Mask.EditMask = "d"
-        Me.txtFax.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.txtFax.Properties.Mask.EditMask = "\d*"
+        Me.txtFax.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
         Me.txtFax.Size = New System.Drawing.Size(253, 22)
         Me.txtFax.TabIndex = 19
         '
