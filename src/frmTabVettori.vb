@@ -72,7 +72,7 @@ Public Class frmTabVettori
         '-- Dati Anagrafici -----------------------------------------------------------------------------------------------------------------------------------------
         sqlTemp.sqlSetField("Nome", txtNome.Text, clsSqlDB.sqlTipoDati.Testo)
         sqlTemp.sqlSetField("Indirizzo", txtIndirizzo.Text, clsSqlDB.sqlTipoDati.Testo)
-        sqlTemp.sqlSetField("Cap", txtCap.Text, clsSqlDB.sqlTipoDati.Numerico)
+        sqlTemp.sqlSetField("Cap", txtCap.Text, clsSqlDB.sqlTipoDati.Testo)
         sqlTemp.sqlSetField("località", txtCitta.Text, clsSqlDB.sqlTipoDati.Testo)
         sqlTemp.sqlSetField("Provincia", txtProvincia.Text, clsSqlDB.sqlTipoDati.Testo)
         '-- Dati Contatto -----------------------------------------------------------------------------------------------------------------------------------------
@@ -103,8 +103,8 @@ Public Class frmTabVettori
     '********************************************************************************
     Public Sub Compila()
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand
-        Dim rd As MySql.Data.MySqlClient.MySqlDataReader
-        On Error Resume Next
+        Dim rd As MySql.Data.MySqlClient.MySqlDataReader = Nothing
+        On Error GoTo ErrCompila
         '--- Dati Anagrafici -------------------------------------------------------------------------------------------------
         cmd.Connection = connDB
         cmd.CommandText = "SELECT * FROM vettori " & _
@@ -128,6 +128,11 @@ Public Class frmTabVettori
         End If
         txtNome.Focus()
         rd.Close()
+        cmd.Dispose()
+        Exit Sub
+ErrCompila:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        If rd IsNot Nothing Then rd.Close()
         cmd.Dispose()
     End Sub
     '********************************************************************************
