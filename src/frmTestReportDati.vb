@@ -7,6 +7,7 @@ Public Class frmTestReportDati
     Public m_ID_Select As Long = 0
     Public m_ID_Tipo As String = ""
     Public m_ID_ACC As Long = 0
+    Private m_Caricato As Boolean = False
 
 #Region "Event"
 
@@ -25,8 +26,8 @@ Public Class frmTestReportDati
     End Sub
 
     ''' <summary>
-    ''' Runs on every activation, so the fields are reloaded from the database each time the form
-    ''' regains focus. The acceptance is loaded first, so when both ids are set, the report's own
+    ''' Runs on every activation, but the fields are loaded from the database only the first time
+    ''' the form is activated. The acceptance is loaded first, so when both ids are set, the report's own
     ''' values win.
     ''' </summary>
     Private Sub frmAnaFornitori_Activated(ByVal sender As Object, _
@@ -35,6 +36,9 @@ Public Class frmTestReportDati
         If Not m_ID_Tipo = String.Empty Then
             lblTitle.Text = "Test Report " & m_ID_Tipo
         End If
+
+        If m_Caricato Then Exit Sub
+        m_Caricato = True
 
         If m_ID_ACC > 0 Then
             CompilaAccettazione()
@@ -127,6 +131,11 @@ Public Class frmTestReportDati
                                 "WHERE accettazioni.id_par = partnumber.id_sys AND accettazioni.id_cli=clienti.id_sys AND partnumber.id_pro=programmi.id_sys AND accettazioni.id_sys='" & m_ID_ACC & "'"
 
         mySqlRead = mySqlCmd.ExecuteReader
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            mySqlCmd.Dispose()
+            Exit Sub
+        End If
 
         If mySqlRead.Read Then
 
@@ -146,6 +155,8 @@ Public Class frmTestReportDati
             txtOperatore.Text = m_Login_Name
 
         End If
+
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
         txtPartita.Focus()
 
@@ -174,6 +185,11 @@ Public Class frmTestReportDati
                                 "test_report.id_acc=accettazioni.id_sys AND test_report.id_sys='" & m_ID_Select & "'"
 
         mySqlRead = mySqlCmd.ExecuteReader
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            mySqlCmd.Dispose()
+            Exit Sub
+        End If
 
         If mySqlRead.Read Then
 
@@ -206,6 +222,8 @@ Public Class frmTestReportDati
             txtOperatore.Text = mySqlRead.Item("operatore").ToString
 
         End If
+
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
         txtPartita.Focus()
 
