@@ -30,14 +30,20 @@ Public Class frmVisualizzaControlli
         'Imposta la clessidra di attesa.
         Cursor = Cursors.WaitCursor
         'Lancia la query al server.
-        conn_Norm.ConnectionString = m_ConnectionString
-        conn_Norm.Open()
-        ' The two empty columns N and controllo are placeholders filled in the loop below; rows
-        ' come in posizione order.
-        query_Norm = "SELECT '' AS N, '' AS controllo, controlli_normativa.codice, controlli_normativa.descrizione " & " FROM normative_controlli, controlli_normativa " & " WHERE normative_controlli.id_con=controlli_normativa.id_sys AND id_nor=@id_nor ORDER BY normative_controlli.posizione"
-        da_Norm = New MySqlDataAdapter(query_Norm, conn_Norm)
-        da_Norm.SelectCommand.Parameters.AddWithValue("@id_nor", m_Id_nor)
-        da_Norm.Fill(dset_Norm, "Table")
+        Try
+            conn_Norm.ConnectionString = m_ConnectionString
+            conn_Norm.Open()
+            ' The two empty columns N and controllo are placeholders filled in the loop below; rows
+            ' come in posizione order.
+            query_Norm = "SELECT '' AS N, '' AS controllo, controlli_normativa.codice, controlli_normativa.descrizione " & " FROM normative_controlli, controlli_normativa " & " WHERE normative_controlli.id_con=controlli_normativa.id_sys AND id_nor=@id_nor ORDER BY normative_controlli.posizione"
+            da_Norm = New MySqlDataAdapter(query_Norm, conn_Norm)
+            da_Norm.SelectCommand.Parameters.AddWithValue("@id_nor", m_Id_nor)
+            da_Norm.Fill(dset_Norm, "Table")
+        Catch
+            conn_Norm.Dispose()
+            Cursor = Cursors.Default
+            Throw
+        End Try
         devGridControlli.DataSource = Nothing
         devGridControlli.DataSource = dset_Norm.Tables("Table")
         da_Norm.Dispose()
@@ -51,8 +57,8 @@ Public Class frmVisualizzaControlli
             codice = devGridControlliView.GetDataRow(i).Item("codice").ToString
             ' For example, descrizione "Spessore" with codice "S01" gives "Spessore (Cod.=S01)".
             devGridControlliView.GetDataRow(i).Item("controllo") = descrizione & " (Cod.=" & codice & ")"
-            ' Numbering starts from 0, so the first control shows N = 0.
-            devGridControlliView.GetDataRow(i).Item("N") = i
+            ' Numbering starts from 1, so the first control shows N = 1.
+            devGridControlliView.GetDataRow(i).Item("N") = i + 1
         Next
         devGridControlliView.Columns("controllo").Caption = "Controllo"
         devGridControlliView.BestFitColumns()
