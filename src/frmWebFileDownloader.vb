@@ -39,6 +39,7 @@ Public Class frmWebFileDownloader
 
         If Not System.IO.Directory.Exists(mdlGenerale.m_Local_Dir_Download) Then
             MessageBox.Show("Not a valid directory to download to, please pick a valid directory", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.cmdDownload.Enabled = True
             Exit Sub
         End If
 
@@ -61,6 +62,13 @@ Public Class frmWebFileDownloader
         Else
             GetFileNameFromURL = "\" & URL.Substring(URL.LastIndexOf("/"c) + 1)
         End If
+    End Function
+
+    Private Function ParseLeadingVersion(ByVal s As String) As Version
+        Dim m As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s, String.Empty), "^\s*\d+(\.\d+){1,3}")
+        Dim v As Version = Nothing
+        If m.Success AndAlso Version.TryParse(m.Value.Trim(), v) Then Return v
+        Return Nothing
     End Function
 
     Private Sub _Downloader_FileDownloadSizeObtained(ByVal iFileSize As Long) Handles _Downloader.FileDownloadSizeObtained
@@ -92,7 +100,13 @@ Public Class frmWebFileDownloader
         If Version.TryParse(_fvinfo.FileVersion, _newVersion) AndAlso Version.TryParse(Application.ProductVersion, _curVersion) Then
             _isNewer = _newVersion > _curVersion
         Else
-            _isNewer = _fvinfo.FileVersion > Application.ProductVersion
+            Dim _newLead As Version = ParseLeadingVersion(_fvinfo.FileVersion)
+            Dim _curLead As Version = ParseLeadingVersion(Application.ProductVersion)
+            If _newLead IsNot Nothing AndAlso _curLead IsNot Nothing Then
+                _isNewer = _newLead > _curLead
+            Else
+                _isNewer = _fvinfo.FileVersion > Application.ProductVersion
+            End If
         End If
 
         If _isNewer Then
