@@ -22,6 +22,7 @@ Module mdlDatabaseUpdate
 
         cmdmySql.CommandText = "SELECT * FROM Partnumber "
         rsSource = cmdmySql.ExecuteReader()
+        Try
         connMySql.ConnectionString = m_ConnectionString
 
         connMySql.Open()
@@ -45,10 +46,12 @@ Module mdlDatabaseUpdate
 
 
         End While
+        Finally
         rsSource.Close()
 
         cmdmySql.Dispose()
         connMySql.Dispose()
+        End Try
 
     End Sub
 End Module
