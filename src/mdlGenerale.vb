@@ -225,7 +225,7 @@ Module mdlGenerale
         CheckSdiSincronizzata = False
         Dim dtblFatture As New DataTable
         Dim sQuery As String = "SELECT * FROM fatture WHERE id_sys='" & MySqlHelper.EscapeString(If(idDoc, "")) & "'" & _
-                               " AND ( sdi_stato<>'FA' OR sdi_stato <>'FC' OR sdi_stato <>'MC' OR sdi_stato <>'' )"
+                               " AND ( sdi_stato<>'FA' AND sdi_stato <>'FC' AND sdi_stato <>'MC' AND sdi_stato <>'' )"
 
         dtblFatture = getDataTable("fatture", sQuery)
 
@@ -254,13 +254,16 @@ Module mdlGenerale
 
         SMTPServer.Host = dtblOpzioniInvio.Rows(0).Item("smtp_server").ToString
         ' Val gives 0 for an empty or non-numeric port.
+        If Val(dtblOpzioniInvio.Rows(0).Item("smtp_port")) <= 0 Then Return False
         SMTPServer.Port = Val(dtblOpzioniInvio.Rows(0).Item("smtp_port"))
         SMTPServer.EnableSsl = True
 
         mail = New System.Net.Mail.MailMessage()
 
 
-        mail.From = New System.Net.Mail.MailAddress(dtblOpzioniInvio.Rows(0).Item("smtp_user").ToString)
+        If dtblOpzioniInvio.Rows(0).Item("smtp_user").ToString <> String.Empty Then
+            mail.From = New System.Net.Mail.MailAddress(dtblOpzioniInvio.Rows(0).Item("smtp_user").ToString)
+        End If
 
         Dim arr() As String = Split(dtblOpzioniInvio.Rows(0).Item("email_invio").ToString, ";")
         For ii = 0 To arr.Length - 1
