@@ -347,9 +347,9 @@ Module mdlReport
 
         On Error Resume Next
 
-        frmMDI.Cursor = Cursors.WaitCursor
-
         If frmMDI.getFormExist(sNomeForm) = True Then Exit Sub
+
+        frmMDI.Cursor = Cursors.WaitCursor
 
         oReport.LoadLayout(m_Local_Dir_Report & "repClientiOrdine.repx")
 
@@ -647,8 +647,8 @@ Module mdlReport
         dataSet.Tables.Add(oTable)
 
         ' The acceptance ids of the certificate rows are joined into a comma list for the IN
-        ' clause below, e.g. "7,9,9"; repeats are kept. With no rows the list is empty and the
-        ' query gets "IN ()", which MySQL rejects.
+        ' clause below, e.g. "7,9,9"; repeats are kept. With no rows the list is "0", which
+        ' keeps the IN clause valid SQL.
         Dim nID As Integer = 0
         Dim sListID_ACC As String = String.Empty
 
@@ -659,6 +659,8 @@ Module mdlReport
             If nID < oTable.Rows.Count - 1 Then sListID_ACC = sListID_ACC & ","
 
         Next
+
+        If sListID_ACC = String.Empty Then sListID_ACC = "0"
 
         oTable.Dispose()
 
@@ -1102,7 +1104,7 @@ Module mdlReport
                 " ordini.data AS data_oda, ordini.riferimento AS oda, ordini_partnumber.quantita AS q_oda" & _
                 " FROM Accettazioni INNER JOIN Partnumber ON Accettazioni.Id_par = Partnumber.id_sys LEFT OUTER JOIN Programmi ON Partnumber.Id_Pro = Programmi.id_sys" & _
                 " LEFT OUTER JOIN Clienti ON Accettazioni.Id_cli = Clienti.id_sys " & _
-                " LEFT OUTER JOIN Ordini ON Accettazioni.Id_rif = Ordini.id_sys LEFT OUTER JOIN Ordini_Partnumber ON Ordini.id_sys = Ordini_Partnumber.id_ord" & _
+                " LEFT OUTER JOIN Ordini_Partnumber ON Accettazioni.Id_rif = Ordini_Partnumber.id_sys LEFT OUTER JOIN Ordini ON Ordini_Partnumber.id_ord = Ordini.id_sys" & _
                 " WHERE(Accettazioni.Id_sys = " & id_acc & ")"
         oTable = New DataTable
         oTable = getDataTable("Accettazioni", sSQL)
@@ -1272,6 +1274,7 @@ Module mdlReport
         ' A MySqlDataReader keeps its connection busy until it is closed. The reader therefore
         ' stays on the first connection while the controls are loaded through the second and the
         ' fourth. All three are opened from m_ConnectionString rather than connDB.
+        Try
         mycommand.ConnectionString = m_ConnectionString
         mycommand.Open()
 
@@ -1479,7 +1482,8 @@ Module mdlReport
 
         End While
 
-        myReader1.Close()
+        Finally
+        If myReader1 IsNot Nothing Then myReader1.Close()
 
         mycommand1.Dispose()
         mycommand.Dispose()
@@ -1491,6 +1495,7 @@ Module mdlReport
         adapter5.Dispose()
         mycommand5.Dispose()
         mycommand4.Dispose()
+        End Try
 
         ' The returned table always has at least one row. With no operations it is a single empty
         ' row.
