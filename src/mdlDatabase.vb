@@ -3142,7 +3142,7 @@ Module mdlDatabase
 
     End Function
 
-    Function getPrezzoFornitore(ByVal id_acc As Long, ByVal id_lav As Long) As Long
+    Function getPrezzoFornitore(ByVal id_acc As Long, ByVal id_lav As Long) As Decimal
 
         'Gestione dell'errore
         Dim connSQL As New MySqlConnection
@@ -3150,7 +3150,7 @@ Module mdlDatabase
         Dim readSQL As MySqlDataReader
 
         'Variabili locali
-        Dim lngReturn As Long = 0
+        Dim lngReturn As Decimal = 0
 
         'Apro la connessione al database
         connSQL.ConnectionString = m_ConnectionString
@@ -3179,8 +3179,7 @@ Module mdlDatabase
 
                 'Manipolo il prezzo per recupero spedizione incasso
                 If readSQL("pallinatura_euro_1") = 0 Then
-                    ' With pallinatura_euro 20.00 this gives 20.00 - 2.00 = 18.00 before
-                    ' conversion to the Long return type.
+                    ' With pallinatura_euro 20.00 this gives 20.00 - 2.00 = 18.00.
                     lngReturn = readSQL("pallinatura_euro") - ((readSQL("pallinatura_euro") * 10) / 100)
                 Else
                     lngReturn = FormatNumber(readSQL("pallinatura_euro_1"), 2)
