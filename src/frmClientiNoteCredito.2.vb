@@ -24,7 +24,7 @@ Partial Public Class frmClientiNoteCredito
         ' Alt+F12 prints the current note. Val turns an empty or non-numeric id into 0, so a
         ' cleared form passes id 0.
         If e.Alt And e.KeyCode = Keys.F12 Then ReportClientiNotaCredito(CInt(Val(txtId_sys.Text)), m_TIPO, True)
-        If e.KeyCode = Keys.F2 Then Salva()
+        If e.KeyCode = Keys.F2 Then btnSalva_ItemClick(Nothing, Nothing)
     End Sub
 
 
