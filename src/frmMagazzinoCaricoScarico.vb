@@ -942,7 +942,7 @@ err_init:
     ''' document's own year.
     ''' </summary>
     Private Sub txtData_Validated(sender As Object, e As EventArgs) Handles txtData.Validated
-        txtAnno.Text = Year(txtData.Text)
+        If IsDate(txtData.Text) Then txtAnno.Text = Year(txtData.Text)
     End Sub
 
     Private Sub btnCausaleRicerca_Click(sender As Object, e As EventArgs) Handles btnCausaleRicerca.Click
