@@ -62,6 +62,7 @@ Public Class frmStatiticaLT
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         m_Conn.ConnectionString = m_ConnectionString
+        Try
         m_Conn.Open()
 
         ' Intestazioni da colonne del DB
@@ -91,8 +92,13 @@ Public Class frmStatiticaLT
         devGrid.DataSource = m_ds.Tables("Table")
 
         m_Cmd.Dispose()
-        m_ds.Dispose()
-        m_Conn.Dispose()
+        Catch
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Throw
+        Finally
+            m_ds.Dispose()
+            m_Conn.Dispose()
+        End Try
 
         ' Aggiornamento RispettoLT, row by row of the bound table: after Aggiorna the grid is still
         ' sorted on RispettoLT, so a row whose value is set would move among the handles left to visit.
