@@ -67,6 +67,7 @@ Public Class frmStatiticaFatturazione
 
         Me.Cursor = Cursors.WaitCursor
         oConnection.ConnectionString = mdlDatabase.m_ConnectionString
+        Try
         oConnection.Open()
 
         If cmbTipoRiepilogo.EditValue = "Fatturato" Then
@@ -153,9 +154,14 @@ Public Class frmStatiticaFatturazione
         devGridView.Columns.Clear()
         devGrid.DataSource = oDataSet.Tables("Table")
 
-        oDataAdapter.Dispose()
-        oDataSet.Dispose()
-        oConnection.Dispose()
+        Catch
+            Me.Cursor = Cursors.Default
+            Throw
+        Finally
+            oDataAdapter.Dispose()
+            oDataSet.Dispose()
+            oConnection.Dispose()
+        End Try
 
         ' The layout methods address columns by the query aliases, so they can only run after
         ' binding. A renamed alias makes Columns.Item return Nothing and the call throws.
@@ -394,6 +400,7 @@ Public Class frmStatiticaFatturazione
         oConnection.ConnectionString = mdlDatabase.m_ConnectionString
         oConnection.Open()
 
+        Try
         For i = 0 To devGridView.RowCount - 1
 
             fPrezzo = getPrezzoPnCliente(oConnection, devGridView.GetRowCellValue(i, "id_par"), devGridView.GetRowCellValue(i, "id_cli"))
@@ -401,10 +408,10 @@ Public Class frmStatiticaFatturazione
 
         Next
 
-        oConnection.Dispose()
-
-
-        Me.Cursor = Cursors.Default
+        Finally
+            oConnection.Dispose()
+            Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
     ''' <summary>
