@@ -114,10 +114,12 @@ Public Class ClientiTests
         Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM clienti WHERE Ragione=@p0", ragione)))
         Ambiente.Esegui(Sub()
                             f.txtPartitaIva.Text = "01234567890"
+                            f.txtIndirizzo.Text = "Via dell’Industria 3"
                             f.btnSalva.PerformClick()
                         End Sub)
         Assert.Contains("Salvataggio effettuato", Ambiente.UltimiMessaggi())
-        Dim id = CLng(Ambiente.Valore("SELECT id_sys FROM clienti WHERE Ragione=@p0 AND CodiceDestinatario='0000000' AND CodiceNazione='IT'", ragione))
+        ' the typographic apostrophe is stored as a plain one
+        Dim id = CLng(Ambiente.Valore("SELECT id_sys FROM clienti WHERE Ragione=@p0 AND CodiceDestinatario='0000000' AND CodiceNazione='IT' AND Indirizzo='Via dell''Industria 3'", ragione))
         Assert.Equal(CStr(id), Ambiente.Esegui(Function() f.txtId_sys.Text))
 
         ' the part-number price grid of the customer writes partnumber_clienti at once
@@ -284,7 +286,18 @@ Public Class ClientiTests
         Ambiente.Esegui(Sub() f.cmbRepartoLavorazione.ItemIndex = 1)
         Dim etichette = IO.Path.GetFullPath("COM5.txt") ' the port's stand-in writes beside it (tools/com5.sh)
         Dim prima = If(IO.File.Exists(etichette), IO.File.ReadAllText(etichette).Length, 0)
-        Ambiente.Esegui(Sub() f.btnSalva.PerformClick())
+        ' saved by a user who may not switch the quality approval off: a new acceptance has none to switch
+        Ambiente.Esegui(Sub()
+                            Dim qualita = m_Login_Controllo_Qualita
+                            m_Login_User = "OPERATORE"
+                            m_Login_Controllo_Qualita = False
+                            Try
+                                f.btnSalva.PerformClick()
+                            Finally
+                                m_Login_User = Ambiente.Utente
+                                m_Login_Controllo_Qualita = qualita
+                            End Try
+                        End Sub)
         Assert.Contains("salvata con successo", Ambiente.UltimiMessaggi())
         Dim idAcc = CLng(Ambiente.Esegui(Function() f.txtId_sys.Text))
         Assert.Equal("L", Ambiente.Valore("SELECT stato FROM accettazioni WHERE id_sys=@p0 AND id_par=@p1 AND id_cli=@p2 AND listino=10 AND quantita=100", idAcc, idPar, idCli))

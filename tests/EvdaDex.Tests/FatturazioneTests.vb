@@ -365,7 +365,7 @@ Public Class FatturazioneTests
         Dim idCli = NuovoCliente(tipoFattura:=1)
         Dim idFat = NuoviDocumenti(idCli)(0)
         Dim idDeb = NuoviDocumenti(idCli)(1)
-        Ambiente.Valore("UPDATE note_cd SET Tipo='D' WHERE id_sys=@p0", idDeb)
+        Ambiente.Valore("UPDATE note_cd SET Tipo='D', bolli=2, spese_incasso=3 WHERE id_sys=@p0", idDeb)
         ' rows at 22%, 0% ART15 and 0% ART8; invoiced in USD at 1.1
         Ambiente.Valore("UPDATE fatture SET imponibile=180, valuta='USD', tasso_cambio=1.1 WHERE id_sys=@p0", idFat)
         For Each art In {"ART15", "ART8"}
@@ -386,6 +386,9 @@ Public Class FatturazioneTests
         Dim d = XDocument.Parse(xml(1))
         Assert.Equal("TD05", Voce(d, "TipoDocumento"))
         Assert.EndsWith("/D", Voce(d, "Numero"))
+        ' the collection charge and the stamp: lines of their own, numbered on, added to the total
+        Assert.Equal("1|2|3", Voce(d, "NumeroLinea"))
+        Assert.Equal("127.00", Voce(d, "ImportoTotaleDocumento"))
 
         ' a customer without a complete address gets no XML
         Ambiente.Valore("UPDATE clienti SET Cap='' WHERE id_sys=@p0", idCli)

@@ -251,6 +251,7 @@ Public Class MagazzinoTests
                             a.btnSalva.PerformClick()
                         End Sub)
         Assert.Contains("non ci sono Materali", Ambiente.UltimiMessaggi())
+        Dim idDoc As Long
         For Each contati In {7, 4}
             Ambiente.EseguiConDialogo(Sub() a.barAggiungiRiga.PerformClick(), Scegli("Codice", codice))
             Ambiente.Esegui(Sub()
@@ -259,11 +260,15 @@ Public Class MagazzinoTests
                             End Sub)
             Assert.Equal(CDec(contati), CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", idMat)))
             Stampa(Sub() a.btnStampa.PerformClick(), "repAllineamentoMagazzino.repx")
+            idDoc = CLng(Ambiente.Esegui(Function() a.txtId_sys.Text))
             Ambiente.Esegui(Sub()
                                 a.btnNuovo.PerformClick()
                                 a.cmbDepositi.Text = dep
                             End Sub)
         Next
+        ' the last count, opened again from the list and saved as it is, leaves the stock alone
+        Premi(Apri(Of frmMagazzinoAllineamento)(Elenco(Function(m) m.btnAllineamentoMagazzino, "AMM"), "id_sys", idDoc).btnSalva)
+        Assert.Equal(4D, CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", idMat)))
     End Sub
 
 
@@ -651,6 +656,15 @@ Public Class MagazzinoTests
         Dim idBol = CLng(Ambiente.Esegui(Function() s.txtId_sys.Text))
         Assert.Equal(idFor, CLng(Ambiente.Valore("SELECT Id_for FROM bolle WHERE id_sys=@p0 AND Tipo='X'", idBol)))
         Assert.Equal(6L, CLng(Ambiente.Valore("SELECT qnt_spedita FROM bolle_item WHERE id_bol=@p0 AND id_lav=@p1 AND id_acc=@p2", idBol, lav(1), lav(0))))
+        ' opened again from the list and saved as it is: the quantity stays
+        s = Apri(Of frmFornitoriSpedizioni)(Elenco(Function(m) m.btnSpedizioniCT, "SCT"), "id_sys", idBol)
+        Ambiente.Risposta = DialogResult.No
+        Try
+            Premi(s.btnSalva)
+        Finally
+            Ambiente.Risposta = DialogResult.Yes
+        End Try
+        Assert.Equal(6L, CLng(Ambiente.Valore("SELECT qnt_spedita FROM bolle_item WHERE id_bol=@p0 AND id_lav=@p1", idBol, lav(1))))
         Stampa(Sub() s.btnStampaDDT.PerformClick(), "repFornitoriDDT.repx")
         Stampa(Sub() s.btnStampaOrdineAcquisto.PerformClick(), "repFornitoriOrdine.repx")
     End Sub

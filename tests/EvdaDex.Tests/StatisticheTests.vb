@@ -7,7 +7,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 ''' class's own customer; the figures are checked by hand against those documents.
 ''' The acceptance, process, DDT, invoice and offer forms are other issues' jobs, so the documents are
 ''' inserted by SQL (Documenti) with the columns those forms write; they are dated March 2025 (hardness
-''' readings 2024: J50 reads up to 1 Jan 2025).
+''' readings 2024).
 ''' </summary>
 Public Class StatisticheTests
 
@@ -145,8 +145,10 @@ Public Class StatisticheTests
         Assert.Equal({62D, 60D}, {CDec(r("Media")), CDec(r("Lettura1"))})
         Assert.Equal(Ambiente.Valore("SELECT nome FROM utenti WHERE id_sys=1"), r("Collaudatore"))
         Ambiente.Inserisci("INSERT INTO registrazioni_durometro (Scala, Media, Data, id_col) VALUES (@p0, 58, '2024-06-04', 1)", d.Scala)
+        ' and so does one of today
+        Ambiente.Inserisci("INSERT INTO registrazioni_durometro (Scala, Media, Data, id_col) VALUES (@p0, 61, CURDATE(), 1)", d.Scala)
         Ambiente.Esegui(Sub() fd.btnAggiorna.PerformClick())
-        Assert.Equal(2, Righe(Vista(fd), "Scala", d.Scala).Count)
+        Assert.Equal(3, Righe(Vista(fd), "Scala", d.Scala).Count)
         stampe.Add(Tuple.Create(d.Scala, CType(fd.btnStampa, DevExpress.XtraBars.BarItem), CType(fd.btnEsporta, DevExpress.XtraBars.BarItem)))
 
         ' J52 offers: two lines of the same code and price make one row, 2 x 10 + 3 x 10
