@@ -482,6 +482,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return rowHandle = GridControl.NewItemRowHandle
         End Function
 
+        Public Function IsDataRow(rowHandle As Integer) As Boolean
+            Return rowHandle >= 0 AndAlso rowHandle < RowCount
+        End Function
+
         Friend Sub Bind(source As Object)
             If Dgv IsNot Nothing AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit()
             If _dv IsNot Nothing Then RemoveHandler _dv.ListChanged, AddressOf OnListChanged
@@ -686,6 +690,15 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
             Return True
         End Function
+
+        ''' <summary>Drops the pending new row started by AddNewRow, uncommitted.</summary>
+        Public Sub CancelUpdateCurrentRow()
+            If Dgv IsNot Nothing AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit()
+            If _newRow Is Nothing Then Return
+            _newRow = Nothing
+            _rowModified = False
+            SyncRows()
+        End Sub
 
         Public Sub DeleteRow(rowHandle As Integer)
             If _newRow IsNot Nothing AndAlso RowOf(rowHandle) Is _newRow Then
