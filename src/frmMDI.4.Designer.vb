@@ -1,4 +1,0 @@
-Partial Class frmMDI
-    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
-
-End Class
