@@ -1,6 +1,5 @@
 Public Class frmWebFileDownloader
 
-    ' issue 0001383
     Dim m_URL As String = "http://updates.example/update/EvdaDex.exe"
 
     Dim m_ApplicationName As String = "EvdaDex.exe"

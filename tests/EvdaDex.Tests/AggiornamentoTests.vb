@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-''' <summary>J3's update check and J58 Teleaggiornamento, with the update place on this machine.</summary>
+''' <summary>The start's update check and Teleaggiornamento, with the update place on this machine.</summary>
 Public Class AggiornamentoTests
 
     Public Sub New()

@@ -1,4 +1,4 @@
-''' <summary>J1-J3, J59, J60: start, login, main window, server settings.</summary>
+''' <summary>Start, login, main window, server settings.</summary>
 Public Class AvvioTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>J4-J10, J25: customers, part numbers, offers, orders, acceptances, work processes.</summary>
+''' <summary>Customers, part numbers, offers, orders, acceptances, work processes.</summary>
 Public Class ClientiTests
 
     Public Sub New()
@@ -98,7 +98,7 @@ Public Class ClientiTests
 #End Region
 
     <Fact>
-    Public Sub J4_AnagraficaCliente_SalvaListinoEStampa()
+    Public Sub AnagraficaCliente_SalvaListinoEStampa()
         Dim ragione = Ambiente.Unico("CLI")
         Ambiente.Esegui(Sub() Ambiente.MDI.btnClienteRicerca.PerformClick())
         Dim sg = CType(Scheda("Anagrafica Clienti"), frmAnaRicercaDati)
@@ -133,7 +133,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J25_Partnumber_SalvaPrezziNormativeCopiaIncollaEStampaCiclo()
+    Public Sub Partnumber_SalvaPrezziNormativeCopiaIncollaEStampaCiclo()
         Dim idCli1 = Cliente(), idCli2 = Cliente(), idNor = Normativa()
         Dim idPrg = Ambiente.Inserisci("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
         Dim codice = Ambiente.Unico("PN")
@@ -176,7 +176,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J5_Offerta_CondizioniRigheAggiornaListinoEStampa()
+    Public Sub Offerta_CondizioniRigheAggiornaListinoEStampa()
         Dim idCli = Cliente(), idPar = Partnumber(idCli, 10D)
         Dim idPag = Ambiente.Inserisci("INSERT INTO tipo_pagamento (Descrizione) VALUES (@p0)", Ambiente.Unico("PAG"))
         Dim idCon = Ambiente.Inserisci("INSERT INTO condizioni_offerta (Descrizione) VALUES (@p0)", Ambiente.Unico("COF"))
@@ -220,7 +220,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J6_Ordine_RigheDaPartnumberEDaAccettazioneEvadiStampaElimina()
+    Public Sub Ordine_RigheDaPartnumberEDaAccettazioneEvadiStampaElimina()
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
         Dim idCli = CLng(Ambiente.Valore("SELECT id_cli FROM accettazioni WHERE id_sys=@p0", idAcc))
@@ -276,7 +276,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J7_Accettazione_SalvaCreaLeLavorazioniEStampaEtichetta()
+    Public Sub Accettazione_SalvaCreaLeLavorazioniEStampaEtichetta()
         Dim idCli = Cliente(), idNor1 = Normativa("AA"), idNor2 = Normativa("BB")
         Dim idPar = Partnumber(idCli, 10D, idNor1, idNor2)
         Dim f = NuovaAccettazione(idCli, idPar, reparto:=False)
@@ -339,7 +339,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J7_MenuLavorazioni_DuplicaEliminaEStampaCiclo()
+    Public Sub MenuLavorazioni_DuplicaEliminaEStampaCiclo()
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
         Dim idNor3 = Normativa("CC")
@@ -399,7 +399,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J10_DividiLavorazioneECreaCicloDiLavoro()
+    Public Sub DividiLavorazioneECreaCicloDiLavoro()
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
         IniziaDaBarcode(barcode)
@@ -446,7 +446,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J9_TestReport_NuovoSalvaStampaElimina()
+    Public Sub TestReport_NuovoSalvaStampaElimina()
         Dim idAcc As Long, barcode As String = Nothing
         AccettazioneSalvata(idAcc, barcode)
         Dim idPrg = Ambiente.Inserisci("INSERT INTO programmi (Descrizione) VALUES (@p0)", Ambiente.Unico("PRG"))
@@ -571,7 +571,7 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
-    Public Sub J8_IniziaLavorazioneDaBarcodeEModificaCiclo()
+    Public Sub IniziaLavorazioneDaBarcodeEModificaCiclo()
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
         IniziaDaBarcode(barcode)

@@ -4,7 +4,7 @@ Imports System.Xml.Linq
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>J11-J16: customer DDT and CCO, DDT not invoiced, sales invoices, credit/debit notes,
+''' <summary>Customer DDT and CCO, DDT not invoiced, sales invoices, credit/debit notes,
 ''' the e-invoice window (against stubs/InvoiceGateway on 127.0.0.1:8755, started by tools/test.sh).</summary>
 Public Class FatturazioneTests
 
@@ -55,7 +55,7 @@ Public Class FatturazioneTests
                End Sub
     End Function
 
-    ''' <summary>J11 as the user does it: Spedizioni Clienti, Nuovo, customer, Seleziona tutto, 6 of the
+    ''' <summary>Customer DDT as the user does it: Spedizioni Clienti, Nuovo, customer, Seleziona tutto, 6 of the
     ''' first acceptance, Colli/Aspetto/Porto/Spedizione/Vettore, Salva. Returns the DDT form.</summary>
     Private Function Spedisci(idCli As Long) As frmClientiSpedizioni
         Dim idSpe = Ambiente.Valore("INSERT INTO causali_spedizioni (Descrizione) VALUES ('VENDITA'); SELECT LAST_INSERT_ID()")
@@ -82,7 +82,7 @@ Public Class FatturazioneTests
     End Function
 
     <Fact>
-    Public Sub J11_DDT_AggiornaLaQuantitaSpeditaDelleAccettazioniEStampaDDTeCCO()
+    Public Sub DDT_AggiornaLaQuantitaSpeditaDelleAccettazioniEStampaDDTeCCO()
         Dim idCli = NuovoCliente()
         Ambiente.UltimiMessaggi()
         Dim f = Spedisci(idCli)
@@ -103,7 +103,7 @@ Public Class FatturazioneTests
     End Sub
 
     <Fact>
-    Public Sub J12_DDTDaFatturare_ElencaLeRigheSpediteNonFatturate()
+    Public Sub DDTDaFatturare_ElencaLeRigheSpediteNonFatturate()
         Dim idCli = NuovoCliente()
         Spedisci(idCli)
         Ambiente.Esegui(Sub() Ambiente.MDI.btnDDTdaFatturare.PerformClick())
@@ -126,7 +126,7 @@ Public Class FatturazioneTests
     End Function
 
     <Fact>
-    Public Sub J13_FatturaDaDDTERigaLibera_ScriveRigheEFatturaPA()
+    Public Sub FatturaDaDDTERigaLibera_ScriveRigheEFatturaPA()
         Dim idCli = NuovoCliente()
         Spedisci(idCli)
         Ambiente.Esegui(Sub() Ambiente.MDI.btnFattureVendita.PerformClick())
@@ -187,7 +187,7 @@ Public Class FatturazioneTests
     End Sub
 
     <Fact>
-    Public Sub J14_NotaCreditoConRigaDescrittiva_ScriveRigheEFatturaPA()
+    Public Sub NotaCreditoConRigaDescrittiva_ScriveRigheEFatturaPA()
         Dim idCli = NuovoCliente()
         Ambiente.Esegui(Sub() Ambiente.MDI.btnNoteCredito.PerformClick())
         Dim lista = DirectCast(Ambiente.Scheda("Note Credito"), frmAnaRicercaDati)
@@ -280,7 +280,7 @@ Public Class FatturazioneTests
     End Sub
 
     <Fact>
-    Public Sub J16_FatturaElettronica_LicenzaRifiutataInvioDallIntestazioneEStato()
+    Public Sub FatturaElettronica_LicenzaRifiutataInvioDallIntestazioneEStato()
         Dim idFat = NuoviDocumenti(NuovoCliente())(0)
         Dim w = ApriFatturaElettronica()
         Try
@@ -307,7 +307,7 @@ Public Class FatturazioneTests
     ''' <summary>What the licence gates, begun behind it: the notes list and Sincronizza (bulk send) on the
     ''' open window; the states (getStato) and the notification shown by frmSdiStato.</summary>
     <Fact>
-    Public Sub J16_DietroLaLicenza_NoteSincronizzaStatiENotifica()
+    Public Sub DietroLaLicenza_NoteSincronizzaStatiENotifica()
         Dim doc = NuoviDocumenti(NuovoCliente())
         Dim w = ApriFatturaElettronica()
         Try

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>J17-J24, J26-J31: suppliers, supplier orders, subcontract DDT and receipts, paints and
+''' <summary>Suppliers, supplier orders, subcontract DDT and receipts, paints and
 ''' lots, the under-stock paint report by e-mail, standards groups, standards, materials, stock
 ''' documents, movements, inventory, instruments; then the stock and under-stock rules.</summary>
 Public Class MagazzinoTests
@@ -113,7 +113,7 @@ Public Class MagazzinoTests
 #End Region
 
     <Fact>
-    Public Sub J17_Fornitore_SalvatoDalNuovoDellElencoEControllaPartitaIva()
+    Public Sub Fornitore_SalvatoDalNuovoDellElencoEControllaPartitaIva()
         Ambiente.Avvia()
         Dim ragione = Ambiente.Unico("FOR")
         Dim f = Nuovo(Of frmFornitoriAnagrafica)(Function(m) m.btnFornitoriAnagrafica, "FOR")
@@ -132,7 +132,7 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
-    Public Sub J18_OrdineFornitore_RigheDuplicaStampaECaricoMagazzino()
+    Public Sub OrdineFornitore_RigheDuplicaStampaECaricoMagazzino()
         Ambiente.Avvia()
         Dim ragione = Ambiente.Unico("FOR")
         Dim idFor = Fornitore(ragione)
@@ -178,7 +178,7 @@ Public Class MagazzinoTests
     End Sub
 
 
-    ''' <summary>Causale and depot of the stock documents (J38 tables), typed in with SQL.</summary>
+    ''' <summary>Causale and depot of the stock documents (frmTabDati tables), typed in with SQL.</summary>
     Private Shared Function Deposito() As String
         Dim d = Ambiente.Unico("DEP")
         Inserisci("INSERT INTO materiali_depositi (Descrizione) VALUES (@p0)", d)
@@ -208,7 +208,7 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
-    Public Sub J27_CaricoEScarico_CambianoLaQuantitaEScrivonoIMovimenti()
+    Public Sub CaricoEScarico_CambianoLaQuantitaEScrivonoIMovimenti()
         Ambiente.Avvia()
         Dim ragione = Ambiente.Unico("FOR")
         Fornitore(ragione)
@@ -239,7 +239,7 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
-    Public Sub J28_Allineamento_PortaLaQuantitaAlContato()
+    Public Sub Allineamento_PortaLaQuantitaAlContato()
         Ambiente.Avvia()
         Dim dep = Deposito()
         Dim codice = Ambiente.Unico("MAT")
@@ -273,7 +273,7 @@ Public Class MagazzinoTests
 
 
     <Fact>
-    Public Sub J29_J30_MovimentiEInventario_MostranoIlMaterialeMosso()
+    Public Sub MovimentiEInventario_MostranoIlMaterialeMosso()
         Ambiente.Avvia()
         Dim dep = Deposito()
         Dim idCat = Inserisci("INSERT INTO materiali_categorie (Descrizione) VALUES (@p0)", Ambiente.Unico("CMA"))
@@ -296,7 +296,7 @@ Public Class MagazzinoTests
 
 
     <Fact>
-    Public Sub J31_Strumenti_SalvaEImportaUnCsvDiTreStrumenti()
+    Public Sub Strumenti_SalvaEImportaUnCsvDiTreStrumenti()
         Ambiente.Avvia()
         Dim matricola = Ambiente.Unico("STR")
         Dim f = Nuovo(Of frmStrumenti)(Function(m) m.btnStrumenti, "STR")
@@ -357,7 +357,7 @@ Public Class MagazzinoTests
 
 
     <Fact>
-    Public Sub J26_Materiale_CategoriaListiniClientiFornitoriEDuplica()
+    Public Sub Materiale_CategoriaListiniClientiFornitoriEDuplica()
         Ambiente.Avvia()
         Dim codice = Ambiente.Unico("MAT")
         Dim categoria = Ambiente.Unico("CMA")
@@ -395,7 +395,7 @@ Public Class MagazzinoTests
 
 
     <Fact>
-    Public Sub J21_VerniceELotto_IKitDelLottoEDellElencoESottoscorta()
+    Public Sub VerniceELotto_IKitDelLottoEDellElencoESottoscorta()
         Ambiente.Avvia()
         Dim prodotto = Ambiente.Unico("VER")
         Dim idFor = Fornitore(Ambiente.Unico("FOR"))
@@ -461,7 +461,7 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
-    Public Sub J22_InvioReport_DallElencoEAllAvvio_RecapitaIlCsvDelleVerniciSottoscorta()
+    Public Sub InvioReport_DallElencoEAllAvvio_RecapitaIlCsvDelleVerniciSottoscorta()
         Ambiente.Avvia()
         Dim prodotto = Ambiente.Unico("VER")
         Inserisci("INSERT INTO magazzino_tipo (Prodotto, Descrizione, PuntoRiordino) VALUES (@p0, 'Sottoscorta', 3)", prodotto)
@@ -519,7 +519,7 @@ Public Class MagazzinoTests
 
 
     <Fact>
-    Public Sub J23_GruppoNormative_ControlloRevisioniAggiornaNormativeEStampe()
+    Public Sub GruppoNormative_ControlloRevisioniAggiornaNormativeEStampe()
         Ambiente.Avvia()
         Dim descrizione = Ambiente.Unico("GNO")
         Dim g = Nuovo(Of frmTabGruppiNormative)(Function(m) m.btnGruppiNormative, "GNO")
@@ -566,7 +566,7 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
-    Public Sub J24_Normativa_GruppoMenuDeiControlliAttestatiECollaudatori()
+    Public Sub Normativa_GruppoMenuDeiControlliAttestatiECollaudatori()
         Ambiente.Avvia()
         Dim gruppo = Ambiente.Unico("GNO")
         Dim idGrp = Inserisci("INSERT INTO normative_gruppi (Descrizione, Revisione, Sigla) VALUES (@p0, 'A', 'S')", gruppo)
@@ -608,7 +608,7 @@ Public Class MagazzinoTests
     End Sub
 
 
-    ''' <summary>An acceptance (J7) whose current step is a standard done outside by the supplier,
+    ''' <summary>An acceptance whose current step is a standard done outside by the supplier,
     ''' with one control, and a next step; typed in with SQL. Returns the acceptance and step ids.</summary>
     Private Shared Function LavorazioneEsterna(idFor As Long) As Long()
         Dim idCli = Inserisci("INSERT INTO clienti (Ragione) VALUES (@p0)", Ambiente.Unico("CLI"))
@@ -624,7 +624,7 @@ Public Class MagazzinoTests
     End Function
 
     <Fact>
-    Public Sub J19_SpedizioneContoTerzi_DdtDellaLavorazioneEsternaEStampe()
+    Public Sub SpedizioneContoTerzi_DdtDellaLavorazioneEsternaEStampe()
         Ambiente.Avvia()
         Dim ragione = Ambiente.Unico("FOR")
         Dim idFor = Fornitore(ragione)
@@ -670,7 +670,7 @@ Public Class MagazzinoTests
     End Sub
 
     <Fact>
-    Public Sub J20_RicezioneContoTerzi_ChiudeLaFaseScriveIControlliEdElimina()
+    Public Sub RicezioneContoTerzi_ChiudeLaFaseScriveIControlliEdElimina()
         Ambiente.Avvia()
         Dim ragione = Ambiente.Unico("FOR")
         Dim idFor = Fornitore(ragione)

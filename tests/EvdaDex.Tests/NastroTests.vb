@@ -14,7 +14,7 @@ Public Class NastroTests
         Dim pulsanti = Ambiente.Esegui(Function() Ambiente.MDI.rcMDI.Pages.SelectMany(Function(p) p.Groups).SelectMany(Function(g) g.ItemLinks).ToList)
         Assert.True(pulsanti.Count > 70)
         For Each b In pulsanti
-            ' the update and the e-invoice window talk to hosts: their own issues test them
+            ' the update and the e-invoice window talk to hosts: other tests cover them
             If b.Name = "btnTeleaggiornamento" OrElse b.Name = "btnFatturaElettronica" Then Continue For
             Try
                 Ambiente.Esegui(Sub() b.PerformClick())

@@ -1,9 +1,9 @@
 Imports System.Reflection
 Imports System.Text
 
-''' <summary>Issue 5: each report routine, called as its caller calls it on rows the test typed in,
-''' shows them in the viewer tab (frmReportViewer) or in its PDF; Alt+F12 (J64) opens the designer
-''' on the document's layout; Gestione Stampe (J57) lists the layouts.</summary>
+''' <summary>Each report routine, called as its caller calls it on rows the test typed in,
+''' shows them in the viewer tab (frmReportViewer) or in its PDF; Alt+F12 opens the designer
+''' on the document's layout; Gestione Stampe lists the layouts.</summary>
 Public Class ReportTests
 
     Public Sub New()
@@ -90,7 +90,7 @@ Public Class ReportTests
                         End Sub)
         Assert.Contains("PN" & u & " | PEZZO " & u & " | " & nFat & " | 2099 | PZ | 2", Anteprima("Report Nota Credito"))
 
-        ' the invoice from its form's Stampa; Alt+F12 there opens the designer on its layout (J64)
+        ' the invoice from its form's Stampa; Alt+F12 there opens the designer on its layout
         Dim designer As String = Nothing
         Ambiente.EseguiConDialogo(Sub()
                                       Dim f As New frmClientiFatture With {.m_ID_Select = fat}

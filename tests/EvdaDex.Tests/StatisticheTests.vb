@@ -3,9 +3,9 @@ Imports System.Reflection
 Imports DevExpress.XtraGrid.Views.Grid
 
 ''' <summary>
-''' J39-J55: the Statistiche ribbon. Each statistic is opened from its button on documents of this
+''' The Statistiche ribbon. Each statistic is opened from its button on documents of this
 ''' class's own customer; the figures are checked by hand against those documents.
-''' The acceptance, process, DDT, invoice and offer forms are other issues' jobs, so the documents are
+''' The acceptance, process, DDT, invoice and offer forms are tested elsewhere, so the documents are
 ''' inserted by SQL (Documenti) with the columns those forms write; they are dated March 2025 (hardness
 ''' readings 2024).
 ''' </summary>
@@ -46,12 +46,12 @@ Public Class StatisticheTests
         Dim tpt = Ambiente.Inserisci("INSERT INTO tipo_parti (Descrizione) VALUES (@p0)", Ambiente.Unico("TPT "))
         d.Pn = Ambiente.Inserisci("INSERT INTO partnumber (Codice, Descrizione, Lead_Time, Id_Tpa, Id_Pro, Id_Clp, Materiale) VALUES (@p0, 'Flangia', 3, @p1, @p2, @p3, 'AL')", d.CodPn, tpt, prg, d.Clp)
         Dim grp As Long
-        Do ' not one of the paint groups J40 selects
+        Do ' not one of the paint groups frmStatiticaVernici selects
             grp = Ambiente.Inserisci("INSERT INTO normative_gruppi (Descrizione, Sigla) VALUES (@p0, 'GS')", Ambiente.Unico("GRUPPO "))
         Loop While {24, 25, 30, 98, 128}.Contains(grp)
         d.Fornitore = Ambiente.Inserisci("INSERT INTO fornitori (Ragione) VALUES (@p0)", d.DescFor)
         d.Nor = Ambiente.Inserisci("INSERT INTO normative (Codice, Descrizione, Revisione, Sigla, Id_Ngr, Lavorazione_Esterna, Id_For) VALUES (@p0, 'Anodizzazione', 'A', 'AN', @p1, 1, @p2)", d.CodNor, grp, d.Fornitore)
-        ' group 24 is one of the paint groups J40 selects
+        ' group 24 is one of the paint groups frmStatiticaVernici selects
         d.NorVernice = Ambiente.Inserisci("INSERT INTO normative (Codice, Descrizione, Id_Ngr) VALUES (@p0, 'Verniciatura', 24)", Ambiente.Unico("VER"))
         Dim spe = Ambiente.Inserisci("INSERT INTO causali_spedizioni (Descrizione) VALUES ('Reso lavorato')")
         ' ids 1-29 have payment codes of their own in the export: this one takes the area code
@@ -83,7 +83,7 @@ Public Class StatisticheTests
         Return d
     End Function
 
-    ''' <summary>J39 J40 J43 J44 J47 J49 J50 J52 J53: the read-only grids show rows computed from the
+    ''' <summary>The read-only grids show rows computed from the
     ''' documents; Filtri, Aggiorna, Stampa (PDF) and Esporta (.xls) of each form.</summary>
     <Fact>
     Public Sub StatisticheDiSolaLettura_MostranoIDocumenti_FiltranoAggiornanoStampanoEsportano()
@@ -91,7 +91,7 @@ Public Class StatisticheTests
         Dim acc1 = "2025/" & d.NumA1
         Dim stampe As New List(Of Tuple(Of String, DevExpress.XtraBars.BarItem, DevExpress.XtraBars.BarItem))
 
-        ' J39 acceptances: the filter editor keeps the PN's two acceptances
+        ' acceptances: the filter editor keeps the PN's two acceptances
         Dim fa = Apri(Of frmStatiticaAccettazioni)(Function() Ambiente.MDI.btnStatAccettazioni)
         Dim r = Riga(Vista(fa), "Accettazione", acc1)
         Assert.Equal({"10", d.CodPn, d.DescClp, "L"}, {r("Quantita").ToString, r("Partnumber"), r("ClientePricipale"), r("Stato")})
@@ -100,20 +100,20 @@ Public Class StatisticheTests
         Assert.Equal(3, Xls(Sub() fa.btnEsporta.PerformClick()).Trim.Split(ChrW(10)).Length)
         stampe.Add(Tuple.Create(acc1, CType(fa.btnStampa, DevExpress.XtraBars.BarItem), CType(Nothing, DevExpress.XtraBars.BarItem)))
 
-        ' J40 paint: A1 through its paint standard (group 24)
+        ' paint: A1 through its paint standard (group 24)
         Dim fv = Apri(Of frmStatiticaVernici)(Function() Ambiente.MDI.btnStatVernice)
         r = Riga(Vista(fv), "Accettazione", acc1)
         Assert.Equal({"Verniciatura", "10"}, {r("Normativa"), r("Quantita").ToString})
         stampe.Add(Tuple.Create(acc1, CType(fv.btnStampa, DevExpress.XtraBars.BarItem), CType(fv.btnEsporta, DevExpress.XtraBars.BarItem)))
 
-        ' J43 external work: A2's step sent to the supplier on B2 (6/3/2025)
+        ' external work: A2's step sent to the supplier on B2 (6/3/2025)
         Dim fe = Apri(Of frmStatiticaLavorazioniEsterne)(Function() Ambiente.MDI.btnStatLavorazioniEsterne)
         r = Riga(Vista(fe), "Fornitore", d.DescFor)
         Assert.Equal({"2025-" & d.NumA2, d.CodPn, "4", "Anodizzazione", "C"}, {r("Accettazione"), r("PN"), r("Quantita").ToString, r("Normativa"), r("Stato")})
         Assert.Equal(#3/6/2025#, CDate(r("DataSpedizione")))
         stampe.Add(Tuple.Create(d.DescFor, CType(fe.btnStampa, DevExpress.XtraBars.BarItem), CType(fe.btnEsporta, DevExpress.XtraBars.BarItem)))
 
-        ' J44 shipments: B1 only (B2 goes to a supplier); Importo 6 x 12.50; then the item detail
+        ' shipments: B1 only (B2 goes to a supplier); Importo 6 x 12.50; then the item detail
         Dim fs = Apri(Of frmStatiticaSpedizioni)(Function() Ambiente.MDI.btnStatSpedizioni)
         r = Riga(Vista(fs), "NumeroBolla", d.NumA1)
         Assert.Equal({75D, 3D}, {CDec(r("Importo")), CDec(r("Mese"))})
@@ -124,7 +124,7 @@ Public Class StatisticheTests
         Assert.Equal({6D, 12.5D, 75D}, {CDec(r("Quantita")), CDec(r("Prezzo")), CDec(r("Totale"))})
         stampe.Add(Tuple.Create(d.CodPn, CType(fs.btnStampa, DevExpress.XtraBars.BarItem), CType(fs.btnEsporta, DevExpress.XtraBars.BarItem)))
 
-        ' J47 lead time: DDT date - acceptance date - LT 3: A1 10/3 - 3/3 = 7 -> 4; A2 6/3 - 4/3 = 2 -> -1
+        ' lead time: DDT date - acceptance date - LT 3: A1 10/3 - 3/3 = 7 -> 4; A2 6/3 - 4/3 = 2 -> -1
         Dim fl = Apri(Of frmStatiticaLT)(Function() Ambiente.MDI.btnStatLT)
         For i = 1 To 2
             Assert.Equal(4, CInt(Riga(Vista(fl), "DDTNumero", d.NumA1)("RispettoLT")))
@@ -133,13 +133,13 @@ Public Class StatisticheTests
         Next
         stampe.Add(Tuple.Create(d.CodPn, CType(fl.btnStampa, DevExpress.XtraBars.BarItem), CType(fl.btnEsporta, DevExpress.XtraBars.BarItem)))
 
-        ' J49 late acceptances: A1 (started, in work) was due 5/3/2025: days from today; A2 is finished
+        ' late acceptances: A1 (started, in work) was due 5/3/2025: days from today; A2 is finished
         Dim fr = Apri(Of frmStatiticaRitardiAccettazioni)(Function() Ambiente.MDI.btnStatRitardiAccettazioni)
         Assert.Equal(DateDiff(DateInterval.Day, Today, #3/5/2025#), CLng(Riga(Vista(fr), "Accettazione", acc1)("GiorniRitardo")))
         Assert.Empty(Righe(Vista(fr), "Accettazione", "2025/" & d.NumA2))
         stampe.Add(Tuple.Create(acc1, CType(fr.btnStampa, DevExpress.XtraBars.BarItem), CType(fr.btnEsporta, DevExpress.XtraBars.BarItem)))
 
-        ' J50 hardness log: a second reading shows after Aggiorna
+        ' hardness log: a second reading shows after Aggiorna
         Dim fd = Apri(Of frmStatiticaTestDurometro)(Function() Ambiente.MDI.btnStatTestDurometro)
         r = Riga(Vista(fd), "Scala", d.Scala)
         Assert.Equal({62D, 60D}, {CDec(r("Media")), CDec(r("Lettura1"))})
@@ -151,14 +151,14 @@ Public Class StatisticheTests
         Assert.Equal(3, Righe(Vista(fd), "Scala", d.Scala).Count)
         stampe.Add(Tuple.Create(d.Scala, CType(fd.btnStampa, DevExpress.XtraBars.BarItem), CType(fd.btnEsporta, DevExpress.XtraBars.BarItem)))
 
-        ' J52 offers: two lines of the same code and price make one row, 2 x 10 + 3 x 10
+        ' offers: two lines of the same code and price make one row, 2 x 10 + 3 x 10
         Dim fo = Apri(Of frmStatiticaOfferte)(Function() Ambiente.MDI.btnStatOfferte)
         r = Riga(Vista(fo), "Cliente", d.Ragione)
         Assert.Equal({50D, 10D}, {CDec(r("Totale")), CDec(r("Prezzo"))})
         Assert.Equal(d.CodPn & "  Flangia", r("Partnumber"))
         stampe.Add(Tuple.Create(d.Ragione, CType(fo.btnStampa, DevExpress.XtraBars.BarItem), CType(fo.btnEsporta, DevExpress.XtraBars.BarItem)))
 
-        ' J53 part numbers: PN x customer x standard
+        ' part numbers: PN x customer x standard
         Dim fp = Apri(Of frmStatiticaPartnumber)(Function() Ambiente.MDI.btnStatPartnumber)
         r = Riga(Vista(fp), "CodicePN", d.CodPn)
         Assert.Equal({d.Ragione, d.CodNor, "No", "GS"}, {r("Cliente"), r("CodiceNormativa"), r("CertificatoConformita"), r("SiglaGruppo")})
@@ -168,14 +168,14 @@ Public Class StatisticheTests
             Assert.Contains(s.Item1, Pdf(Sub() s.Item2.PerformClick()))
             Dim tipi As New List(Of ClosedXML.Excel.XLDataType)
             If s.Item3 IsNot Nothing Then Assert.Contains(s.Item1, Xls(Sub() s.Item3.PerformClick(), tipi))
-            If s.Item3 Is fs.btnEsporta Then ' J44's workbook: Quantita/Totale as numbers, DataDDT as a date
+            If s.Item3 Is fs.btnEsporta Then ' the shipments' workbook: Quantita/Totale as numbers, DataDDT as a date
                 Assert.Contains(ClosedXML.Excel.XLDataType.Number, tipi)
                 Assert.Contains(ClosedXML.Excel.XLDataType.DateTime, tipi)
             End If
         Next
     End Sub
 
-    ''' <summary>J41: processes with price and total; a click on a zero price asks for it and writes
+    ''' <summary>Processes with price and total; a click on a zero price asks for it and writes
     ''' the acceptance's Listino; the Normativa filter keeps the acceptances that have that standard.</summary>
     <Fact>
     Public Sub Lavorazioni_PrezzoAZeroChiestoAlClic_FiltroPerNormativa()
@@ -209,7 +209,7 @@ Public Class StatisticheTests
         Assert.Contains("2025/" & d.NumA2, Pdf(Sub() f.btnStampa.PerformClick()))
     End Sub
 
-    ''' <summary>J45: Fatturato (invoice, credit note negated, debit note), Programma, Clienti
+    ''' <summary>Fatturato (invoice, credit note negated, debit note), Programma, Clienti
     ''' Principale and Controllo Prezzi (the customer's list price beside the invoiced one).</summary>
     <Fact>
     Public Sub Fatturazione_QuattroRiepiloghi()
@@ -232,7 +232,7 @@ Public Class StatisticheTests
         Assert.Contains(d.CodPn, Xls(Sub() f.btnEsporta.PerformClick()))
     End Sub
 
-    ''' <summary>J46: the period's quantities per customer (main customer filter), Ritardi/Anticipi,
+    ''' <summary>The period's quantities per customer (main customer filter), Ritardi/Anticipi,
     ''' print of the ticked or of all rows (repStatDelta), "Stampa e convalida" (statistica_convalida).</summary>
     <Fact>
     Public Sub Delta_QuantitaDelPeriodo_StampaEConvalida()
@@ -288,9 +288,9 @@ Public Class StatisticheTests
         Assert.Contains(d.Ragione, Xls(Sub() f.btnEsporta.PerformClick()))
     End Sub
 
-    ''' <summary>J48 and J54, filtered by year or dates and customer. J48 (frmStatiticaRitardiBelralio)
+    ''' <summary>Delays by week and Dettaglio Avanzamento, filtered by year or dates and customer. frmStatiticaRitardiBelralio
     ''' counts per week the lines by lateness: working days from acceptance to end minus LT, bands
-    ''' up to 0 / 1 / 2-3 / more. J54 lists the process steps of the period.</summary>
+    ''' up to 0 / 1 / 2-3 / more. frmStatisticaLavorazioni2021 lists the process steps of the period.</summary>
     <Fact>
     Public Sub RitardiPerSettimana_EDettaglioAvanzamento_PerAnnoDateECliente()
         Dim d = m_Doc.Value
@@ -321,7 +321,7 @@ Public Class StatisticheTests
         Assert.Equal(Enumerable.Range(10, aperte.Count), aperte.Keys)
         Assert.Contains("03/03/2025 - 09/03/2025", Pdf(Sub() f.btnStampa.PerformClick()))
 
-        ' J54: A1's two steps and A2's one in March 2025; A2's step not done yet (no date) shows in
+        ' Dettaglio Avanzamento: A1's two steps and A2's one in March 2025; A2's step not done yet (no date) shows in
         ' any period from its acceptance's year on
         Dim f2 = Apri(Of frmStatisticaLavorazioni2021)(Function() Ambiente.MDI.btnLavorazioni2021)
         Ambiente.Esegui(Sub()
@@ -364,7 +364,7 @@ Public Class StatisticheTests
         Assert.Equal({u & " B", CStr(b)}, Ambiente.Esegui(Function() {f.txtCliente.Text, CStr(f.txtCliente.Tag)}))
     End Sub
 
-    ''' <summary>J51: the scrap rows; a double click opens frmSegnalazioneAnomalia: Salva e Stampa writes
+    ''' <summary>The scrap rows; a double click opens frmSegnalazioneAnomalia: Salva e Stampa writes
     ''' the check's texts, its SEG-ANO number and prints; Riattiva gives the scrap back to the
     ''' acceptance; Elimina scarto zeroes it (the row leaves the list).</summary>
     <Fact>
@@ -411,7 +411,7 @@ Public Class StatisticheTests
         Assert.Empty(Righe(Vista(f), "id_sys", d.Lc))
     End Sub
 
-    ''' <summary>J55: invoices and notes of the period; Esporta Dati reads the code map
+    ''' <summary>Invoices and notes of the period; Esporta Dati reads the code map
     ''' (temp\GALLERIX_Export_Tabelle.xlsx, here given the customer's, payment's and VAT's codes as the
     ''' accountant keeps it in Excel) and fills a dated copy of temp\GALLERIX_Export_Fatture.xlsx.</summary>
     <Fact>

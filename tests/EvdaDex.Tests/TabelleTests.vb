@@ -3,7 +3,7 @@ Imports DevExpress.XtraBars
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>J32-J38, J56, J61-J63: the search lists (frmAnaRicercaDati), the table editors,
+''' <summary>The search lists (frmAnaRicercaDati), the table editors,
 ''' the lookup dialog (frmSceltaDati), user authorisations and the Opzioni jobs.</summary>
 Public Class TabelleTests
 
