@@ -50,7 +50,7 @@ Public Class clsFatturaPA
 
             ' This document total feeds ImportoTotaleDocumento and ImportoPagamento. For example,
             ' imponibile 100 + imposta 22 + spese_imposta 0 + Bolli 2 gives 124.00.
-            decTotaleFattura += CDec(CDec(oTableFattura.Rows(0).Item("imponibile")) + CDec(oTableFattura.Rows(0).Item("imposta")) + CDec(oTableFattura.Rows(0).Item("spese_imposta")) + CDec(oTableFattura.Rows(0).Item("Bolli")))
+            decTotaleFattura += CDec(oTableFattura.Rows(0).Item("imponibile")) + CDec(oTableFattura.Rows(0).Item("imposta")) + CDec(oTableFattura.Rows(0).Item("spese_imposta")) + CDec(oTableFattura.Rows(0).Item("Bolli"))
 
             ' The right outer join keeps invoice items that have no delivery-note row. Their
             ' RiferimentoMS, order and part references come back null and print as empty text.
@@ -81,7 +81,7 @@ Public Class clsFatturaPA
             ' credit note.
             If oTableFattura.Rows(0).Item("tipo").ToString.ToUpper = "D" Then bliNotaDebito = True
 
-            decTotaleFattura += CDec(CDec(oTableFattura.Rows(0).Item("imponibile")) + CDec(oTableFattura.Rows(0).Item("imposta")) + CDec(oTableFattura.Rows(0).Item("spese_incasso")) + CDec(oTableFattura.Rows(0).Item("spese_trasporto")) + CDec(oTableFattura.Rows(0).Item("spese_imposta")) + If(bliNotaDebito, CDec(oTableFattura.Rows(0).Item("Bolli")), -CDec(oTableFattura.Rows(0).Item("Bolli"))))
+            decTotaleFattura += CDec(oTableFattura.Rows(0).Item("imponibile")) + CDec(oTableFattura.Rows(0).Item("imposta")) + CDec(oTableFattura.Rows(0).Item("spese_incasso")) + CDec(oTableFattura.Rows(0).Item("spese_trasporto")) + CDec(oTableFattura.Rows(0).Item("spese_imposta")) + If(bliNotaDebito, CDec(oTableFattura.Rows(0).Item("Bolli")), -CDec(oTableFattura.Rows(0).Item("Bolli")))
 
             ' Every note line receives the note header's VAT code and rate. The column aliases
             ' (pn_qnt, pn_codice, pn_descrizione, the reference fields) match the invoice-item
