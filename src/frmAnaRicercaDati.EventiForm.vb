@@ -14,7 +14,7 @@ Partial Public Class frmAnaRicercaDati
     ''' Shares the form's KeyDown event with the Escape handler above, so both run on every key
     ''' press; each reacts only to its own key.
     ''' </summary>
-    Private Sub frmClientiFatture_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmAnaRicercaDati_KeyDownStampa(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Alt And e.KeyCode = Keys.F12 Then
             ' Prints the report for the focused grid row, identified by its id_sys column value.
             Call ReportStampaLavorazione(devGridView.GetRowCellValue(devGridView.FocusedRowHandle, "id_sys"), True, False)

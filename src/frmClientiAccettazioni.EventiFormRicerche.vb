@@ -18,7 +18,7 @@ Partial Public Class frmClientiAccettazioni
         End If
     End Sub
 
-    Private Sub frmGestioneAccettazioni_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmClientiAccettazioni_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The lookup is filled through a local variable, and the variable is written back to the
         ' field after the call.
         Dim oGrid As DevExpress.XtraEditors.LookUpEdit = cmbInfoRitardiLavorazione

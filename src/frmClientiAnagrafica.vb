@@ -12,7 +12,7 @@ Public Class frmClientiAnagrafica
 
     Private m_DefaultsSet As Boolean = False
 
-    Private Sub frmAnaClienti_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub frmClientiAnagrafica_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         If Not m_DefaultsSet Then
             cmbNazione.SelectedIndex = 0
             cmbDisattivo.SelectedIndex = 1

@@ -10,14 +10,14 @@ Public Class frmClientiNoteCreditoAddRow
     End Sub
     Public m_row_text As String = String.Empty
 
-    Private Sub frmLavorazione_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmClientiNoteCreditoAddRow_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Works from any control because KeyPreview is on; closing this way returns Cancel.
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub frmLavorazione_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmClientiNoteCreditoAddRow_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     End Sub
     Private Sub btnAggiungiRiga_Click(sender As Object, e As EventArgs) Handles btnAggiungiRiga.Click
         ' Setting DialogResult closes the modal dialog; empty text keeps it open, but

@@ -40,7 +40,7 @@ Public Class frmClientiOfferte
         End If
     End Sub
 
-    Private Sub frmAnaGestioneOfferteClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmClientiOfferte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_ID_Select > 0 Then
             ' The id passed in is used once: it loads the offer and is then reset to 0.
             txtId_sys.Text = m_ID_Select
@@ -885,7 +885,7 @@ ErroreSalva:
 
     End Sub
 
-    Private Sub frmAnaGestioneOfferteClienti_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmClientiOfferte_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Closing is cancelled while a saved offer has no part number rows. The user must add one
         ' or deactivate the offer.

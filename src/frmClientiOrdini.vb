@@ -25,7 +25,7 @@ Public Class frmClientiOrdini
         End If
     End Sub
 
-    Private Sub frmAnaGestioneOrdiniClienti_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmClientiOrdini_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         '***Controllo se ci sono Dettagli prima di salvare
         If devGridPartNumberClientiView.RowCount < 1 And txtId_sys.Text <> String.Empty Then
             MsgBox("Attenzione, lista partnumber vuota. Associare almeno un partnumber oppure eliminare l'ordine corrente.", vbExclamation)
@@ -43,7 +43,7 @@ Public Class frmClientiOrdini
         End If
     End Sub
 
-    Private Sub frmAnaGestioneOrdiniClienti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmClientiOrdini_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '***Selezione da griglia
         If m_ID_Select > 0 Then

@@ -29,7 +29,7 @@ Public Class frmClientiSpedizioni
     ''' </summary>
     Public bolBollaFatturata As Boolean
 
-    Private Sub frmAnaGestioneSpedizioniClienti_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmClientiSpedizioni_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Works because KeyPreview is True, so the form sees keys before the focused control.
         ' Enter moves to the next field as TAB would.
         If e.KeyCode = Windows.Forms.Keys.Enter Then
@@ -51,7 +51,7 @@ Public Class frmClientiSpedizioni
 
     End Sub
 
-    Private Sub frmAnaGestioneSpedizioniClienti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmClientiSpedizioni_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If m_ID_Select > 0 Then
             txtId_sys.Text = m_ID_Select
             Compila()
@@ -857,7 +857,7 @@ ErroreCompila:
         End If
     End Sub
 
-    Private Sub frmAnaGestioneOrdiniClienti_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmClientiSpedizioni_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         '-----------------------------------------------------------------------
         ' SE E' UN NUOVO ORDINE ED E' VUOTA ELIMINALO DALL ELENCO

@@ -18,7 +18,7 @@ Public Class frmExportFatture
 
 #Region " LOAD "
 
-    Private Sub frmStatisticaDelta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmExportFatture_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         'Setto le date.
         txtDataDal.Text = "01/01/" & Today.Year
@@ -28,7 +28,7 @@ Public Class frmExportFatture
 
     End Sub
 
-    Private Sub frmStatisticaDelta_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub frmExportFatture_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MyBase.KeyPress
         ' With KeyPreview on, Enter moves focus like Tab anywhere on the form.
         If Asc(e.KeyChar) = Keys.Enter Then
             SendKeys.Send("{TAB}")

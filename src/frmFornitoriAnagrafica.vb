@@ -7,7 +7,7 @@ Public Class frmFornitoriAnagrafica
     ''' Runs on every activation, including returning from a dialog. The combo is set before Compila
     ''' so that a loaded Nazione replaces the default.
     ''' </summary>
-    Private Sub frmAnaFornitori_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub frmFornitoriAnagrafica_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         If cmbNazione.Text = String.Empty Then cmbNazione.SelectedIndex = 0
 
         If m_ID_Select > 0 Then

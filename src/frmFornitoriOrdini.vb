@@ -336,7 +336,7 @@ ErrSalva:
         End If
     End Sub
 
-    Private Sub frmAnaGestioneOrdiniClienti_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmFornitoriOrdini_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' This blocks closing while a saved order has an empty material list.
         If devGridMaterialiView.RowCount < 1 And txtId_sys.Text <> String.Empty Then
             MsgBox("Attenzione, lista materiali vuota. Associare almeno un materiale oppure eliminare l'ordine corrente", MsgBoxStyle.Exclamation)

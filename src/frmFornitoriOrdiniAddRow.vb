@@ -22,14 +22,14 @@ Public Class frmFornitoriOrdiniAddRow
     ''' <summary>
     ''' Escape works from any control because KeyPreview is on.
     ''' </summary>
-    Private Sub frmLavorazione_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmFornitoriOrdiniAddRow_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
 
     End Sub
 
-    Private Sub frmLavorazione_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmFornitoriOrdiniAddRow_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
     End Sub
 

@@ -19,7 +19,7 @@ Public Class frmFornitoriRicezioni
     ''' <summary>
     ''' Alt+F12 prints, Esc closes and F2 saves.
     ''' </summary>
-    Private Sub frmFornitoriRicezione_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmFornitoriRicezioni_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Controllo se è stato premuto ALT + F12 per effettuare una stampa
         If e.Alt = True And e.KeyCode = Keys.F12 Then
             Call ReportStampaLavorazione(Val(txtId_sys.Text), True, False)
@@ -34,7 +34,7 @@ Public Class frmFornitoriRicezioni
     ''' A caller sets m_ID_Select before showing the form to open an existing reception. Both paths
     ''' clear the form first so the grid table exists.
     ''' </summary>
-    Private Sub frmFornitoriRicezione_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmFornitoriRicezioni_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Controllo se è stato aperto un DDT particolare
         ' altrimenti apro un form pulito
         If m_ID_Select > 0 Then

@@ -16,7 +16,7 @@ Partial Public Class frmMDI
         End If
     End Sub
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMDI_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Screen bounds include the taskbar area, so the window covers the whole primary screen.
         Me.Top = 0
         Me.Left = 0

@@ -42,12 +42,12 @@ Public Class frmSceltaDati
     ''' KeyPreview is on, so the form sees Escape before the grid does. Closing a modal dialog this
     ''' way leaves DialogResult as Cancel.
     ''' </summary>
-    Private Sub frmRicercaDati_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmSceltaDati_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
 
 
-    Private Sub frmRicercaDati_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSceltaDati_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The height has to be set before Top is computed below, because Top depends on Me.Height.
         If m_TipoRicerca = "DDT_FAT" Then
             Me.Height = 450

@@ -15,13 +15,13 @@ Public Class frmSdiStato
     Public m_TimerClose As Boolean = False
     Public m_Stato As String
 
-    Private Sub frmMsgBox_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmSdiStato_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
         ' F10 shows the reopen button whatever the invoice state is.
         If e.KeyCode = Keys.F10 Then btnSDI.Visible = True
     End Sub
 
-    Private Sub frmMsgBox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSdiStato_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If m_Title <> String.Empty Then
             lblTitle.Text = m_Title
         End If

@@ -13,7 +13,7 @@ Public Class frmStatisticaLavorazioni2021
 
 #Region "Controlli Form"
 
-    Private Sub frmStatisticaDelta_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStatisticaLavorazioni2021_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The range defaults to the whole current year in day/month/year text, and the grid loads
         ' immediately.
         txtDataDal.Text = "01/01/" & Today.Year
@@ -21,7 +21,7 @@ Public Class frmStatisticaLavorazioni2021
         btnFiltra_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub frmStatisticaDelta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frmStatisticaLavorazioni2021_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves to the next field like Tab. KeyPreview makes the form receive the key first.
         If e.KeyChar = Chr(Keys.Enter) Then
             System.Windows.Forms.SendKeys.Send("{TAB}")

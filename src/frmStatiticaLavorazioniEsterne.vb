@@ -13,7 +13,7 @@ Imports DevExpress.XtraGrid
 
 Public Class frmStatiticaLavorazioniEsterne
 
-    Private Sub frmStatiticaLavorazioni_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStatiticaLavorazioniEsterne_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         CompilaGrid()
     End Sub
 

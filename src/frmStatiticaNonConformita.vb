@@ -1,6 +1,6 @@
 Public Class frmStatiticaNonConformita
 
-    Private Sub frmStatiticaAccettazioni_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmStatiticaNonConformita_Load(sender As Object, e As EventArgs) Handles Me.Load
         CompilaGrid()
     End Sub
 

@@ -6,7 +6,7 @@ Imports DevExpress.Utils
 Public Class frmStatiticaRitardiBelralio
     Dim dtGrid As New DataTable
 
-    Private Sub frmStatiticaRitardiMS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmStatiticaRitardiBelralio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.txtAnno.Text = Today.Year
         Me.cmbTipoReport.SelectedIndex = 0
         Me.cmbTipoRepilogo.SelectedIndex = 0

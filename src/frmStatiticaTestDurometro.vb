@@ -7,7 +7,7 @@ Public Class frmStatiticaTestDurometro
     ' *************************************
     ' *** L O A D   D E L   F O R M 
     ' *************************************
-    Private Sub frmStatiticaAccettazioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStatiticaTestDurometro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CompilaGrid()
 
     End Sub

@@ -15,7 +15,7 @@ Public Class frmTabDati
     ''' </summary>
     Public m_Tipo_Dati As String = String.Empty
 
-    Private Sub frmTabClienti_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTabDati_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Zero or less means a new entry: txtId_sys stays empty, so Salva takes the insert path.
         If m_ID_Select > 0 Then

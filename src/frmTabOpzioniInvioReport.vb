@@ -9,7 +9,7 @@ Public Class frmTabOpzioniInvioReport
 
     Public m_ID_Select As Long = 0
 
-    Private Sub frmTabVettori_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTabOpzioniInvioReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.txtEmail.Text = String.Empty
         Me.cmbInvio.SelectedIndex = -1

@@ -1,7 +1,7 @@
 Public Class frmTabUtenti
     Public m_ID_Select As Long = 0
 
-    Private Sub frmTabVettori_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTabUtenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         cmbProfilo.SelectedIndex = 0  'm_if non faccio questo se voglio creare un  nuovo  utente trovo se e gia selezonoato amministratore e non posso modificarlo

@@ -30,7 +30,7 @@ Public Class frmTestReportDati
     ''' the form is activated. The acceptance is loaded first, so when both ids are set, the report's own
     ''' values win.
     ''' </summary>
-    Private Sub frmAnaFornitori_Activated(ByVal sender As Object, _
+    Private Sub frmTestReportDati_Activated(ByVal sender As Object, _
                         ByVal e As EventArgs) Handles MyBase.Activated
 
         If Not m_ID_Tipo = String.Empty Then

@@ -18,7 +18,7 @@ Public Class frmWebFileDownloader
         End If
     End Sub
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWebFileDownloader_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strUpdLink As String = String.Empty
 
         ' azzero le label
