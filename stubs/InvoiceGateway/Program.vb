@@ -1,5 +1,5 @@
 ' Stand-in for the e-invoice web service that frmReportFatturePA calls (https://www.invoice-gateway.example/api/*,
-' POST JSON, see shared hosts.md §1): a small HTTP server on 127.0.0.1 that keeps its invoices in a folder.
+' POST JSON): a small HTTP server on 127.0.0.1 that keeps its invoices in a folder.
 '   InvoiceGateway.exe [porta] [cartella]        (default 8755 and .\dati)
 '   /api/getLicense              always refuses: it is a licence server.
 '   /api/SendInvoice {Xml}       stores a well-formed FatturaElettronica as inviate\<uuid>.xml, state "MT"; answers the uuid.

@@ -336,7 +336,7 @@ Public Class TabelleTests
         Assert.Equal(comune & "|PR|43100|" & idIva & "|" & iva, Ambiente.Esegui(Function() String.Join("|", cliente.txtCitta.Text, cliente.txtProvincia.Text, cliente.txtCap.Text, cliente.txtIvaCodice.Tag, cliente.txtIvaDescrizione.Text)))
         Ambiente.Esegui(Sub() cliente.Close())
 
-        ' every code of §B: the query runs on this schema and the dialog opens
+        ' every frmSceltaDati code: the query runs on this schema and the dialog opens
         Dim errori As New List(Of String)
         For Each codice In {"CLI", "FOR", "COM", "IVA", "TPA", "DFA", "CPN", "CLP", "UDM", "TPT", "PRG", "GNO", "CNO", "NOR", "INO", "COL", "ACC", "ACC2",
                             "PNU", "PNO", "PNL", "PAR_LIS", "RFO", "COF", "DOF", "SPE", "VET", "MAG", "DDT_FAT", "PAR_FAT", "PAR_SPE", "PAR_RIC", "CMA", "MAT", "CCA_MAG", "CSC_MAG", "SDE"}
