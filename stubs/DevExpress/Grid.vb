@@ -694,10 +694,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>Drops the pending new row started by AddNewRow, uncommitted.</summary>
         Public Sub CancelUpdateCurrentRow()
             If Dgv IsNot Nothing AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit()
-            If _newRow Is Nothing Then Return
-            _newRow = Nothing
-            _rowModified = False
-            SyncRows()
+            DeleteRow(GridControl.NewItemRowHandle)
         End Sub
 
         Public Sub DeleteRow(rowHandle As Integer)
