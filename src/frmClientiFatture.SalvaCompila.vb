@@ -11,8 +11,6 @@ Imports DevExpress.XtraGrid
 Partial Public Class frmClientiFatture
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private m_boolErroreLegami As Boolean = False
-
     Private Sub Salva()
         Dim cn As New clsSqlDB
         Dim db As New clsSqlDB
@@ -132,8 +130,7 @@ Partial Public Class frmClientiFatture
             cn = Nothing
 
             ' The header id must be set first, because every line stores it as id_fat.
-            SalvaLegami()
-            If m_boolErroreLegami Then
+            If SalvaLegami() = False Then
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
@@ -256,13 +253,11 @@ Partial Public Class frmClientiFatture
         Return boolRitornoOK
 
     End Function
-    Private Sub SalvaLegami()
+    Private Function SalvaLegami() As Boolean
 
         Dim i As Integer = 0
         Dim db As New clsSqlDB
         Dim strIdSysFatturaItem As String = String.Empty
-
-        m_boolErroreLegami = False
 
         On Error Resume Next
 
@@ -307,8 +302,7 @@ Partial Public Class frmClientiFatture
             ' their delivery notes stay linked.
             If db.sqlErrorNumber <> 0 Then
                 MsgBox(db.sqlErrorDescription, MsgBoxStyle.Critical)
-                m_boolErroreLegami = True
-                Exit Sub
+                Return False
             End If
 
             'Aggiorno la fattura della bolla
@@ -316,8 +310,8 @@ Partial Public Class frmClientiFatture
 
         Next
 
-
-    End Sub
+        Return True
+    End Function
 
     Public Sub Compila()
 

@@ -11,7 +11,6 @@ Imports System.Drawing
 ''' </summary>
 Public Class frmFornitoriSpedizioni
     Public m_ID_Select As Long = 0
-    Private m_LegamiSalvati As Boolean = False
 
     Private Sub frmFornitoriSpedizioni_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter moves to the next field like Tab. KeyPreview lets the form see the key before the
@@ -243,8 +242,7 @@ Public Class frmFornitoriSpedizioni
         SQLquery = Nothing
 
         'Salvo il legame tra la spedizione e accettazione tramite bolle_item
-        Call SalvaLegami()
-        If Not m_LegamiSalvati Then Exit Sub
+        If SalvaLegami() = False Then Exit Sub
 
         ' Printing is offered only after both the header and the rows are written, so the report
         ' reads the saved rows.
@@ -259,12 +257,10 @@ Public Class frmFornitoriSpedizioni
     ''' Writes one bolle_item per grid row. A row with no id_sys is inserted only if its quantity to
     ''' ship is above zero. A row that already has an id is always updated, even at zero.
     ''' </summary>
-    Private Sub SalvaLegami()
+    Private Function SalvaLegami() As Boolean
         Dim xRow As Integer = 0
         Dim dRecord As New clsSqlDB
         Dim storeID As String = String.Empty
-
-        m_LegamiSalvati = False
 
         On Error Resume Next
 
@@ -310,12 +306,12 @@ Public Class frmFornitoriSpedizioni
             ' Stops at the first failing row; rows already written stay in the database.
             If dRecord.sqlErrorNumber <> 0 Then
                 MsgBox(dRecord.sqlErrorDescription, vbCritical)
-                Exit Sub
+                Return False
             End If
         Next
 
-        m_LegamiSalvati = True
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Loads the header by the id in txtId_sys, then the rows. PulisciForm clears txtId_sys and
