@@ -37,9 +37,7 @@ Partial Public Class frmClientiFatture
 
     Private Sub txtData_Validated(sender As Object, e As EventArgs) Handles txtData.Validated
         'assegno l'anno della fattura
-        If txtData.DateTime <> Date.MinValue Then
-            txtAnno.Text = txtData.DateTime.Year
-        End If
+        If IsDate(txtData.Text) Then txtAnno.Text = Year(txtData.Text)
     End Sub
 
     Private Sub txtCodiceDestinatario_Validating(sender As Object, e As CancelEventArgs) Handles txtCodiceDestinatario.Validating

@@ -1317,7 +1317,7 @@ ControllaNote:
     Private Sub txtData_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtData.Validated
         ' The year follows the document date and drives the numbering sequence used at the first
         ' save.
-        If txtData.DateTime <> Date.MinValue Then txtAnno.Text = txtData.DateTime.Year
+        If IsDate(txtData.Text) Then txtAnno.Text = Year(txtData.Text)
     End Sub
 
     '-----------------------------------------------------
