@@ -495,13 +495,11 @@ ErroreSalva:
 
         ' Any answer other than No goes ahead.
         If MsgBox("Attenzione, eliminare il record selezionato con il codice=" & txtCodice.Text & "?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) <> MsgBoxResult.No Then
-            ' The offer is deactivated, not deleted. The form is then cleared for a new offer.
+            ' The offer is deactivated, not deleted. Its id is dropped, so clearing through
+            ' btnNuovo_ItemClick passes the empty-list check and only asks its own confirmation.
             recordDeactivate(connDB, "Offerte", "id_sys", txtId_sys.Text, False)
-            PulisciForm()
-            Me.Text = "Offerta Cliente"
-            txtAnno.Text = Today.Year
-            txtData.Text = Today
-            txtCliente.Focus()
+            txtId_sys.Text = String.Empty
+            btnNuovo_ItemClick(Nothing, Nothing)
         End If
     End Sub
 
