@@ -120,22 +120,22 @@ Public Class frmTabCollaudatori
         Me.Cursor = Cursors.WaitCursor
 
         Try
-            cn.ConnectionString = m_ConnectionString
-            cn.Open()
+        cn.ConnectionString = m_ConnectionString
+        cn.Open()
 
-            strSQL = " SELECT autorizzazioni_collaudatori.id_sys, autorizzazioni_collaudatori.id_nor, normative.Codice, normative.Descrizione FROM autorizzazioni_collaudatori, normative " & _
-                        " WHERE autorizzazioni_collaudatori.id_nor=normative.id_sys AND autorizzazioni_collaudatori.id_usr=" & Val(txtId_sys.Text) & _
-                        " ORDER BY  normative.Codice"
+        strSQL = " SELECT autorizzazioni_collaudatori.id_sys, autorizzazioni_collaudatori.id_nor, normative.Codice, normative.Descrizione FROM autorizzazioni_collaudatori, normative " & _
+                    " WHERE autorizzazioni_collaudatori.id_nor=normative.id_sys AND autorizzazioni_collaudatori.id_usr=" & Val(txtId_sys.Text) & _
+                    " ORDER BY  normative.Codice"
 
-            da = New MySqlDataAdapter(strSQL, cn)
-            da.Fill(ds, "Table")
+        da = New MySqlDataAdapter(strSQL, cn)
+        da.Fill(ds, "Table")
 
-            Me.devGrid.DataSource = ds.Tables("Table")
-            Me.devGridView.Columns("id_sys").Visible = False
-            Me.devGridView.Columns("id_nor").Visible = False
+        Me.devGrid.DataSource = ds.Tables("Table")
+        Me.devGridView.Columns("id_sys").Visible = False
+        Me.devGridView.Columns("id_nor").Visible = False
 
-            Me.devGridView.Columns("Codice").Width = 120
-            Me.devGridView.Columns("Codice").OptionsColumn.FixedWidth = True
+        Me.devGridView.Columns("Codice").Width = 120
+        Me.devGridView.Columns("Codice").OptionsColumn.FixedWidth = True
         Finally
             da.Dispose()
             ds.Dispose()

@@ -31,14 +31,14 @@ Public Class frmVisualizzaControlli
         Cursor = Cursors.WaitCursor
         'Lancia la query al server.
         Try
-            conn_Norm.ConnectionString = m_ConnectionString
-            conn_Norm.Open()
-            ' The two empty columns N and controllo are placeholders filled in the loop below; rows
-            ' come in posizione order.
-            query_Norm = "SELECT '' AS N, '' AS controllo, controlli_normativa.codice, controlli_normativa.descrizione " & " FROM normative_controlli, controlli_normativa " & " WHERE normative_controlli.id_con=controlli_normativa.id_sys AND id_nor=@id_nor ORDER BY normative_controlli.posizione"
-            da_Norm = New MySqlDataAdapter(query_Norm, conn_Norm)
-            da_Norm.SelectCommand.Parameters.AddWithValue("@id_nor", m_Id_nor)
-            da_Norm.Fill(dset_Norm, "Table")
+        conn_Norm.ConnectionString = m_ConnectionString
+        conn_Norm.Open()
+        ' The two empty columns N and controllo are placeholders filled in the loop below; rows
+        ' come in posizione order.
+        query_Norm = "SELECT '' AS N, '' AS controllo, controlli_normativa.codice, controlli_normativa.descrizione " & " FROM normative_controlli, controlli_normativa " & " WHERE normative_controlli.id_con=controlli_normativa.id_sys AND id_nor=@id_nor ORDER BY normative_controlli.posizione"
+        da_Norm = New MySqlDataAdapter(query_Norm, conn_Norm)
+        da_Norm.SelectCommand.Parameters.AddWithValue("@id_nor", m_Id_nor)
+        da_Norm.Fill(dset_Norm, "Table")
         Catch
             conn_Norm.Dispose()
             Cursor = Cursors.Default
