@@ -254,8 +254,12 @@ Public Class frmStatisticaDelta
 
     End Sub
     Private Sub btnFiltra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFiltra.Click
-        ' CDate throws if either box is empty or not a valid date. Both boxes are parsed with the
-        ' current culture, the same culture Load uses to write them.
+        ' Both boxes must hold a date. They are parsed with the current culture, the same culture
+        ' Load uses to write them.
+        If Not IsDate(txtDataDal.Text) Or Not IsDate(txtDataAl.Text) Then
+            MsgBox("Attenzione, controllare le date Dal e Al.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         mData1 = CDate(txtDataDal.Text)
         mData2 = CDate(txtDataAl.Text)
         ' Tag holds the main customer id set by the search button, and is Nothing until a customer
@@ -459,7 +463,7 @@ Public Class frmStatisticaDelta
     Private Sub txtDataDal_Validated(sender As Object, e As EventArgs) Handles txtDataDal.Validated
         ' Every validated start date resets the end date to seven days later, overwriting an end
         ' date typed earlier. This does not reload the grid by itself.
-        Me.txtDataAl.Text = DateAdd("d", 7, txtDataDal.Text)
+        If IsDate(txtDataDal.Text) Then Me.txtDataAl.Text = DateAdd("d", 7, txtDataDal.Text)
     End Sub
 
     Private Sub btnClientePrincipaleRicerca_Click(sender As Object, e As EventArgs) Handles btnClientePrincipaleRicerca.Click

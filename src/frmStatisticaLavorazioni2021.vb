@@ -14,10 +14,10 @@ Public Class frmStatisticaLavorazioni2021
 #Region "Controlli Form"
 
     Private Sub frmStatisticaLavorazioni2021_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The range defaults to the whole current year in day/month/year text, and the grid loads
-        ' immediately.
-        txtDataDal.Text = "01/01/" & Today.Year
-        txtDataAl.Text = "31/12/" & Today.Year
+        ' The range defaults to the whole current year, written in the current culture, and the
+        ' grid loads immediately.
+        txtDataDal.Text = DateSerial(Today.Year, 1, 1)
+        txtDataAl.Text = DateSerial(Today.Year, 12, 31)
         btnFiltra_Click(Nothing, Nothing)
     End Sub
 
@@ -36,6 +36,10 @@ Public Class frmStatisticaLavorazioni2021
     Private Sub getDataTableGrid()
         Dim sSQL As String = String.Empty
         Dim dtTable As New DataTable
+        If Not IsDate(txtDataDal.Text) Or Not IsDate(txtDataAl.Text) Then
+            MsgBox("Attenzione, controllare le date Dal e Al.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
 
         ' Date and time are joined into one string, so data_avamzamento reaches the grid as text.
@@ -47,8 +51,8 @@ Public Class frmStatisticaLavorazioni2021
             sSQL &= " AND accettazioni.id_cli ='" & mClientePrincipale.Replace("\", "\\").Replace("'", "''") & "'"
         End If
         ' A step matches if its date falls in the range, inclusive at both ends. Dates are sent as
-        ' yyyy-MM-dd. CDate reads the text using the current culture and throws
-        ' InvalidCastException if a field is empty or not a date.
+        ' yyyy-MM-dd. CDate reads the text using the current culture; both fields were checked
+        ' above to be dates.
         sSQL &= " AND ((lavorazioni.data >= '" & CDate(txtDataDal.Text).ToString("yyyy-MM-dd") & "' AND lavorazioni.data <= '" & CDate(txtDataAl.Text).ToString("yyyy-MM-dd") & "')"
         ' Steps with no date are kept only if their acceptance year is at least the start year.
         ' For example, Dal 01/01/2024 keeps undated steps of acceptances from 2024 onward,

@@ -286,6 +286,14 @@ Public Class StatisticheTests
                                               ultimo, Ambiente.Esegui(Function() m_Login_Name))))
         Assert.Contains(d.Ragione, stampa(Sub() f.btnStampaAll.PerformClick(), Nothing))
         Assert.Contains(d.Ragione, Xls(Sub() f.btnEsporta.PerformClick()))
+        ' a start date cleared and left is refused by Filtra with a message
+        Ambiente.Esegui(Sub()
+                            f.ActiveControl = f.txtDataDal
+                            f.txtDataDal.Text = ""
+                            f.ActiveControl = f.txtDataAl
+                            f.btnFiltra.PerformClick()
+                        End Sub)
+        Assert.Contains("controllare le date", Ambiente.UltimiMessaggi())
     End Sub
 
     ''' <summary>Delays by week and Dettaglio Avanzamento, filtered by year or dates and customer. frmStatiticaRitardiBelralio
@@ -339,6 +347,14 @@ Public Class StatisticheTests
                             f2.btnAggiorna.PerformClick()
                         End Sub)
         Assert.Equal("2025/" & d.NumA2, Riga(Vista(f2), "data_avamzamento", DBNull.Value)("NumAccettazione"))
+        Assert.Equal(1, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
+        ' a cleared start date is refused with a message, and the rows stay
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            f2.txtDataDal.Text = ""
+                            f2.btnAggiorna.PerformClick()
+                        End Sub)
+        Assert.Contains("controllare le date", Ambiente.UltimiMessaggi())
         Assert.Equal(1, Ambiente.Esegui(Function() Vista(f2).DataRowCount))
     End Sub
 
