@@ -813,7 +813,7 @@ Module mdlDatabase
         Dim readSQL As MySqlDataReader = cmdSQL.ExecuteReader
 
         'Se il record esiste
-        If readSQL.Read = True Then
+        If readSQL.RecordsAffected > 0 Then
 
             'Chiudo la connessione e gli oggetti
             connSQL.Close()

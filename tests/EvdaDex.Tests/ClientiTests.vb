@@ -207,6 +207,9 @@ Public Class ClientiTests
                         End Sub)
         Ambiente.EseguiConDialogo(Sub() f.barPartnumberAggiorna.PerformClick(), Scegli("Descrizione", dicitura))
         Assert.Equal(dicitura, Ambiente.Valore("SELECT rif_cliente FROM offerte_partnumber WHERE id_off=@p0 AND Prezzo=8.5", idOff))
+        ' setRecord, that wrote it, tells that the row was updated
+        Dim idRiga = CStr(Ambiente.Valore("SELECT id_sys FROM offerte_partnumber WHERE id_off=@p0 AND Prezzo=8.5", idOff))
+        Assert.True(Ambiente.Esegui(Function() setRecord("Offerte_Partnumber", "id_sys", idRiga, "rif_cliente", dicitura)))
 
         ' Salva: the ticked line (AggiornaListino) writes the customer's price list; then Stampa
         Ambiente.Risposta = DialogResult.No
