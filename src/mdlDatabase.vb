@@ -3004,11 +3004,11 @@ Module mdlDatabase
         If dlgRisposta = Windows.Forms.DialogResult.OK Then
             drSelection = frmScelta.m_DataRowSelect
             txtID.Text = drSelection("id_sys")
-            txtDecs.Text = drSelection("listino")
+            If Not txtDecs Is Nothing Then txtDecs.Text = drSelection("listino")
 
         Else
             txtID.Text = String.Empty
-            txtDecs.Text = String.Empty
+            If Not txtDecs Is Nothing Then txtDecs.Text = String.Empty
 
         End If
 
@@ -3038,11 +3038,11 @@ Module mdlDatabase
         If dlgRisposta = Windows.Forms.DialogResult.OK Then
             drSelection = frmScelta.m_DataRowSelect
             txtID.Text = drSelection("id_sys")
-            txtDecs.Text = drSelection("listino")
+            If Not txtDecs Is Nothing Then txtDecs.Text = drSelection("listino")
 
         Else
             txtID.Text = String.Empty
-            txtDecs.Text = String.Empty
+            If Not txtDecs Is Nothing Then txtDecs.Text = String.Empty
 
         End If
 
