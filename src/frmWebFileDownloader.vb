@@ -1,6 +1,6 @@
 Public Class frmWebFileDownloader
 
-    Dim m_URL As String = "http://updates.example/update/EvdaDex.exe"
+    Dim m_URL As String = "https://updates.example/update/EvdaDex.exe"
 
     Dim m_ApplicationName As String = "EvdaDex.exe"
     Public m_AutoDownload As Boolean = False
