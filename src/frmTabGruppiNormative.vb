@@ -461,6 +461,7 @@ Public Class frmTabGruppiNormative
         Dim cmd2 As MySqlCommand = New MySqlCommand
         Dim cmd2Rd As MySqlDataReader
         Dim normativa As String
+        Dim bolErrore As Boolean = False
 
         If txtId_sys.Text = vbNullString Then
             MsgBox("Attenzione, selezionare un gruppo valido.", vbExclamation)
@@ -491,11 +492,11 @@ Public Class frmTabGruppiNormative
             sqlCon.sqlTable = "Normative"
             sqlCon.sqlSetField("Sigla", txtSigla.Text, clsSqlDB.sqlTipoDati.Testo)
             sqlCon.sqlSetWhere("id_sys", normativa, clsSqlDB.sqlTipoDati.Numerico)
-            sqlCon.sqlUpdate()
+            If Not sqlCon.sqlUpdate() Then bolErrore = True
             sqlCon = Nothing
 
             ' Tabella Normative_controlli
-            recordDelete(conn, "Normative_Controlli", "id_nor", normativa, False)
+            If Not recordDelete(conn, "Normative_Controlli", "id_nor", normativa, False) Then bolErrore = True
 
             For i As Integer = 0 To devGridListaControlliView.RowCount - 1
                 sqlCon = New clsSqlDB
@@ -505,7 +506,7 @@ Public Class frmTabGruppiNormative
                 sqlCon.sqlSetField("id_nor", normativa, clsSqlDB.sqlTipoDati.Numerico)
                 sqlCon.sqlSetField("id_con", devGridListaControlliView.GetDataRow(i).Item("id_sys").ToString, clsSqlDB.sqlTipoDati.Testo)
                 sqlCon.sqlSetField("posizione", i, clsSqlDB.sqlTipoDati.Numerico)
-                sqlCon.sqlInsert()
+                If Not sqlCon.sqlInsert() Then bolErrore = True
                 sqlCon = Nothing
             Next
         End While
@@ -515,9 +516,12 @@ Public Class frmTabGruppiNormative
         conn.Close()
         conn.Dispose()
 
-        ' This message is reached even when statements above failed, because On Error Resume Next
-        ' skips them.
-        MsgBox("Attenzione, controlli normative aggiornate correttamente.", vbExclamation)
+        ' A failed update, delete or insert has shown its own error and is reported here too.
+        If bolErrore Then
+            MsgBox("Attenzione, aggiornamento dei controlli normative non riuscito.", vbCritical)
+        Else
+            MsgBox("Attenzione, controlli normative aggiornate correttamente.", vbExclamation)
+        End If
     End Sub
 
     ''' <summary>
