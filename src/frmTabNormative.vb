@@ -36,14 +36,14 @@ Public Class frmTabNormative
             txtGruppo.Tag = row("id_sys").ToString
             txtGruppo.Text = row("id_sys").ToString
             txtGruppoDescrizione.Text = row("Descrizione").ToString
+            ' Only a chosen group rebuilds the control list from its template. Any list shown
+            ' before is replaced; a cancelled search keeps it.
+            CompilaGridListaControlli_fromGruppi()
         End If
 
         ' The default instance is disposed, so the next use creates a new one and no earlier
         ' selection or search type carries over.
         frmSceltaDati.Dispose()
-        ' This runs even when the dialog is cancelled, so the control list is always rebuilt from
-        ' the current group's template. Any list shown before is replaced.
-        CompilaGridListaControlli_fromGruppi()
         chekObsoleta.Focus()
     End Sub
 

@@ -597,6 +597,9 @@ Public Class MagazzinoTests
         ' the controls grid menu: Aggiungi and Elimina act on the standard's controls
         Ambiente.EseguiConDialogo(Sub() n.barControlliAggiungi.PerformClick(), Scegli("Descrizione", controllo))
         Assert.Equal(idCon, CLng(Ambiente.Valore("SELECT id_con FROM normative_controlli WHERE id_nor=@p0", idNor)))
+        ' a cancelled group search keeps the stored list, not the group's template
+        Ambiente.EseguiConDialogo(Sub() n.btnGruppoRicerca.PerformClick(), Sub(d) DirectCast(d, frmSceltaDati).btnAnnulla.PerformClick())
+        Assert.Single(Righe(n, "devGridListaControlli", "id_con", idCon))
         Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM autorizzazioni_collaudatori WHERE id_nor=@p0", idNor)))
         Premi(n.barControlliElimina)
         Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM normative_controlli WHERE id_nor=@p0", idNor)))
