@@ -208,10 +208,6 @@ Public Class frmTabNormative
             cmd.sqlSetField("DataCreazione", Today, clsSqlDB.sqlTipoDati.DataOra)
         End If
 
-        cmbDefaultLavorazione.SelectedIndex = -1
-        txtFornitore.Text = String.Empty
-        txtFornitoreDescrizione.Text = String.Empty
-
         If txtId_sys.Text = vbNullString Then
             cmd.sqlInsert()
         Else
@@ -225,6 +221,10 @@ Public Class frmTabNormative
         Else
             txtId_sys.Text = cmd.sqlID
         End If
+
+        cmbDefaultLavorazione.SelectedIndex = -1
+        txtFornitore.Text = String.Empty
+        txtFornitoreDescrizione.Text = String.Empty
 
         MsgBox("Salvataggio effettuato con successo.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
 
