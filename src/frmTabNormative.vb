@@ -706,7 +706,7 @@ Public Class frmTabNormative
                 currRow.Item(i) = orig
             Next i
 
-            devGridListaControlliView.GetSelectedRows()(0) = n - 1
+            devGridListaControlliView.FocusedRowHandle = n - 1
         End If
 
     End Sub

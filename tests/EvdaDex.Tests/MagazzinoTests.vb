@@ -603,6 +603,20 @@ Public Class MagazzinoTests
         Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM autorizzazioni_collaudatori WHERE id_nor=@p0", idNor)))
         Premi(n.barControlliElimina)
         Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM normative_controlli WHERE id_nor=@p0", idNor)))
+        ' pressed twice, Porta Sopra moves on with the row instead of swapping the pair back
+        Dim primo = Inserisci("INSERT INTO normative_controlli (id_nor, id_con, posizione) VALUES (@p0, @p1, 0)", idNor, idCon)
+        Inserisci("INSERT INTO normative_controlli (id_nor, id_con, posizione) VALUES (@p0, @p1, 1)", idNor, idCon)
+        Dim inCima = Function(pulsante As DevExpress.XtraBars.BarItem, riga As Integer)
+                         Return Ambiente.Esegui(Function()
+                                                    Dim v = Vista(n, "devGridListaControlli")
+                                                    n.CompilaGridListaControlli()
+                                                    v.FocusedRowHandle = riga
+                                                    pulsante.PerformClick()
+                                                    pulsante.PerformClick()
+                                                    Return CLng(v.GetRowCellValue(0, "id_sys"))
+                                                End Function)
+                     End Function
+        Assert.NotEqual(primo, inCima(n.barControlliPortaSopra, 1))
 
         Ambiente.EseguiConDialogo(Sub() n.barAttestatiAggiungi.PerformClick(), Scegli("Ragione", cliente))
         Ambiente.EseguiConDialogo(Sub() n.barCollaudatoriAdd.PerformClick(), Scegli("Nome", collaudatore))
