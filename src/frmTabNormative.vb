@@ -733,7 +733,7 @@ Public Class frmTabNormative
             nextRow(i) = currRow(i)
             currRow(i) = orig
         Next i
-        devGridListaControlliView.GetSelectedRows()(0) = n + 1
+        devGridListaControlliView.FocusedRowHandle = n + 1
     End Sub
 
     Private Sub barControlliElimina_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barControlliElimina.ItemClick

@@ -603,7 +603,7 @@ Public Class MagazzinoTests
         Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM autorizzazioni_collaudatori WHERE id_nor=@p0", idNor)))
         Premi(n.barControlliElimina)
         Assert.Equal(0L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM normative_controlli WHERE id_nor=@p0", idNor)))
-        ' pressed twice, Porta Sopra moves on with the row instead of swapping the pair back
+        ' pressed twice, Porta Sopra and Porta Sotto move on with the row instead of swapping the pair back
         Dim primo = Inserisci("INSERT INTO normative_controlli (id_nor, id_con, posizione) VALUES (@p0, @p1, 0)", idNor, idCon)
         Inserisci("INSERT INTO normative_controlli (id_nor, id_con, posizione) VALUES (@p0, @p1, 1)", idNor, idCon)
         Dim inCima = Function(pulsante As DevExpress.XtraBars.BarItem, riga As Integer)
@@ -617,6 +617,7 @@ Public Class MagazzinoTests
                                                 End Function)
                      End Function
         Assert.NotEqual(primo, inCima(n.barControlliPortaSopra, 1))
+        Assert.NotEqual(primo, inCima(n.barControlliPortaSotto, 0))
 
         Ambiente.EseguiConDialogo(Sub() n.barAttestatiAggiungi.PerformClick(), Scegli("Ragione", cliente))
         Ambiente.EseguiConDialogo(Sub() n.barCollaudatoriAdd.PerformClick(), Scegli("Nome", collaudatore))
