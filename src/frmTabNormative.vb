@@ -478,7 +478,8 @@ Public Class frmTabNormative
     End Sub
 
     Private Sub devGridListaControlliView_DoubleClick(sender As Object, e As EventArgs) Handles devGridListaControlliView.DoubleClick, devGridCollaudatoriView.DoubleClick
-        SelezionaRiga()
+        ' SelezionaRiga edits a row of the controls list, so a double-click on the inspectors opens nothing.
+        If sender Is devGridListaControlliView Then SelezionaRiga()
     End Sub
 
     Private Sub SelezionaRiga()

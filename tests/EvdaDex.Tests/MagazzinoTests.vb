@@ -623,6 +623,11 @@ Public Class MagazzinoTests
         Ambiente.EseguiConDialogo(Sub() n.barCollaudatoriAdd.PerformClick(), Scegli("Nome", collaudatore))
         Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM normative_attestati WHERE id_nor=@p0 AND id_cli=@p1", idNor, idCli)))
         Assert.Equal(1L, CLng(Ambiente.Valore("SELECT COUNT(*) FROM autorizzazioni_collaudatori WHERE id_nor=@p0 AND id_usr=@p1", idNor, idCol)))
+        ' a double-click on the inspectors opens no control of the controls list
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                                .Invoke(n.Controls.Find("devGridCollaudatori", True)(0).Controls.OfType(Of DataGridView).First, {EventArgs.Empty}))
+        Assert.Equal("", Ambiente.UltimiMessaggi())
     End Sub
 
 
