@@ -879,6 +879,8 @@ err_init:
 
         Exit Sub
 err_init:
+        ' The reader runs on the shared connection, which allows only one open reader.
+        If objDataReader IsNot Nothing Then objDataReader.Close()
         Exit Sub
     End Sub
 

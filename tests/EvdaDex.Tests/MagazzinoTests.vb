@@ -236,6 +236,12 @@ Public Class MagazzinoTests
         Assert.Equal(3D, CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", id1)))
         Assert.Equal(-2D, CDec(Ambiente.Valore("SELECT quantita FROM materiali_documenti_item WHERE id_mat=@p0 AND Tab_rif='SCAMAG'", id1)))
         Stampa(Sub() s.btnStampa.PerformClick(), "repScaricoMagazzino.repx")
+
+        ' a material with no price (NULL) stops the pick; the shared connection stays usable
+        Dim m3 = Ambiente.Unico("MAT")
+        Inserisci("INSERT INTO materiali (Codice, Descrizione, PrezzoA, PrezzoV) VALUES (@p0, @p0, NULL, NULL)", m3)
+        Ambiente.EseguiConDialogo(Sub() s.barAggiungiRiga.PerformClick(), Scegli("Codice", m3))
+        Assert.Equal(3D, Ambiente.Esegui(Function() s.AggiornaQntMateriale(id1)))
     End Sub
 
     <Fact>
