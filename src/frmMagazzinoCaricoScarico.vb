@@ -198,7 +198,10 @@ Public Class frmMagazzinoCaricoScarico
             objSqlDB = Nothing
 
             ' Items are saved only after the header succeeds, because they need its id.
-            SalvaLegami()
+            If SalvaLegami() = False Then
+                Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             ' The print offer appears only after a successful save, so the report reads stored
             ' data.
@@ -216,7 +219,7 @@ Public Class frmMagazzinoCaricoScarico
 err_init:
     End Sub
 
-    Private Sub SalvaLegami()
+    Private Function SalvaLegami() As Boolean
         Dim nRows As Integer = 0
         Dim objSqlDBItem As New clsSqlDB
         Dim sSQL_ItemID As String = String.Empty
@@ -250,13 +253,15 @@ err_init:
 
             If objSqlDBItem.sqlErrorNumber <> 0 Then
                 MsgBox(objSqlDBItem.sqlErrorDescription, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
-                Exit Sub
+                Exit Function
             End If
 
         Next
-        Exit Sub
+        Return True
 err_init:
-    End Sub
+        ' Rows before this one stay saved, the rest are not, and Salva reports no success.
+        MsgBox("Attenzione, salvataggio interrotto alla riga " & nRows + 1 & ": " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+    End Function
 
     ''' <summary>
     ''' Writes one movement row for a document. With id_grid 0 it inserts a new row; otherwise it

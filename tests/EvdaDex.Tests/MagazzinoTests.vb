@@ -237,6 +237,14 @@ Public Class MagazzinoTests
         Assert.Equal(-2D, CDec(Ambiente.Valore("SELECT quantita FROM materiali_documenti_item WHERE id_mat=@p0 AND Tab_rif='SCAMAG'", id1)))
         Stampa(Sub() s.btnStampa.PerformClick(), "repScaricoMagazzino.repx")
 
+        ' a cleared quantity cell stops the save with a notice, not a success message
+        Ambiente.UltimiMessaggi()
+        Ambiente.Esegui(Sub()
+                            Vista(s, "devGridMateriali").SetRowCellValue(0, "Quantità", "")
+                            s.btnSalva.PerformClick()
+                        End Sub)
+        Assert.DoesNotContain("successo", Ambiente.UltimiMessaggi())
+
         ' a material with no price (NULL) stops the pick; the shared connection stays usable
         Dim m3 = Ambiente.Unico("MAT")
         Inserisci("INSERT INTO materiali (Codice, Descrizione, PrezzoA, PrezzoV) VALUES (@p0, @p0, NULL, NULL)", m3)
