@@ -245,6 +245,10 @@ err_init:
                 sSQL_ItemID = SalvaMovimentiArticoli("C", cmbDepositi.EditValue, txtData.Text, Val(txtId_sys.Text), "CARMAG", Val(devGridMaterialiView.GetRowCellValue(nRows, "id_mat").ToString), devGridMaterialiView.GetRowCellValue(nRows, "Annotazioni").ToString, txtDestinatarioDescrizione.Text, CDec(devGridMaterialiView.GetRowCellValue(nRows, "PrezzoA").ToString), CDec(devGridMaterialiView.GetRowCellValue(nRows, "Quantità").ToString), sSQL_ItemID)
             End If
 
+            ' A failed write of a material row returns 0 after showing its error; the row keeps its
+            ' id and the save stops.
+            If Val(sSQL_ItemID) = 0 And Val(devGridMaterialiView.GetRowCellValue(nRows, "id_mat").ToString) <> 0 Then Exit Function
+
             ' Writing the id back makes the next save update this row instead of inserting a
             ' duplicate.
             devGridMaterialiView.SetRowCellValue(nRows, "id_sys", sSQL_ItemID)
