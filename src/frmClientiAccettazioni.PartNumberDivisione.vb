@@ -22,9 +22,10 @@ Partial Public Class frmClientiAccettazioni
         Dim MyConn As New MySql.Data.MySqlClient.MySqlConnection
 
 
-        ' Every runtime error from here on is skipped and the next statement runs. A failed query
-        ' or conversion leaves fields as they were and raises nothing.
-        On Error Resume Next
+        ' From here on an error other than a database one (a null column, a blank date) is
+        ' skipped and the next statement runs, leaving that field as it was. A database error ends
+        ' the load with its message (ErrCompila).
+        On Error GoTo ErrCompila
 
         ' Nothing is reloaded while the state is F.
         If txtStato.Text = "F" Then Exit Sub
@@ -297,6 +298,15 @@ Partial Public Class frmClientiAccettazioni
         connDB.Dispose()
 
         MyConn.Close()
+        MyConn.Dispose()
+        Exit Sub
+
+ErrCompila:
+        ' A database error (server unreachable, failed query) stops the load. Skipped, it would
+        ' send execution into the If blocks with no row read, and into a While loop that never ends.
+        If Not TypeOf Err.GetException() Is MySql.Data.MySqlClient.MySqlException Then Resume Next
+        MsgBox("Attenzione, dati del partnumber non caricati." & vbCrLf & Err.Description, vbExclamation)
+        connDB.Dispose()
         MyConn.Dispose()
     End Sub
 
