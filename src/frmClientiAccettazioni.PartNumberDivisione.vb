@@ -180,11 +180,6 @@ Partial Public Class frmClientiAccettazioni
                 devGridNormativeView.RefreshData()
             End If
 
-            ' Only this default row sets the obsolete flag.
-            If rdr("obsoleta") = "1" Then
-                bPnInvalid = True
-            End If
-
         End If
 
         rdr.Close()
@@ -240,6 +235,12 @@ Partial Public Class frmClientiAccettazioni
 
                 devGridNormativeView.UpdateCurrentRow()
                 devGridNormativeView.RefreshData()
+            End If
+
+            ' Only the part's own standards, which the part number form opened below can change,
+            ' set the obsolete flag; the default 'P' and 'U' rows are not the part's.
+            If rdr("obsoleta") = "1" Then
+                bPnInvalid = True
             End If
         End While
         rdr.Close()

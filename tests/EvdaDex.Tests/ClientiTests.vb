@@ -527,6 +527,16 @@ Public Class ClientiTests
     End Sub
 
     <Fact>
+    Public Sub Accettazione_PartnumberConNormativaObsoleta()
+        ' an obsolete standard in the part's own cycle: the part number form opens, the part is taken off
+        Dim idCli = Cliente(), idNor = Normativa("OB")
+        Ambiente.Valore("UPDATE normative SET Obsoleta=1 WHERE id_sys=@p0", idNor)
+        Dim f = NuovaAccettazione(idCli, Partnumber(idCli, 10D, idNor))
+        Assert.Contains("Normative Obsolete", Ambiente.UltimiMessaggi())
+        Assert.Equal("", Ambiente.Esegui(Function() f.txtPartNumber.Text))
+    End Sub
+
+    <Fact>
     Public Sub CambiaStatoNormativa_InOrdineFinoAChiudereLAccettazione_EQuantitaDellaDivisione()
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
