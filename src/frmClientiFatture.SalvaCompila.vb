@@ -259,7 +259,8 @@ Partial Public Class frmClientiFatture
         Dim db As New clsSqlDB
         Dim strIdSysFatturaItem As String = String.Empty
 
-        On Error Resume Next
+        ' A failing call stops the lines with its message and returns False (ErrLegami).
+        On Error GoTo ErrLegami
 
         ' Commits pending grid edits again, because this method reads every cell directly.
         Me.devGridListaDDTView.CloseEditor()
@@ -311,6 +312,12 @@ Partial Public Class frmClientiFatture
         Next
 
         Return True
+
+ErrLegami:
+        ' A null cell that cannot be converted is left out of its line, as before.
+        If TypeOf Err.GetException() Is InvalidCastException Then Resume Next
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Return False
     End Function
 
     Public Sub Compila()
