@@ -13,8 +13,8 @@ Partial Public Class frmClientiNoteCredito
         Dim m_Note_cd_Item As String = String.Empty
         Dim nodoFattura As New clsFatturaPA
         ' From here, a run-time error does not stop the save and execution continues with the next
-        ' statement. The sqlErrorNumber check below is what stops the save before the lines are
-        ' written.
+        ' statement, except in the customer update and the invoice creation (ErrSalva). The
+        ' sqlErrorNumber check below is what stops the save before the lines are written.
         On Error Resume Next
 
         ' This commits the cell being edited, so the row count and values checked below include
@@ -92,10 +92,13 @@ Partial Public Class frmClientiNoteCredito
 
             ' SalvaLegami reads txtId_sys as id_not, so it runs only after the note row has been
             ' written and its id copied into the form. An SQL error inside SalvaLegami stops the
-            ' save before the customer is updated and the invoice is created.
+            ' save before the customer is updated and the invoice is created. An error in these
+            ' two is shown instead of the success message.
             If SalvaLegami() = False Then Exit Sub
+            On Error GoTo ErrSalva
             AggiornaCliente()
             nodoFattura.CreaFattura(txtId_sys.Text, txtCup.Text, txtCig.Text, True, False, True)
+            On Error Resume Next
 
             If m_TIPO = "NC" Then
                 If MsgBox("Nota Credito " & txtNumero.Text & " del " & txtData.Text & " salvata con successo." & vbCrLf & vbCrLf & "Vuoi stampare la Nota Credito?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -108,7 +111,10 @@ Partial Public Class frmClientiNoteCredito
             End If
 
         End If
+        Exit Sub
 
+ErrSalva:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     ''' <summary>
