@@ -665,6 +665,11 @@ err_init:
         objCommand.Dispose()
         objCommand = Nothing
 
+        ' The stock of each material of the deleted rows is recomputed without them.
+        For iRow As Integer = 0 To devGridMaterialiView.RowCount - 1
+            AggiornaQntMateriale(CInt(Val(devGridMaterialiView.GetRowCellValue(iRow, "id_mat").ToString)))
+        Next
+
         PulisciForm()
     End Sub
 

@@ -250,6 +250,10 @@ Public Class MagazzinoTests
         Inserisci("INSERT INTO materiali (Codice, Descrizione, PrezzoA, PrezzoV) VALUES (@p0, @p0, NULL, NULL)", m3)
         Ambiente.EseguiConDialogo(Sub() s.barAggiungiRiga.PerformClick(), Scegli("Codice", m3))
         Assert.Equal(3D, Ambiente.Esegui(Function() s.AggiornaQntMateriale(id1)))
+
+        ' deleting the carico takes its quantities off the stock
+        Premi(riaperto.btnElimina)
+        Assert.Equal(0D, CDec(Ambiente.Valore("SELECT quantita FROM materiali WHERE id_sys=@p0", id2)))
     End Sub
 
     <Fact>
