@@ -695,8 +695,8 @@ Public Class frmTabNormative
 
         ' Moving a row up swaps every column value of the selected row with the row above, in the
         ' bound table only. Nothing reaches the database until Salva rewrites posizione from grid
-        ' order. Row 0 has no row above, so it is left as is.
-        n = devGridListaControlliView.GetSelectedRows()(0)
+        ' order. Row 0 and an empty list (no focused row) have no row above, so they are left as is.
+        n = devGridListaControlliView.FocusedRowHandle
         If n > 0 Then
             currRow = devGridListaControlliView.GetDataRow(n)
             prevRow = devGridListaControlliView.GetDataRow(n - 1)
@@ -721,9 +721,11 @@ Public Class frmTabNormative
         Dim currRow As DataRow
 
         nRow = devGridListaControlliView.RowCount()
-        n = devGridListaControlliView.GetSelectedRows()(0)
-        ' With a single row, or with the last row selected, there is no row below to swap with.
+        n = devGridListaControlliView.FocusedRowHandle
+        ' With a single row, no focused row (an empty list) or the last row selected, there is no
+        ' row below to swap with.
         If nRow = 1 Then Return
+        If n < 0 Then Return
 
         If n = nRow - 1 Then Return
 

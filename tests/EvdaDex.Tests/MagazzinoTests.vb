@@ -598,6 +598,9 @@ Public Class MagazzinoTests
         Dim codice = Ambiente.Unico("NOR")
 
         Dim n = Nuovo(Of frmTabNormative)(Function(m) m.btnNormative, "NOR")
+        ' on the still empty control list Porta Sopra and Porta Sotto do nothing
+        Premi(n.barControlliPortaSopra)
+        Premi(n.barControlliPortaSotto)
         Ambiente.UltimiMessaggi()
         Ambiente.Esegui(Sub()
                             n.txtCodiceNormativa.Text = codice
