@@ -81,6 +81,7 @@ Public Class frmTabNormative
         chekLavorazioneEsterna.Checked = False
         chekCertificatoConformita.Checked = False
         chekAttestatiClienti.Checked = False
+        chekPrevistoConsumoMateriale.Checked = False
 
         ' -1 leaves the combo empty, which Salva saves as "-".
         cmbDefaultLavorazione.SelectedIndex = -1

@@ -649,6 +649,12 @@ Public Class MagazzinoTests
         Ambiente.Esegui(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
                                 .Invoke(n.Controls.Find("devGridCollaudatori", True)(0).Controls.OfType(Of DataGridView).First, {EventArgs.Empty}))
         Assert.Equal("", Ambiente.UltimiMessaggi())
+        ' Nuovo clears the ticked material consumption too
+        Assert.False(Ambiente.Esegui(Function()
+                                         n.chekPrevistoConsumoMateriale.Checked = True
+                                         n.btnNuovo.PerformClick()
+                                         Return n.chekPrevistoConsumoMateriale.Checked
+                                     End Function))
     End Sub
 
 
