@@ -1534,8 +1534,8 @@ Module mdlDatabase
         cmdMySQL.Parameters.AddWithValue("@id_acc", id_acc)
         readMySQL = cmdMySQL.ExecuteReader
 
-        'Se il record esiste
-        If readMySQL.Read = True Then
+        'Se il record esiste (con nessuna lavorazione la somma è NULL e vale 0)
+        If readMySQL.Read = True AndAlso Not IsDBNull(readMySQL("TOT")) Then
             getQuantitaInizioLavorazione = readMySQL("TOT")
         Else
             getQuantitaInizioLavorazione = 0

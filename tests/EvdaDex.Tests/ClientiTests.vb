@@ -541,6 +541,8 @@ Public Class ClientiTests
         Dim idAcc As Long, barcode As String = Nothing
         Dim acc = AccettazioneSalvata(idAcc, barcode)
         IniziaDaBarcode(barcode)
+        ' an acceptance with no steps has no scrap to take off the start quantity
+        Assert.Equal(0L, Ambiente.Esegui(Function() getQuantitaInizioLavorazione(0)))
         Dim cambia = Sub(riga As Integer) Ambiente.Esegui(Sub()
                                                               acc.btnAggiorna.PerformClick()
                                                               Vista(acc).FocusedRowHandle = riga
