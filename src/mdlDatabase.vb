@@ -838,7 +838,7 @@ Module mdlDatabase
 
     Function getDataRow(ByVal sTable As String, _
                       ByVal sFieldSearch As String, ByVal sFieldSearchValue As String, _
-                      ByVal sFieldData As MySqlDataReader) As Boolean
+                      ByRef sFieldData As MySqlDataReader) As Boolean
 
         'Gestione errore
         Dim connSQL As New MySqlConnection
@@ -855,18 +855,14 @@ Module mdlDatabase
         cmdSQL.Connection = connSQL
         cmdSQL.CommandText = "SELECT * FROM " & sTable & " WHERE " & sFieldSearch & "=@ricerca"
         cmdSQL.Parameters.AddWithValue("@ricerca", sFieldSearchValue)
-        Dim readSQL As MySqlDataReader = cmdSQL.ExecuteReader
+        Dim readSQL As MySqlDataReader = cmdSQL.ExecuteReader(CommandBehavior.CloseConnection)
 
         'Se il record esiste
         If readSQL.Read = True Then
 
-            'Recupero il valore
+            'Recupero il valore: il reader resta aperto sulla riga trovata, e chi lo riceve
+            'lo chiude insieme alla connessione
             sFieldData = readSQL
-
-            'Chiudo la connessione e gli oggetti
-            connSQL.Close()
-            connSQL.Dispose()
-            readSQL.Close()
             cmdSQL.Dispose()
             getDataRow = True
         Else

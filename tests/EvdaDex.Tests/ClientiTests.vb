@@ -210,6 +210,11 @@ Public Class ClientiTests
         ' setRecord, that wrote it, tells that the row was updated
         Dim idRiga = CStr(Ambiente.Valore("SELECT id_sys FROM offerte_partnumber WHERE id_off=@p0 AND Prezzo=8.5", idOff))
         Assert.True(Ambiente.Esegui(Function() setRecord("Offerte_Partnumber", "id_sys", idRiga, "rif_cliente", dicitura)))
+        ' getDataRow hands back the found row, open for reading
+        Dim riga As MySql.Data.MySqlClient.MySqlDataReader = Nothing
+        Assert.True(Ambiente.Esegui(Function() getDataRow("Offerte_Partnumber", "id_sys", idRiga, riga)))
+        Assert.Equal(dicitura, riga("rif_cliente").ToString)
+        riga.Close()
 
         ' Salva: the ticked line (AggiornaListino) writes the customer's price list; then Stampa
         Ambiente.Risposta = DialogResult.No
