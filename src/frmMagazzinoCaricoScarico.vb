@@ -190,6 +190,7 @@ Public Class frmMagazzinoCaricoScarico
         End If
 
         If objSqlDB.sqlErrorNumber <> 0 Then
+            Cursor = Cursors.Default
             MsgBox(objSqlDB.sqlErrorDescription, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
         Else
             ' After an insert this is the new document id. Items use it as Id_rif, so it must be
@@ -217,6 +218,8 @@ Public Class frmMagazzinoCaricoScarico
         End If
         Exit Sub
 err_init:
+        Cursor = Cursors.Default
+        MsgBox(Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
     End Sub
 
     Private Function SalvaLegami() As Boolean
