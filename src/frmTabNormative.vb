@@ -186,7 +186,8 @@ Public Class frmTabNormative
         ' for this id is deleted, then each grid row is inserted with posizione equal to its grid
         ' index. Three rows get posizione 0, 1 and 2. This is the only step that stores the order
         ' set with Porta Sopra and Porta Sotto. It runs before the main update and does not depend
-        ' on its result.
+        ' on its result. A failed insert stops the save with its message, and the form keeps the
+        ' list, so saving again writes it whole.
         If txtId_sys.Text <> vbNullString Then
             'aggiornamento lista controlli associati alla normativa
             Call recordDelete(connDB, "Normative_Controlli", "id_nor", txtId_sys.Text, False)
@@ -200,6 +201,10 @@ Public Class frmTabNormative
                 cmdList.sqlSetField("id_con", devGridListaControlliView.GetDataRow(i)("id_con").ToString, clsSqlDB.sqlTipoDati.Testo)
                 cmdList.sqlSetField("posizione", i, clsSqlDB.sqlTipoDati.Numerico)
                 cmdList.sqlInsert()
+                If cmdList.sqlErrorNumber <> 0 Then
+                    MsgBox(cmdList.sqlErrorDescription, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
+                    Return
+                End If
             Next i
             cmdList = Nothing
         End If
